@@ -1,0 +1,69 @@
+Namespace DaltaVia
+Partial Class 營運成本收支_決算表
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 重新整理ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents 彙總_dgv_13 As System.Windows.Forms.DataGridView
+    Friend WithEvents 彙總_dgv_12 As System.Windows.Forms.DataGridView
+    Friend WithEvents 彙總_dgv_11 As System.Windows.Forms.DataGridView
+    Friend WithEvents 彙總_dgv_10 As System.Windows.Forms.DataGridView
+    Friend WithEvents 彙總_dgv_9 As System.Windows.Forms.DataGridView
+    Friend WithEvents 彙總_dgv_8 As System.Windows.Forms.DataGridView
+    Friend WithEvents 彙總_dgv_7 As System.Windows.Forms.DataGridView
+    Friend WithEvents 彙總_dgv_6 As System.Windows.Forms.DataGridView
+    Friend WithEvents 彙總_dgv_5 As System.Windows.Forms.DataGridView
+    Friend WithEvents 彙總_dgv_4 As System.Windows.Forms.DataGridView
+    Friend WithEvents 彙總_dgv_3 As System.Windows.Forms.DataGridView
+    Friend WithEvents 彙總_dgv_2 As System.Windows.Forms.DataGridView
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents 彙總_dgv_1 As System.Windows.Forms.DataGridView
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents 合計_tb_8 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_100 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_92 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_84 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_76 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_68 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_60 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_52 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_44 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_36 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_28 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_20 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_12 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_3 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_2 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_1 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_103 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_104 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_99 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_98 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_97 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_95 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_96 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_91 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_90 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_89 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_87 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_88 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_83 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_82 As System.Windows.Forms.TextBox
+    Friend WithEvents 合計_tb_81 As System.Windows.Forms.TextBox
+End Class
+End Namespace

@@ -1,0 +1,6 @@
+Namespace ZENLATO
+Partial Class ZENLATO
+    Inherits System.Windows.Forms.Form
+
+End Class
+End Namespace

@@ -1,0 +1,69 @@
+Namespace ZENLATO
+Partial Class 採購單申請
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 列印產品標籤_bt As Button
+    Friend WithEvents 列印採購單_bt As Button
+    Friend WithEvents 非當天日期_ch As CheckBox
+    Friend WithEvents 供應商交期_dtp As DateTimePicker
+    Friend WithEvents Label14 As Label
+    Friend WithEvents 單據複製_bt As Button
+    Friend WithEvents 已完全入庫的單據_rb As RadioButton
+    Friend WithEvents 未完全入庫的單據_rb As RadioButton
+    Friend WithEvents 物料圖_pb As PictureBox
+    Friend WithEvents 修改存檔_bt As Button
+    Friend WithEvents 總金額_tb As TextBox
+    Friend WithEvents Label21 As Label
+    Friend WithEvents 修改匯率_bt As Button
+    Friend WithEvents 採購下單_dtp As DateTimePicker
+    Friend WithEvents Label19 As Label
+    Friend WithEvents 選擇_tb As TextBox
+    Friend WithEvents 匯率_nud As NumericUpDown
+    Friend WithEvents Label18 As Label
+    Friend WithEvents 採購金額_nud As NumericUpDown
+    Friend WithEvents Label17 As Label
+    Friend WithEvents 單據編號_tb As TextBox
+    Friend WithEvents Label16 As Label
+    Friend WithEvents 供應商關鍵字_tb As TextBox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents 供應商編號_cb As ComboBox
+    Friend WithEvents 供應商_cb As ComboBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents 付款方式_tb As TextBox
+    Friend WithEvents 公司電話2_tb As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents 統編_tb As TextBox
+    Friend WithEvents Label26 As Label
+    Friend WithEvents 郵號2_tb As TextBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents 地址2_tb As TextBox
+    Friend WithEvents 郵號1_tb As TextBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents 地址1_tb As TextBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents 傳真1_tb As TextBox
+    Friend WithEvents 公司電話1_tb As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents 供應商_tb As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents 彙總_dgv As DataGridView
+    Friend WithEvents 新增物料_bt As Button
+    Friend WithEvents 申請數_nud As NumericUpDown
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents 料號_tb As TextBox
+    Friend WithEvents 物料關鍵字_tb As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents 物料檔案_dgv As DataGridView
+    Friend WithEvents 頁碼_cb As ComboBox
+    Friend WithEvents Label27 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents 明細_dgv As DataGridView
+    Friend WithEvents 新增_bt As Button
+    Friend WithEvents 刪除採購單中選中的物料_bt As Button
+    Friend WithEvents Panel1 As Panel
+End Class
+End Namespace

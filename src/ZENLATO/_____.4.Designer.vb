@@ -1,0 +1,75 @@
+Namespace ZENLATO
+Partial Class 票務控制表
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 全部取消_bt As Button
+    Friend WithEvents 全部選擇_bt As Button
+    Friend WithEvents 列印成EXCEL_bt As Button
+    Friend WithEvents 出納日期_tb As TextBox
+    Friend WithEvents 作帳日期_tb As TextBox
+    Friend WithEvents 不計票況_bt As Button
+    Friend WithEvents 狀態_tb As TextBox
+    Friend WithEvents 退票_撤票取消_bt As Button
+    Friend WithEvents 開票金額_nud As NumericUpDown
+    Friend WithEvents 收票金額_nud As NumericUpDown
+    Friend WithEvents 轉換科目編號_cb As ComboBox
+    Friend WithEvents 轉換科目_cb As ComboBox
+    Friend WithEvents 託收已付日_dtp As DateTimePicker
+    Friend WithEvents 到期日_dtp As DateTimePicker
+    Friend WithEvents 備註_tb As TextBox
+    Friend WithEvents Label25 As Label
+    Friend WithEvents 發票人帳號_tb As TextBox
+    Friend WithEvents Label24 As Label
+    Friend WithEvents 用途_tb As TextBox
+    Friend WithEvents Label23 As Label
+    Friend WithEvents 開票人_tb As TextBox
+    Friend WithEvents Label18 As Label
+    Friend WithEvents 付款銀行_cb As ComboBox
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Label17 As Label
+    Friend WithEvents 開收票日_dtp As DateTimePicker
+    Friend WithEvents 預訂兌現日_dtp As DateTimePicker
+    Friend WithEvents Label15 As Label
+    Friend WithEvents 支票號碼_tb As TextBox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents 客供名稱_tb As TextBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents 客供編號_tb As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents 會計科目_tb As TextBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents 項次_tb As TextBox
+    Friend WithEvents Label28 As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents 登錄人_tb As TextBox
+    Friend WithEvents 收支單號_tb As TextBox
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents 清除_bt As Button
+    Friend WithEvents 兌現科目_cb As ComboBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents 中間日期_dtp As DateTimePicker
+    Friend WithEvents 收票總和_tb As TextBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents 開票總和_tb As TextBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents 單據總和_tb As TextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents 資料筆數_tb As TextBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents 退票_撤票_bt As Button
+    Friend WithEvents 已付_bt As Button
+    Friend WithEvents 託收_bt As Button
+    Friend WithEvents 讀取_bt As Button
+    Friend WithEvents 票況_cb As ComboBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents 區分_cb As ComboBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents 日期選項_cb As ComboBox
+    Friend WithEvents 上個月_bt As Button
+End Class
+End Namespace

@@ -1,0 +1,2214 @@
+Namespace ZENLATO
+Partial Class 營運成本收支_決算表
+    Inherits System.Windows.Forms.Form
+
+    'NOTE: 以下為 Windows Form 設計工具所需的程序
+    '可以使用 Windows Form 設計工具進行修改。
+    '請不要使用程式碼編輯器進行修改。
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim DataGridViewCellStyle13 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle14 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle15 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle16 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle17 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle18 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle19 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle20 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle21 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle22 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle23 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle24 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle25 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle26 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.項_tb_7 = New System.Windows.Forms.TextBox()
+        Me.項_tb_6 = New System.Windows.Forms.TextBox()
+        Me.項_tb_5 = New System.Windows.Forms.TextBox()
+        Me.項_tb_4 = New System.Windows.Forms.TextBox()
+        Me.項_tb_3 = New System.Windows.Forms.TextBox()
+        Me.項_tb_2 = New System.Windows.Forms.TextBox()
+        Me.項_tb_1 = New System.Windows.Forms.TextBox()
+        Me.清空_bt = New System.Windows.Forms.Button()
+        Me.預設合計存檔_bt = New System.Windows.Forms.Button()
+        Me.彙總預設_dgv = New System.Windows.Forms.DataGridView()
+        Me.CheckBox7 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox6 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox5 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox4 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox3 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox2 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.合計_tb_7 = New System.Windows.Forms.TextBox()
+        Me.ComboBox8 = New System.Windows.Forms.ComboBox()
+        Me.Label21 = New System.Windows.Forms.Label()
+        Me.合計_tb_102 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_94 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_86 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_78 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_70 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_62 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_54 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_46 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_38 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_30 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_22 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_14 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_6 = New System.Windows.Forms.TextBox()
+        Me.ComboBox7 = New System.Windows.Forms.ComboBox()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.合計_tb_5 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_101 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_93 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_85 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_77 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_69 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_61 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_53 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_45 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_37 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_29 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_21 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_13 = New System.Windows.Forms.TextBox()
+        Me.ComboBox6 = New System.Windows.Forms.ComboBox()
+        Me.合計_tb_4 = New System.Windows.Forms.TextBox()
+        Me.ComboBox5 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox4 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox3 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox2 = New System.Windows.Forms.ComboBox()
+        Me.Label19 = New System.Windows.Forms.Label()
+        Me.合計_tb_8 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_100 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_92 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_84 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_76 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_68 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_60 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_52 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_44 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_36 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_28 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_20 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_12 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_3 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_2 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_1 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_103 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_104 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_99 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_98 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_97 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_95 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_96 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_91 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_90 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_89 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_87 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_88 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_83 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_82 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_81 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_79 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_80 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_75 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_74 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_73 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_71 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_72 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_67 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_66 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_65 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_63 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_64 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_59 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_58 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_57 = New System.Windows.Forms.TextBox()
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.合計_tb_55 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_47 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_39 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_31 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_23 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_15 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_56 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_51 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_50 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_49 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_48 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_43 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_42 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_41 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_40 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_35 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_34 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_33 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_32 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_27 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_26 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_25 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_24 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_19 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_18 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_17 = New System.Windows.Forms.TextBox()
+        Me.合計_tb_16 = New System.Windows.Forms.TextBox()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.合計_tb_11 = New System.Windows.Forms.TextBox()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.合計_tb_10 = New System.Windows.Forms.TextBox()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.合計_tb_9 = New System.Windows.Forms.TextBox()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.彙總_dgv_13 = New System.Windows.Forms.DataGridView()
+        Me.彙總_dgv_12 = New System.Windows.Forms.DataGridView()
+        Me.彙總_dgv_11 = New System.Windows.Forms.DataGridView()
+        Me.彙總_dgv_10 = New System.Windows.Forms.DataGridView()
+        Me.彙總_dgv_9 = New System.Windows.Forms.DataGridView()
+        Me.彙總_dgv_8 = New System.Windows.Forms.DataGridView()
+        Me.彙總_dgv_7 = New System.Windows.Forms.DataGridView()
+        Me.彙總_dgv_6 = New System.Windows.Forms.DataGridView()
+        Me.彙總_dgv_5 = New System.Windows.Forms.DataGridView()
+        Me.彙總_dgv_4 = New System.Windows.Forms.DataGridView()
+        Me.彙總_dgv_3 = New System.Windows.Forms.DataGridView()
+        Me.彙總_dgv_2 = New System.Windows.Forms.DataGridView()
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.彙總_dgv_1 = New System.Windows.Forms.DataGridView()
+        Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.重新整理ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.計算分流 = New System.Windows.Forms.Timer(Me.components)
+        CType(Me.彙總預設_dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.彙總_dgv_13, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.彙總_dgv_12, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.彙總_dgv_11, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.彙總_dgv_10, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.彙總_dgv_9, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.彙總_dgv_8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.彙總_dgv_7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.彙總_dgv_6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.彙總_dgv_5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.彙總_dgv_4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.彙總_dgv_3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.彙總_dgv_2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.彙總_dgv_1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ContextMenuStrip1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        '項_tb_7
+        '
+        Me.項_tb_7.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.項_tb_7.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.項_tb_7.Location = New System.Drawing.Point(121, 925)
+        Me.項_tb_7.Name = "項_tb_7"
+        Me.項_tb_7.Size = New System.Drawing.Size(48, 23)
+        Me.項_tb_7.TabIndex = 1522
+        Me.項_tb_7.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        '項_tb_6
+        '
+        Me.項_tb_6.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.項_tb_6.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.項_tb_6.Location = New System.Drawing.Point(121, 900)
+        Me.項_tb_6.Name = "項_tb_6"
+        Me.項_tb_6.Size = New System.Drawing.Size(48, 23)
+        Me.項_tb_6.TabIndex = 1521
+        Me.項_tb_6.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        '項_tb_5
+        '
+        Me.項_tb_5.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.項_tb_5.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.項_tb_5.Location = New System.Drawing.Point(121, 875)
+        Me.項_tb_5.Name = "項_tb_5"
+        Me.項_tb_5.Size = New System.Drawing.Size(48, 23)
+        Me.項_tb_5.TabIndex = 1520
+        Me.項_tb_5.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        '項_tb_4
+        '
+        Me.項_tb_4.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.項_tb_4.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.項_tb_4.Location = New System.Drawing.Point(121, 850)
+        Me.項_tb_4.Name = "項_tb_4"
+        Me.項_tb_4.Size = New System.Drawing.Size(48, 23)
+        Me.項_tb_4.TabIndex = 1519
+        Me.項_tb_4.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        '項_tb_3
+        '
+        Me.項_tb_3.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.項_tb_3.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.項_tb_3.Location = New System.Drawing.Point(121, 825)
+        Me.項_tb_3.Name = "項_tb_3"
+        Me.項_tb_3.Size = New System.Drawing.Size(48, 23)
+        Me.項_tb_3.TabIndex = 1518
+        Me.項_tb_3.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        '項_tb_2
+        '
+        Me.項_tb_2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.項_tb_2.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.項_tb_2.Location = New System.Drawing.Point(121, 800)
+        Me.項_tb_2.Name = "項_tb_2"
+        Me.項_tb_2.Size = New System.Drawing.Size(48, 23)
+        Me.項_tb_2.TabIndex = 1517
+        Me.項_tb_2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        '項_tb_1
+        '
+        Me.項_tb_1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.項_tb_1.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.項_tb_1.Location = New System.Drawing.Point(121, 775)
+        Me.項_tb_1.Name = "項_tb_1"
+        Me.項_tb_1.Size = New System.Drawing.Size(48, 23)
+        Me.項_tb_1.TabIndex = 1516
+        Me.項_tb_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        '清空_bt
+        '
+        Me.清空_bt.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.清空_bt.Location = New System.Drawing.Point(119, 949)
+        Me.清空_bt.Name = "清空_bt"
+        Me.清空_bt.Size = New System.Drawing.Size(52, 25)
+        Me.清空_bt.TabIndex = 1515
+        Me.清空_bt.Text = "清空"
+        Me.清空_bt.UseVisualStyleBackColor = True
+        '
+        '預設合計存檔_bt
+        '
+        Me.預設合計存檔_bt.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.預設合計存檔_bt.Location = New System.Drawing.Point(15, 949)
+        Me.預設合計存檔_bt.Name = "預設合計存檔_bt"
+        Me.預設合計存檔_bt.Size = New System.Drawing.Size(101, 25)
+        Me.預設合計存檔_bt.TabIndex = 1514
+        Me.預設合計存檔_bt.Text = "預設合計存檔"
+        Me.預設合計存檔_bt.UseVisualStyleBackColor = True
+        '
+        '彙總預設_dgv
+        '
+        Me.彙總預設_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.彙總預設_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.彙總預設_dgv.Location = New System.Drawing.Point(45, 588)
+        Me.彙總預設_dgv.Name = "彙總預設_dgv"
+        Me.彙總預設_dgv.RowHeadersWidth = 5
+        DataGridViewCellStyle13.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        DataGridViewCellStyle13.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.彙總預設_dgv.RowsDefaultCellStyle = DataGridViewCellStyle13
+        Me.彙總預設_dgv.RowTemplate.Height = 24
+        Me.彙總預設_dgv.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.彙總預設_dgv.Size = New System.Drawing.Size(253, 162)
+        Me.彙總預設_dgv.TabIndex = 1513
+        '
+        'CheckBox7
+        '
+        Me.CheckBox7.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CheckBox7.AutoSize = True
+        Me.CheckBox7.Location = New System.Drawing.Point(15, 927)
+        Me.CheckBox7.Name = "CheckBox7"
+        Me.CheckBox7.Size = New System.Drawing.Size(86, 20)
+        Me.CheckBox7.TabIndex = 1512
+        Me.CheckBox7.Text = "需年度加總"
+        Me.CheckBox7.UseVisualStyleBackColor = True
+        '
+        'CheckBox6
+        '
+        Me.CheckBox6.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CheckBox6.AutoSize = True
+        Me.CheckBox6.Location = New System.Drawing.Point(15, 902)
+        Me.CheckBox6.Name = "CheckBox6"
+        Me.CheckBox6.Size = New System.Drawing.Size(86, 20)
+        Me.CheckBox6.TabIndex = 1511
+        Me.CheckBox6.Text = "需年度加總"
+        Me.CheckBox6.UseVisualStyleBackColor = True
+        '
+        'CheckBox5
+        '
+        Me.CheckBox5.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CheckBox5.AutoSize = True
+        Me.CheckBox5.Location = New System.Drawing.Point(15, 877)
+        Me.CheckBox5.Name = "CheckBox5"
+        Me.CheckBox5.Size = New System.Drawing.Size(86, 20)
+        Me.CheckBox5.TabIndex = 1510
+        Me.CheckBox5.Text = "需年度加總"
+        Me.CheckBox5.UseVisualStyleBackColor = True
+        '
+        'CheckBox4
+        '
+        Me.CheckBox4.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CheckBox4.AutoSize = True
+        Me.CheckBox4.Location = New System.Drawing.Point(15, 852)
+        Me.CheckBox4.Name = "CheckBox4"
+        Me.CheckBox4.Size = New System.Drawing.Size(86, 20)
+        Me.CheckBox4.TabIndex = 1509
+        Me.CheckBox4.Text = "需年度加總"
+        Me.CheckBox4.UseVisualStyleBackColor = True
+        '
+        'CheckBox3
+        '
+        Me.CheckBox3.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CheckBox3.AutoSize = True
+        Me.CheckBox3.Location = New System.Drawing.Point(15, 827)
+        Me.CheckBox3.Name = "CheckBox3"
+        Me.CheckBox3.Size = New System.Drawing.Size(86, 20)
+        Me.CheckBox3.TabIndex = 1508
+        Me.CheckBox3.Text = "需年度加總"
+        Me.CheckBox3.UseVisualStyleBackColor = True
+        '
+        'CheckBox2
+        '
+        Me.CheckBox2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CheckBox2.AutoSize = True
+        Me.CheckBox2.Location = New System.Drawing.Point(15, 802)
+        Me.CheckBox2.Name = "CheckBox2"
+        Me.CheckBox2.Size = New System.Drawing.Size(86, 20)
+        Me.CheckBox2.TabIndex = 1507
+        Me.CheckBox2.Text = "需年度加總"
+        Me.CheckBox2.UseVisualStyleBackColor = True
+        '
+        'CheckBox1
+        '
+        Me.CheckBox1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CheckBox1.AutoSize = True
+        Me.CheckBox1.Location = New System.Drawing.Point(15, 777)
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(86, 20)
+        Me.CheckBox1.TabIndex = 1506
+        Me.CheckBox1.Text = "需年度加總"
+        Me.CheckBox1.UseVisualStyleBackColor = True
+        '
+        'Label22
+        '
+        Me.Label22.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label22.AutoSize = True
+        Me.Label22.Location = New System.Drawing.Point(184, 953)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(26, 16)
+        Me.Label22.TabIndex = 1505
+        Me.Label22.Text = "8、"
+        '
+        '合計_tb_7
+        '
+        Me.合計_tb_7.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_7.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_7.Location = New System.Drawing.Point(347, 925)
+        Me.合計_tb_7.Name = "合計_tb_7"
+        Me.合計_tb_7.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_7.TabIndex = 1504
+        Me.合計_tb_7.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'ComboBox8
+        '
+        Me.ComboBox8.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ComboBox8.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox8.FormattingEnabled = True
+        Me.ComboBox8.Items.AddRange(New Object() {"2019"})
+        Me.ComboBox8.Location = New System.Drawing.Point(213, 925)
+        Me.ComboBox8.Name = "ComboBox8"
+        Me.ComboBox8.Size = New System.Drawing.Size(128, 24)
+        Me.ComboBox8.TabIndex = 1503
+        '
+        'Label21
+        '
+        Me.Label21.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label21.AutoSize = True
+        Me.Label21.Location = New System.Drawing.Point(184, 928)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(26, 16)
+        Me.Label21.TabIndex = 1502
+        Me.Label21.Text = "7、"
+        '
+        '合計_tb_102
+        '
+        Me.合計_tb_102.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_102.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_102.Location = New System.Drawing.Point(1788, 900)
+        Me.合計_tb_102.Name = "合計_tb_102"
+        Me.合計_tb_102.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_102.TabIndex = 1501
+        Me.合計_tb_102.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_94
+        '
+        Me.合計_tb_94.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_94.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_94.Location = New System.Drawing.Point(1670, 900)
+        Me.合計_tb_94.Name = "合計_tb_94"
+        Me.合計_tb_94.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_94.TabIndex = 1500
+        Me.合計_tb_94.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_86
+        '
+        Me.合計_tb_86.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_86.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_86.Location = New System.Drawing.Point(1552, 900)
+        Me.合計_tb_86.Name = "合計_tb_86"
+        Me.合計_tb_86.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_86.TabIndex = 1499
+        Me.合計_tb_86.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_78
+        '
+        Me.合計_tb_78.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_78.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_78.Location = New System.Drawing.Point(1434, 900)
+        Me.合計_tb_78.Name = "合計_tb_78"
+        Me.合計_tb_78.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_78.TabIndex = 1498
+        Me.合計_tb_78.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_70
+        '
+        Me.合計_tb_70.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_70.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_70.Location = New System.Drawing.Point(1316, 900)
+        Me.合計_tb_70.Name = "合計_tb_70"
+        Me.合計_tb_70.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_70.TabIndex = 1497
+        Me.合計_tb_70.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_62
+        '
+        Me.合計_tb_62.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_62.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_62.Location = New System.Drawing.Point(1198, 900)
+        Me.合計_tb_62.Name = "合計_tb_62"
+        Me.合計_tb_62.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_62.TabIndex = 1496
+        Me.合計_tb_62.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_54
+        '
+        Me.合計_tb_54.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_54.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_54.Location = New System.Drawing.Point(1080, 900)
+        Me.合計_tb_54.Name = "合計_tb_54"
+        Me.合計_tb_54.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_54.TabIndex = 1495
+        Me.合計_tb_54.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_46
+        '
+        Me.合計_tb_46.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_46.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_46.Location = New System.Drawing.Point(962, 900)
+        Me.合計_tb_46.Name = "合計_tb_46"
+        Me.合計_tb_46.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_46.TabIndex = 1494
+        Me.合計_tb_46.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_38
+        '
+        Me.合計_tb_38.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_38.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_38.Location = New System.Drawing.Point(844, 900)
+        Me.合計_tb_38.Name = "合計_tb_38"
+        Me.合計_tb_38.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_38.TabIndex = 1493
+        Me.合計_tb_38.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_30
+        '
+        Me.合計_tb_30.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_30.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_30.Location = New System.Drawing.Point(726, 900)
+        Me.合計_tb_30.Name = "合計_tb_30"
+        Me.合計_tb_30.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_30.TabIndex = 1492
+        Me.合計_tb_30.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_22
+        '
+        Me.合計_tb_22.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_22.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_22.Location = New System.Drawing.Point(608, 900)
+        Me.合計_tb_22.Name = "合計_tb_22"
+        Me.合計_tb_22.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_22.TabIndex = 1491
+        Me.合計_tb_22.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_14
+        '
+        Me.合計_tb_14.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_14.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_14.Location = New System.Drawing.Point(490, 900)
+        Me.合計_tb_14.Name = "合計_tb_14"
+        Me.合計_tb_14.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_14.TabIndex = 1490
+        Me.合計_tb_14.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_6
+        '
+        Me.合計_tb_6.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_6.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_6.Location = New System.Drawing.Point(347, 900)
+        Me.合計_tb_6.Name = "合計_tb_6"
+        Me.合計_tb_6.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_6.TabIndex = 1489
+        Me.合計_tb_6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'ComboBox7
+        '
+        Me.ComboBox7.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ComboBox7.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox7.FormattingEnabled = True
+        Me.ComboBox7.Items.AddRange(New Object() {"2019"})
+        Me.ComboBox7.Location = New System.Drawing.Point(213, 900)
+        Me.ComboBox7.Name = "ComboBox7"
+        Me.ComboBox7.Size = New System.Drawing.Size(128, 24)
+        Me.ComboBox7.TabIndex = 1488
+        '
+        'Label20
+        '
+        Me.Label20.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label20.AutoSize = True
+        Me.Label20.Location = New System.Drawing.Point(184, 903)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(26, 16)
+        Me.Label20.TabIndex = 1487
+        Me.Label20.Text = "6、"
+        '
+        '合計_tb_5
+        '
+        Me.合計_tb_5.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_5.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_5.Location = New System.Drawing.Point(347, 875)
+        Me.合計_tb_5.Name = "合計_tb_5"
+        Me.合計_tb_5.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_5.TabIndex = 1486
+        Me.合計_tb_5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_101
+        '
+        Me.合計_tb_101.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_101.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_101.Location = New System.Drawing.Point(1788, 875)
+        Me.合計_tb_101.Name = "合計_tb_101"
+        Me.合計_tb_101.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_101.TabIndex = 1485
+        Me.合計_tb_101.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_93
+        '
+        Me.合計_tb_93.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_93.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_93.Location = New System.Drawing.Point(1670, 875)
+        Me.合計_tb_93.Name = "合計_tb_93"
+        Me.合計_tb_93.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_93.TabIndex = 1484
+        Me.合計_tb_93.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_85
+        '
+        Me.合計_tb_85.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_85.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_85.Location = New System.Drawing.Point(1552, 875)
+        Me.合計_tb_85.Name = "合計_tb_85"
+        Me.合計_tb_85.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_85.TabIndex = 1483
+        Me.合計_tb_85.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_77
+        '
+        Me.合計_tb_77.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_77.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_77.Location = New System.Drawing.Point(1434, 875)
+        Me.合計_tb_77.Name = "合計_tb_77"
+        Me.合計_tb_77.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_77.TabIndex = 1482
+        Me.合計_tb_77.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_69
+        '
+        Me.合計_tb_69.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_69.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_69.Location = New System.Drawing.Point(1316, 875)
+        Me.合計_tb_69.Name = "合計_tb_69"
+        Me.合計_tb_69.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_69.TabIndex = 1481
+        Me.合計_tb_69.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_61
+        '
+        Me.合計_tb_61.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_61.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_61.Location = New System.Drawing.Point(1198, 875)
+        Me.合計_tb_61.Name = "合計_tb_61"
+        Me.合計_tb_61.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_61.TabIndex = 1480
+        Me.合計_tb_61.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_53
+        '
+        Me.合計_tb_53.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_53.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_53.Location = New System.Drawing.Point(1080, 875)
+        Me.合計_tb_53.Name = "合計_tb_53"
+        Me.合計_tb_53.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_53.TabIndex = 1479
+        Me.合計_tb_53.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_45
+        '
+        Me.合計_tb_45.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_45.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_45.Location = New System.Drawing.Point(962, 875)
+        Me.合計_tb_45.Name = "合計_tb_45"
+        Me.合計_tb_45.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_45.TabIndex = 1478
+        Me.合計_tb_45.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_37
+        '
+        Me.合計_tb_37.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_37.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_37.Location = New System.Drawing.Point(844, 875)
+        Me.合計_tb_37.Name = "合計_tb_37"
+        Me.合計_tb_37.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_37.TabIndex = 1477
+        Me.合計_tb_37.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_29
+        '
+        Me.合計_tb_29.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_29.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_29.Location = New System.Drawing.Point(726, 875)
+        Me.合計_tb_29.Name = "合計_tb_29"
+        Me.合計_tb_29.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_29.TabIndex = 1476
+        Me.合計_tb_29.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_21
+        '
+        Me.合計_tb_21.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_21.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_21.Location = New System.Drawing.Point(608, 875)
+        Me.合計_tb_21.Name = "合計_tb_21"
+        Me.合計_tb_21.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_21.TabIndex = 1475
+        Me.合計_tb_21.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_13
+        '
+        Me.合計_tb_13.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_13.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_13.Location = New System.Drawing.Point(490, 875)
+        Me.合計_tb_13.Name = "合計_tb_13"
+        Me.合計_tb_13.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_13.TabIndex = 1474
+        Me.合計_tb_13.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'ComboBox6
+        '
+        Me.ComboBox6.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ComboBox6.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox6.FormattingEnabled = True
+        Me.ComboBox6.Items.AddRange(New Object() {"2019"})
+        Me.ComboBox6.Location = New System.Drawing.Point(213, 875)
+        Me.ComboBox6.Name = "ComboBox6"
+        Me.ComboBox6.Size = New System.Drawing.Size(128, 24)
+        Me.ComboBox6.TabIndex = 1473
+        '
+        '合計_tb_4
+        '
+        Me.合計_tb_4.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_4.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_4.Location = New System.Drawing.Point(347, 850)
+        Me.合計_tb_4.Name = "合計_tb_4"
+        Me.合計_tb_4.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_4.TabIndex = 1472
+        Me.合計_tb_4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'ComboBox5
+        '
+        Me.ComboBox5.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ComboBox5.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox5.FormattingEnabled = True
+        Me.ComboBox5.Items.AddRange(New Object() {"2019"})
+        Me.ComboBox5.Location = New System.Drawing.Point(213, 850)
+        Me.ComboBox5.Name = "ComboBox5"
+        Me.ComboBox5.Size = New System.Drawing.Size(128, 24)
+        Me.ComboBox5.TabIndex = 1471
+        '
+        'ComboBox4
+        '
+        Me.ComboBox4.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ComboBox4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox4.FormattingEnabled = True
+        Me.ComboBox4.Items.AddRange(New Object() {"2019"})
+        Me.ComboBox4.Location = New System.Drawing.Point(213, 825)
+        Me.ComboBox4.Name = "ComboBox4"
+        Me.ComboBox4.Size = New System.Drawing.Size(128, 24)
+        Me.ComboBox4.TabIndex = 1470
+        '
+        'ComboBox3
+        '
+        Me.ComboBox3.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ComboBox3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox3.FormattingEnabled = True
+        Me.ComboBox3.Items.AddRange(New Object() {"2019"})
+        Me.ComboBox3.Location = New System.Drawing.Point(213, 800)
+        Me.ComboBox3.Name = "ComboBox3"
+        Me.ComboBox3.Size = New System.Drawing.Size(128, 24)
+        Me.ComboBox3.TabIndex = 1469
+        '
+        'ComboBox2
+        '
+        Me.ComboBox2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ComboBox2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox2.FormattingEnabled = True
+        Me.ComboBox2.Items.AddRange(New Object() {"2019"})
+        Me.ComboBox2.Location = New System.Drawing.Point(213, 775)
+        Me.ComboBox2.Name = "ComboBox2"
+        Me.ComboBox2.Size = New System.Drawing.Size(128, 24)
+        Me.ComboBox2.TabIndex = 1468
+        '
+        'Label19
+        '
+        Me.Label19.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label19.AutoSize = True
+        Me.Label19.Font = New System.Drawing.Font("微軟正黑體", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.Label19.Location = New System.Drawing.Point(225, 951)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Size = New System.Drawing.Size(91, 19)
+        Me.Label19.TabIndex = 1467
+        Me.Label19.Text = "損             益"
+        '
+        '合計_tb_8
+        '
+        Me.合計_tb_8.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_8.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_8.Location = New System.Drawing.Point(347, 950)
+        Me.合計_tb_8.Name = "合計_tb_8"
+        Me.合計_tb_8.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_8.TabIndex = 1466
+        Me.合計_tb_8.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_100
+        '
+        Me.合計_tb_100.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_100.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_100.Location = New System.Drawing.Point(1788, 850)
+        Me.合計_tb_100.Name = "合計_tb_100"
+        Me.合計_tb_100.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_100.TabIndex = 1465
+        Me.合計_tb_100.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_92
+        '
+        Me.合計_tb_92.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_92.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_92.Location = New System.Drawing.Point(1670, 850)
+        Me.合計_tb_92.Name = "合計_tb_92"
+        Me.合計_tb_92.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_92.TabIndex = 1464
+        Me.合計_tb_92.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_84
+        '
+        Me.合計_tb_84.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_84.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_84.Location = New System.Drawing.Point(1552, 850)
+        Me.合計_tb_84.Name = "合計_tb_84"
+        Me.合計_tb_84.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_84.TabIndex = 1463
+        Me.合計_tb_84.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_76
+        '
+        Me.合計_tb_76.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_76.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_76.Location = New System.Drawing.Point(1434, 850)
+        Me.合計_tb_76.Name = "合計_tb_76"
+        Me.合計_tb_76.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_76.TabIndex = 1462
+        Me.合計_tb_76.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_68
+        '
+        Me.合計_tb_68.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_68.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_68.Location = New System.Drawing.Point(1316, 850)
+        Me.合計_tb_68.Name = "合計_tb_68"
+        Me.合計_tb_68.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_68.TabIndex = 1461
+        Me.合計_tb_68.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_60
+        '
+        Me.合計_tb_60.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_60.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_60.Location = New System.Drawing.Point(1198, 850)
+        Me.合計_tb_60.Name = "合計_tb_60"
+        Me.合計_tb_60.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_60.TabIndex = 1460
+        Me.合計_tb_60.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_52
+        '
+        Me.合計_tb_52.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_52.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_52.Location = New System.Drawing.Point(1080, 850)
+        Me.合計_tb_52.Name = "合計_tb_52"
+        Me.合計_tb_52.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_52.TabIndex = 1459
+        Me.合計_tb_52.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_44
+        '
+        Me.合計_tb_44.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_44.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_44.Location = New System.Drawing.Point(962, 850)
+        Me.合計_tb_44.Name = "合計_tb_44"
+        Me.合計_tb_44.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_44.TabIndex = 1458
+        Me.合計_tb_44.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_36
+        '
+        Me.合計_tb_36.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_36.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_36.Location = New System.Drawing.Point(844, 850)
+        Me.合計_tb_36.Name = "合計_tb_36"
+        Me.合計_tb_36.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_36.TabIndex = 1457
+        Me.合計_tb_36.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_28
+        '
+        Me.合計_tb_28.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_28.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_28.Location = New System.Drawing.Point(726, 850)
+        Me.合計_tb_28.Name = "合計_tb_28"
+        Me.合計_tb_28.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_28.TabIndex = 1456
+        Me.合計_tb_28.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_20
+        '
+        Me.合計_tb_20.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_20.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_20.Location = New System.Drawing.Point(608, 850)
+        Me.合計_tb_20.Name = "合計_tb_20"
+        Me.合計_tb_20.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_20.TabIndex = 1455
+        Me.合計_tb_20.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_12
+        '
+        Me.合計_tb_12.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_12.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_12.Location = New System.Drawing.Point(490, 850)
+        Me.合計_tb_12.Name = "合計_tb_12"
+        Me.合計_tb_12.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_12.TabIndex = 1454
+        Me.合計_tb_12.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_3
+        '
+        Me.合計_tb_3.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_3.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_3.Location = New System.Drawing.Point(347, 825)
+        Me.合計_tb_3.Name = "合計_tb_3"
+        Me.合計_tb_3.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_3.TabIndex = 1453
+        Me.合計_tb_3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_2
+        '
+        Me.合計_tb_2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_2.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_2.Location = New System.Drawing.Point(347, 800)
+        Me.合計_tb_2.Name = "合計_tb_2"
+        Me.合計_tb_2.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_2.TabIndex = 1452
+        Me.合計_tb_2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_1
+        '
+        Me.合計_tb_1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_1.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_1.Location = New System.Drawing.Point(347, 775)
+        Me.合計_tb_1.Name = "合計_tb_1"
+        Me.合計_tb_1.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_1.TabIndex = 1451
+        Me.合計_tb_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_103
+        '
+        Me.合計_tb_103.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_103.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_103.Location = New System.Drawing.Point(1788, 925)
+        Me.合計_tb_103.Name = "合計_tb_103"
+        Me.合計_tb_103.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_103.TabIndex = 1450
+        Me.合計_tb_103.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_104
+        '
+        Me.合計_tb_104.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_104.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_104.Location = New System.Drawing.Point(1788, 950)
+        Me.合計_tb_104.Name = "合計_tb_104"
+        Me.合計_tb_104.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_104.TabIndex = 1449
+        Me.合計_tb_104.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_99
+        '
+        Me.合計_tb_99.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_99.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_99.Location = New System.Drawing.Point(1788, 825)
+        Me.合計_tb_99.Name = "合計_tb_99"
+        Me.合計_tb_99.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_99.TabIndex = 1448
+        Me.合計_tb_99.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_98
+        '
+        Me.合計_tb_98.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_98.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_98.Location = New System.Drawing.Point(1788, 800)
+        Me.合計_tb_98.Name = "合計_tb_98"
+        Me.合計_tb_98.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_98.TabIndex = 1447
+        Me.合計_tb_98.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_97
+        '
+        Me.合計_tb_97.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_97.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_97.Location = New System.Drawing.Point(1788, 775)
+        Me.合計_tb_97.Name = "合計_tb_97"
+        Me.合計_tb_97.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_97.TabIndex = 1446
+        Me.合計_tb_97.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_95
+        '
+        Me.合計_tb_95.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_95.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_95.Location = New System.Drawing.Point(1670, 925)
+        Me.合計_tb_95.Name = "合計_tb_95"
+        Me.合計_tb_95.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_95.TabIndex = 1445
+        Me.合計_tb_95.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_96
+        '
+        Me.合計_tb_96.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_96.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_96.Location = New System.Drawing.Point(1670, 950)
+        Me.合計_tb_96.Name = "合計_tb_96"
+        Me.合計_tb_96.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_96.TabIndex = 1444
+        Me.合計_tb_96.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_91
+        '
+        Me.合計_tb_91.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_91.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_91.Location = New System.Drawing.Point(1670, 825)
+        Me.合計_tb_91.Name = "合計_tb_91"
+        Me.合計_tb_91.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_91.TabIndex = 1443
+        Me.合計_tb_91.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_90
+        '
+        Me.合計_tb_90.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_90.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_90.Location = New System.Drawing.Point(1670, 800)
+        Me.合計_tb_90.Name = "合計_tb_90"
+        Me.合計_tb_90.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_90.TabIndex = 1442
+        Me.合計_tb_90.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_89
+        '
+        Me.合計_tb_89.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_89.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_89.Location = New System.Drawing.Point(1670, 775)
+        Me.合計_tb_89.Name = "合計_tb_89"
+        Me.合計_tb_89.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_89.TabIndex = 1441
+        Me.合計_tb_89.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_87
+        '
+        Me.合計_tb_87.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_87.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_87.Location = New System.Drawing.Point(1552, 925)
+        Me.合計_tb_87.Name = "合計_tb_87"
+        Me.合計_tb_87.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_87.TabIndex = 1440
+        Me.合計_tb_87.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_88
+        '
+        Me.合計_tb_88.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_88.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_88.Location = New System.Drawing.Point(1552, 950)
+        Me.合計_tb_88.Name = "合計_tb_88"
+        Me.合計_tb_88.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_88.TabIndex = 1439
+        Me.合計_tb_88.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_83
+        '
+        Me.合計_tb_83.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_83.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_83.Location = New System.Drawing.Point(1552, 825)
+        Me.合計_tb_83.Name = "合計_tb_83"
+        Me.合計_tb_83.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_83.TabIndex = 1438
+        Me.合計_tb_83.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_82
+        '
+        Me.合計_tb_82.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_82.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_82.Location = New System.Drawing.Point(1552, 800)
+        Me.合計_tb_82.Name = "合計_tb_82"
+        Me.合計_tb_82.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_82.TabIndex = 1437
+        Me.合計_tb_82.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_81
+        '
+        Me.合計_tb_81.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_81.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_81.Location = New System.Drawing.Point(1552, 775)
+        Me.合計_tb_81.Name = "合計_tb_81"
+        Me.合計_tb_81.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_81.TabIndex = 1436
+        Me.合計_tb_81.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_79
+        '
+        Me.合計_tb_79.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_79.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_79.Location = New System.Drawing.Point(1434, 925)
+        Me.合計_tb_79.Name = "合計_tb_79"
+        Me.合計_tb_79.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_79.TabIndex = 1435
+        Me.合計_tb_79.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_80
+        '
+        Me.合計_tb_80.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_80.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_80.Location = New System.Drawing.Point(1434, 950)
+        Me.合計_tb_80.Name = "合計_tb_80"
+        Me.合計_tb_80.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_80.TabIndex = 1434
+        Me.合計_tb_80.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_75
+        '
+        Me.合計_tb_75.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_75.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_75.Location = New System.Drawing.Point(1434, 825)
+        Me.合計_tb_75.Name = "合計_tb_75"
+        Me.合計_tb_75.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_75.TabIndex = 1433
+        Me.合計_tb_75.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_74
+        '
+        Me.合計_tb_74.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_74.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_74.Location = New System.Drawing.Point(1434, 800)
+        Me.合計_tb_74.Name = "合計_tb_74"
+        Me.合計_tb_74.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_74.TabIndex = 1432
+        Me.合計_tb_74.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_73
+        '
+        Me.合計_tb_73.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_73.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_73.Location = New System.Drawing.Point(1434, 775)
+        Me.合計_tb_73.Name = "合計_tb_73"
+        Me.合計_tb_73.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_73.TabIndex = 1431
+        Me.合計_tb_73.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_71
+        '
+        Me.合計_tb_71.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_71.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_71.Location = New System.Drawing.Point(1316, 925)
+        Me.合計_tb_71.Name = "合計_tb_71"
+        Me.合計_tb_71.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_71.TabIndex = 1430
+        Me.合計_tb_71.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_72
+        '
+        Me.合計_tb_72.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_72.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_72.Location = New System.Drawing.Point(1316, 950)
+        Me.合計_tb_72.Name = "合計_tb_72"
+        Me.合計_tb_72.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_72.TabIndex = 1429
+        Me.合計_tb_72.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_67
+        '
+        Me.合計_tb_67.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_67.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_67.Location = New System.Drawing.Point(1316, 825)
+        Me.合計_tb_67.Name = "合計_tb_67"
+        Me.合計_tb_67.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_67.TabIndex = 1428
+        Me.合計_tb_67.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_66
+        '
+        Me.合計_tb_66.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_66.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_66.Location = New System.Drawing.Point(1316, 800)
+        Me.合計_tb_66.Name = "合計_tb_66"
+        Me.合計_tb_66.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_66.TabIndex = 1427
+        Me.合計_tb_66.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_65
+        '
+        Me.合計_tb_65.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_65.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_65.Location = New System.Drawing.Point(1316, 775)
+        Me.合計_tb_65.Name = "合計_tb_65"
+        Me.合計_tb_65.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_65.TabIndex = 1426
+        Me.合計_tb_65.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_63
+        '
+        Me.合計_tb_63.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_63.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_63.Location = New System.Drawing.Point(1198, 925)
+        Me.合計_tb_63.Name = "合計_tb_63"
+        Me.合計_tb_63.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_63.TabIndex = 1425
+        Me.合計_tb_63.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_64
+        '
+        Me.合計_tb_64.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_64.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_64.Location = New System.Drawing.Point(1198, 950)
+        Me.合計_tb_64.Name = "合計_tb_64"
+        Me.合計_tb_64.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_64.TabIndex = 1424
+        Me.合計_tb_64.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_59
+        '
+        Me.合計_tb_59.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_59.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_59.Location = New System.Drawing.Point(1198, 825)
+        Me.合計_tb_59.Name = "合計_tb_59"
+        Me.合計_tb_59.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_59.TabIndex = 1423
+        Me.合計_tb_59.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_58
+        '
+        Me.合計_tb_58.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_58.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_58.Location = New System.Drawing.Point(1198, 800)
+        Me.合計_tb_58.Name = "合計_tb_58"
+        Me.合計_tb_58.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_58.TabIndex = 1422
+        Me.合計_tb_58.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_57
+        '
+        Me.合計_tb_57.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_57.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_57.Location = New System.Drawing.Point(1198, 775)
+        Me.合計_tb_57.Name = "合計_tb_57"
+        Me.合計_tb_57.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_57.TabIndex = 1421
+        Me.合計_tb_57.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label18
+        '
+        Me.Label18.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label18.AutoSize = True
+        Me.Label18.Location = New System.Drawing.Point(184, 878)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(26, 16)
+        Me.Label18.TabIndex = 1420
+        Me.Label18.Text = "5、"
+        '
+        '合計_tb_55
+        '
+        Me.合計_tb_55.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_55.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_55.Location = New System.Drawing.Point(1080, 925)
+        Me.合計_tb_55.Name = "合計_tb_55"
+        Me.合計_tb_55.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_55.TabIndex = 1419
+        Me.合計_tb_55.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_47
+        '
+        Me.合計_tb_47.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_47.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_47.Location = New System.Drawing.Point(962, 925)
+        Me.合計_tb_47.Name = "合計_tb_47"
+        Me.合計_tb_47.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_47.TabIndex = 1418
+        Me.合計_tb_47.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_39
+        '
+        Me.合計_tb_39.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_39.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_39.Location = New System.Drawing.Point(844, 925)
+        Me.合計_tb_39.Name = "合計_tb_39"
+        Me.合計_tb_39.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_39.TabIndex = 1417
+        Me.合計_tb_39.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_31
+        '
+        Me.合計_tb_31.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_31.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_31.Location = New System.Drawing.Point(726, 925)
+        Me.合計_tb_31.Name = "合計_tb_31"
+        Me.合計_tb_31.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_31.TabIndex = 1416
+        Me.合計_tb_31.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_23
+        '
+        Me.合計_tb_23.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_23.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_23.Location = New System.Drawing.Point(608, 925)
+        Me.合計_tb_23.Name = "合計_tb_23"
+        Me.合計_tb_23.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_23.TabIndex = 1415
+        Me.合計_tb_23.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_15
+        '
+        Me.合計_tb_15.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_15.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_15.Location = New System.Drawing.Point(490, 925)
+        Me.合計_tb_15.Name = "合計_tb_15"
+        Me.合計_tb_15.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_15.TabIndex = 1414
+        Me.合計_tb_15.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_56
+        '
+        Me.合計_tb_56.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_56.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_56.Location = New System.Drawing.Point(1080, 950)
+        Me.合計_tb_56.Name = "合計_tb_56"
+        Me.合計_tb_56.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_56.TabIndex = 1413
+        Me.合計_tb_56.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_51
+        '
+        Me.合計_tb_51.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_51.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_51.Location = New System.Drawing.Point(1080, 825)
+        Me.合計_tb_51.Name = "合計_tb_51"
+        Me.合計_tb_51.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_51.TabIndex = 1412
+        Me.合計_tb_51.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_50
+        '
+        Me.合計_tb_50.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_50.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_50.Location = New System.Drawing.Point(1080, 800)
+        Me.合計_tb_50.Name = "合計_tb_50"
+        Me.合計_tb_50.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_50.TabIndex = 1411
+        Me.合計_tb_50.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_49
+        '
+        Me.合計_tb_49.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_49.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_49.Location = New System.Drawing.Point(1080, 775)
+        Me.合計_tb_49.Name = "合計_tb_49"
+        Me.合計_tb_49.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_49.TabIndex = 1410
+        Me.合計_tb_49.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_48
+        '
+        Me.合計_tb_48.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_48.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_48.Location = New System.Drawing.Point(962, 950)
+        Me.合計_tb_48.Name = "合計_tb_48"
+        Me.合計_tb_48.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_48.TabIndex = 1409
+        Me.合計_tb_48.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_43
+        '
+        Me.合計_tb_43.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_43.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_43.Location = New System.Drawing.Point(962, 825)
+        Me.合計_tb_43.Name = "合計_tb_43"
+        Me.合計_tb_43.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_43.TabIndex = 1408
+        Me.合計_tb_43.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_42
+        '
+        Me.合計_tb_42.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_42.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_42.Location = New System.Drawing.Point(962, 800)
+        Me.合計_tb_42.Name = "合計_tb_42"
+        Me.合計_tb_42.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_42.TabIndex = 1407
+        Me.合計_tb_42.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_41
+        '
+        Me.合計_tb_41.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_41.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_41.Location = New System.Drawing.Point(962, 775)
+        Me.合計_tb_41.Name = "合計_tb_41"
+        Me.合計_tb_41.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_41.TabIndex = 1406
+        Me.合計_tb_41.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_40
+        '
+        Me.合計_tb_40.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_40.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_40.Location = New System.Drawing.Point(844, 950)
+        Me.合計_tb_40.Name = "合計_tb_40"
+        Me.合計_tb_40.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_40.TabIndex = 1405
+        Me.合計_tb_40.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_35
+        '
+        Me.合計_tb_35.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_35.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_35.Location = New System.Drawing.Point(844, 825)
+        Me.合計_tb_35.Name = "合計_tb_35"
+        Me.合計_tb_35.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_35.TabIndex = 1404
+        Me.合計_tb_35.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_34
+        '
+        Me.合計_tb_34.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_34.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_34.Location = New System.Drawing.Point(844, 800)
+        Me.合計_tb_34.Name = "合計_tb_34"
+        Me.合計_tb_34.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_34.TabIndex = 1403
+        Me.合計_tb_34.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_33
+        '
+        Me.合計_tb_33.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_33.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_33.Location = New System.Drawing.Point(844, 775)
+        Me.合計_tb_33.Name = "合計_tb_33"
+        Me.合計_tb_33.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_33.TabIndex = 1402
+        Me.合計_tb_33.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_32
+        '
+        Me.合計_tb_32.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_32.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_32.Location = New System.Drawing.Point(726, 950)
+        Me.合計_tb_32.Name = "合計_tb_32"
+        Me.合計_tb_32.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_32.TabIndex = 1401
+        Me.合計_tb_32.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_27
+        '
+        Me.合計_tb_27.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_27.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_27.Location = New System.Drawing.Point(726, 825)
+        Me.合計_tb_27.Name = "合計_tb_27"
+        Me.合計_tb_27.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_27.TabIndex = 1400
+        Me.合計_tb_27.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_26
+        '
+        Me.合計_tb_26.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_26.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_26.Location = New System.Drawing.Point(726, 800)
+        Me.合計_tb_26.Name = "合計_tb_26"
+        Me.合計_tb_26.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_26.TabIndex = 1399
+        Me.合計_tb_26.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_25
+        '
+        Me.合計_tb_25.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_25.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_25.Location = New System.Drawing.Point(726, 775)
+        Me.合計_tb_25.Name = "合計_tb_25"
+        Me.合計_tb_25.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_25.TabIndex = 1398
+        Me.合計_tb_25.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_24
+        '
+        Me.合計_tb_24.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_24.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_24.Location = New System.Drawing.Point(608, 950)
+        Me.合計_tb_24.Name = "合計_tb_24"
+        Me.合計_tb_24.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_24.TabIndex = 1397
+        Me.合計_tb_24.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_19
+        '
+        Me.合計_tb_19.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_19.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_19.Location = New System.Drawing.Point(608, 825)
+        Me.合計_tb_19.Name = "合計_tb_19"
+        Me.合計_tb_19.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_19.TabIndex = 1396
+        Me.合計_tb_19.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_18
+        '
+        Me.合計_tb_18.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_18.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_18.Location = New System.Drawing.Point(608, 800)
+        Me.合計_tb_18.Name = "合計_tb_18"
+        Me.合計_tb_18.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_18.TabIndex = 1395
+        Me.合計_tb_18.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_17
+        '
+        Me.合計_tb_17.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_17.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_17.Location = New System.Drawing.Point(608, 775)
+        Me.合計_tb_17.Name = "合計_tb_17"
+        Me.合計_tb_17.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_17.TabIndex = 1394
+        Me.合計_tb_17.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        '合計_tb_16
+        '
+        Me.合計_tb_16.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_16.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_16.Location = New System.Drawing.Point(490, 950)
+        Me.合計_tb_16.Name = "合計_tb_16"
+        Me.合計_tb_16.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_16.TabIndex = 1393
+        Me.合計_tb_16.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label17
+        '
+        Me.Label17.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label17.AutoSize = True
+        Me.Label17.Location = New System.Drawing.Point(184, 853)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(26, 16)
+        Me.Label17.TabIndex = 1392
+        Me.Label17.Text = "4、"
+        '
+        '合計_tb_11
+        '
+        Me.合計_tb_11.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_11.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_11.Location = New System.Drawing.Point(490, 825)
+        Me.合計_tb_11.Name = "合計_tb_11"
+        Me.合計_tb_11.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_11.TabIndex = 1391
+        Me.合計_tb_11.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label16
+        '
+        Me.Label16.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label16.AutoSize = True
+        Me.Label16.Location = New System.Drawing.Point(184, 828)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(26, 16)
+        Me.Label16.TabIndex = 1390
+        Me.Label16.Text = "3、"
+        '
+        '合計_tb_10
+        '
+        Me.合計_tb_10.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_10.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_10.Location = New System.Drawing.Point(490, 800)
+        Me.合計_tb_10.Name = "合計_tb_10"
+        Me.合計_tb_10.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_10.TabIndex = 1389
+        Me.合計_tb_10.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label15
+        '
+        Me.Label15.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label15.AutoSize = True
+        Me.Label15.Location = New System.Drawing.Point(184, 803)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(26, 16)
+        Me.Label15.TabIndex = 1388
+        Me.Label15.Text = "2、"
+        '
+        '合計_tb_9
+        '
+        Me.合計_tb_9.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.合計_tb_9.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.合計_tb_9.Location = New System.Drawing.Point(490, 775)
+        Me.合計_tb_9.Name = "合計_tb_9"
+        Me.合計_tb_9.Size = New System.Drawing.Size(116, 23)
+        Me.合計_tb_9.TabIndex = 1387
+        Me.合計_tb_9.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label14
+        '
+        Me.Label14.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label14.AutoSize = True
+        Me.Label14.Location = New System.Drawing.Point(184, 778)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(26, 16)
+        Me.Label14.TabIndex = 1386
+        Me.Label14.Text = "1、"
+        '
+        'Button2
+        '
+        Me.Button2.ForeColor = System.Drawing.Color.Blue
+        Me.Button2.Location = New System.Drawing.Point(303, 7)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(113, 23)
+        Me.Button2.TabIndex = 1385
+        Me.Button2.Text = "全部資料合併計算"
+        Me.Button2.UseVisualStyleBackColor = True
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(198, 7)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(75, 23)
+        Me.Button1.TabIndex = 1384
+        Me.Button1.Text = "重新整理"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Font = New System.Drawing.Font("微軟正黑體", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.Label13.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label13.Location = New System.Drawing.Point(1826, 7)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(51, 24)
+        Me.Label13.TabIndex = 1383
+        Me.Label13.Text = "12月"
+        '
+        'Label12
+        '
+        Me.Label12.AutoSize = True
+        Me.Label12.Font = New System.Drawing.Font("微軟正黑體", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.Label12.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label12.Location = New System.Drawing.Point(1708, 7)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(51, 24)
+        Me.Label12.TabIndex = 1382
+        Me.Label12.Text = "11月"
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Font = New System.Drawing.Font("微軟正黑體", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.Label11.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label11.Location = New System.Drawing.Point(1590, 7)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(51, 24)
+        Me.Label11.TabIndex = 1381
+        Me.Label11.Text = "10月"
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Font = New System.Drawing.Font("微軟正黑體", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.Label10.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label10.Location = New System.Drawing.Point(1472, 7)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(40, 24)
+        Me.Label10.TabIndex = 1380
+        Me.Label10.Text = "9月"
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Font = New System.Drawing.Font("微軟正黑體", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.Label9.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label9.Location = New System.Drawing.Point(1354, 7)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(40, 24)
+        Me.Label9.TabIndex = 1379
+        Me.Label9.Text = "8月"
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Font = New System.Drawing.Font("微軟正黑體", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.Label8.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label8.Location = New System.Drawing.Point(1236, 7)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(40, 24)
+        Me.Label8.TabIndex = 1378
+        Me.Label8.Text = "7月"
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Font = New System.Drawing.Font("微軟正黑體", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.Label7.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label7.Location = New System.Drawing.Point(1118, 7)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(40, 24)
+        Me.Label7.TabIndex = 1377
+        Me.Label7.Text = "6月"
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Font = New System.Drawing.Font("微軟正黑體", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.Label6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label6.Location = New System.Drawing.Point(1000, 7)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(40, 24)
+        Me.Label6.TabIndex = 1376
+        Me.Label6.Text = "5月"
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Font = New System.Drawing.Font("微軟正黑體", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.Label5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label5.Location = New System.Drawing.Point(882, 7)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(40, 24)
+        Me.Label5.TabIndex = 1375
+        Me.Label5.Text = "4月"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Font = New System.Drawing.Font("微軟正黑體", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.Label4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label4.Location = New System.Drawing.Point(764, 7)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(40, 24)
+        Me.Label4.TabIndex = 1374
+        Me.Label4.Text = "3月"
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("微軟正黑體", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.Label3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label3.Location = New System.Drawing.Point(646, 7)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(40, 24)
+        Me.Label3.TabIndex = 1373
+        Me.Label3.Text = "2月"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("微軟正黑體", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label2.Location = New System.Drawing.Point(528, 7)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(40, 24)
+        Me.Label2.TabIndex = 1372
+        Me.Label2.Text = "1月"
+        '
+        '彙總_dgv_13
+        '
+        Me.彙總_dgv_13.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.彙總_dgv_13.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.彙總_dgv_13.BackgroundColor = System.Drawing.Color.White
+        Me.彙總_dgv_13.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.彙總_dgv_13.Location = New System.Drawing.Point(1788, 32)
+        Me.彙總_dgv_13.Name = "彙總_dgv_13"
+        Me.彙總_dgv_13.RowHeadersWidth = 5
+        DataGridViewCellStyle14.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        DataGridViewCellStyle14.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.彙總_dgv_13.RowsDefaultCellStyle = DataGridViewCellStyle14
+        Me.彙總_dgv_13.RowTemplate.Height = 24
+        Me.彙總_dgv_13.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.彙總_dgv_13.Size = New System.Drawing.Size(116, 740)
+        Me.彙總_dgv_13.TabIndex = 1371
+        '
+        '彙總_dgv_12
+        '
+        Me.彙總_dgv_12.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.彙總_dgv_12.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.彙總_dgv_12.BackgroundColor = System.Drawing.Color.White
+        Me.彙總_dgv_12.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.彙總_dgv_12.Location = New System.Drawing.Point(1670, 32)
+        Me.彙總_dgv_12.Name = "彙總_dgv_12"
+        Me.彙總_dgv_12.RowHeadersWidth = 5
+        DataGridViewCellStyle15.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        DataGridViewCellStyle15.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.彙總_dgv_12.RowsDefaultCellStyle = DataGridViewCellStyle15
+        Me.彙總_dgv_12.RowTemplate.Height = 24
+        Me.彙總_dgv_12.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.彙總_dgv_12.Size = New System.Drawing.Size(116, 740)
+        Me.彙總_dgv_12.TabIndex = 1370
+        '
+        '彙總_dgv_11
+        '
+        Me.彙總_dgv_11.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.彙總_dgv_11.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.彙總_dgv_11.BackgroundColor = System.Drawing.Color.White
+        Me.彙總_dgv_11.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.彙總_dgv_11.Location = New System.Drawing.Point(1552, 32)
+        Me.彙總_dgv_11.Name = "彙總_dgv_11"
+        Me.彙總_dgv_11.RowHeadersWidth = 5
+        DataGridViewCellStyle16.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        DataGridViewCellStyle16.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.彙總_dgv_11.RowsDefaultCellStyle = DataGridViewCellStyle16
+        Me.彙總_dgv_11.RowTemplate.Height = 24
+        Me.彙總_dgv_11.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.彙總_dgv_11.Size = New System.Drawing.Size(116, 740)
+        Me.彙總_dgv_11.TabIndex = 1369
+        '
+        '彙總_dgv_10
+        '
+        Me.彙總_dgv_10.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.彙總_dgv_10.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.彙總_dgv_10.BackgroundColor = System.Drawing.Color.White
+        Me.彙總_dgv_10.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.彙總_dgv_10.Location = New System.Drawing.Point(1434, 32)
+        Me.彙總_dgv_10.Name = "彙總_dgv_10"
+        Me.彙總_dgv_10.RowHeadersWidth = 5
+        DataGridViewCellStyle17.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        DataGridViewCellStyle17.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.彙總_dgv_10.RowsDefaultCellStyle = DataGridViewCellStyle17
+        Me.彙總_dgv_10.RowTemplate.Height = 24
+        Me.彙總_dgv_10.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.彙總_dgv_10.Size = New System.Drawing.Size(116, 740)
+        Me.彙總_dgv_10.TabIndex = 1368
+        '
+        '彙總_dgv_9
+        '
+        Me.彙總_dgv_9.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.彙總_dgv_9.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.彙總_dgv_9.BackgroundColor = System.Drawing.Color.White
+        Me.彙總_dgv_9.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.彙總_dgv_9.Location = New System.Drawing.Point(1316, 32)
+        Me.彙總_dgv_9.Name = "彙總_dgv_9"
+        Me.彙總_dgv_9.RowHeadersWidth = 5
+        DataGridViewCellStyle18.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        DataGridViewCellStyle18.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.彙總_dgv_9.RowsDefaultCellStyle = DataGridViewCellStyle18
+        Me.彙總_dgv_9.RowTemplate.Height = 24
+        Me.彙總_dgv_9.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.彙總_dgv_9.Size = New System.Drawing.Size(116, 740)
+        Me.彙總_dgv_9.TabIndex = 1367
+        '
+        '彙總_dgv_8
+        '
+        Me.彙總_dgv_8.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.彙總_dgv_8.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.彙總_dgv_8.BackgroundColor = System.Drawing.Color.White
+        Me.彙總_dgv_8.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.彙總_dgv_8.Location = New System.Drawing.Point(1198, 32)
+        Me.彙總_dgv_8.Name = "彙總_dgv_8"
+        Me.彙總_dgv_8.RowHeadersWidth = 5
+        DataGridViewCellStyle19.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        DataGridViewCellStyle19.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.彙總_dgv_8.RowsDefaultCellStyle = DataGridViewCellStyle19
+        Me.彙總_dgv_8.RowTemplate.Height = 24
+        Me.彙總_dgv_8.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.彙總_dgv_8.Size = New System.Drawing.Size(116, 740)
+        Me.彙總_dgv_8.TabIndex = 1366
+        '
+        '彙總_dgv_7
+        '
+        Me.彙總_dgv_7.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.彙總_dgv_7.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.彙總_dgv_7.BackgroundColor = System.Drawing.Color.White
+        Me.彙總_dgv_7.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.彙總_dgv_7.Location = New System.Drawing.Point(1080, 32)
+        Me.彙總_dgv_7.Name = "彙總_dgv_7"
+        Me.彙總_dgv_7.RowHeadersWidth = 5
+        DataGridViewCellStyle20.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        DataGridViewCellStyle20.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.彙總_dgv_7.RowsDefaultCellStyle = DataGridViewCellStyle20
+        Me.彙總_dgv_7.RowTemplate.Height = 24
+        Me.彙總_dgv_7.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.彙總_dgv_7.Size = New System.Drawing.Size(116, 740)
+        Me.彙總_dgv_7.TabIndex = 1365
+        '
+        '彙總_dgv_6
+        '
+        Me.彙總_dgv_6.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.彙總_dgv_6.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.彙總_dgv_6.BackgroundColor = System.Drawing.Color.White
+        Me.彙總_dgv_6.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.彙總_dgv_6.Location = New System.Drawing.Point(962, 32)
+        Me.彙總_dgv_6.Name = "彙總_dgv_6"
+        Me.彙總_dgv_6.RowHeadersWidth = 5
+        DataGridViewCellStyle21.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        DataGridViewCellStyle21.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.彙總_dgv_6.RowsDefaultCellStyle = DataGridViewCellStyle21
+        Me.彙總_dgv_6.RowTemplate.Height = 24
+        Me.彙總_dgv_6.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.彙總_dgv_6.Size = New System.Drawing.Size(116, 740)
+        Me.彙總_dgv_6.TabIndex = 1364
+        '
+        '彙總_dgv_5
+        '
+        Me.彙總_dgv_5.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.彙總_dgv_5.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.彙總_dgv_5.BackgroundColor = System.Drawing.Color.White
+        Me.彙總_dgv_5.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.彙總_dgv_5.Location = New System.Drawing.Point(844, 32)
+        Me.彙總_dgv_5.Name = "彙總_dgv_5"
+        Me.彙總_dgv_5.RowHeadersWidth = 5
+        DataGridViewCellStyle22.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        DataGridViewCellStyle22.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.彙總_dgv_5.RowsDefaultCellStyle = DataGridViewCellStyle22
+        Me.彙總_dgv_5.RowTemplate.Height = 24
+        Me.彙總_dgv_5.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.彙總_dgv_5.Size = New System.Drawing.Size(116, 740)
+        Me.彙總_dgv_5.TabIndex = 1363
+        '
+        '彙總_dgv_4
+        '
+        Me.彙總_dgv_4.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.彙總_dgv_4.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.彙總_dgv_4.BackgroundColor = System.Drawing.Color.White
+        Me.彙總_dgv_4.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.彙總_dgv_4.Location = New System.Drawing.Point(726, 32)
+        Me.彙總_dgv_4.Name = "彙總_dgv_4"
+        Me.彙總_dgv_4.RowHeadersWidth = 5
+        DataGridViewCellStyle23.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        DataGridViewCellStyle23.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.彙總_dgv_4.RowsDefaultCellStyle = DataGridViewCellStyle23
+        Me.彙總_dgv_4.RowTemplate.Height = 24
+        Me.彙總_dgv_4.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.彙總_dgv_4.Size = New System.Drawing.Size(116, 740)
+        Me.彙總_dgv_4.TabIndex = 1362
+        '
+        '彙總_dgv_3
+        '
+        Me.彙總_dgv_3.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.彙總_dgv_3.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.彙總_dgv_3.BackgroundColor = System.Drawing.Color.White
+        Me.彙總_dgv_3.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.彙總_dgv_3.Location = New System.Drawing.Point(608, 32)
+        Me.彙總_dgv_3.Name = "彙總_dgv_3"
+        Me.彙總_dgv_3.RowHeadersWidth = 5
+        DataGridViewCellStyle24.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        DataGridViewCellStyle24.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.彙總_dgv_3.RowsDefaultCellStyle = DataGridViewCellStyle24
+        Me.彙總_dgv_3.RowTemplate.Height = 24
+        Me.彙總_dgv_3.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.彙總_dgv_3.Size = New System.Drawing.Size(116, 740)
+        Me.彙總_dgv_3.TabIndex = 1361
+        '
+        '彙總_dgv_2
+        '
+        Me.彙總_dgv_2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.彙總_dgv_2.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.彙總_dgv_2.BackgroundColor = System.Drawing.Color.White
+        Me.彙總_dgv_2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.彙總_dgv_2.Location = New System.Drawing.Point(490, 32)
+        Me.彙總_dgv_2.Name = "彙總_dgv_2"
+        Me.彙總_dgv_2.RowHeadersWidth = 5
+        DataGridViewCellStyle25.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        DataGridViewCellStyle25.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.彙總_dgv_2.RowsDefaultCellStyle = DataGridViewCellStyle25
+        Me.彙總_dgv_2.RowTemplate.Height = 24
+        Me.彙總_dgv_2.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.彙總_dgv_2.Size = New System.Drawing.Size(116, 740)
+        Me.彙總_dgv_2.TabIndex = 1360
+        '
+        'ComboBox1
+        '
+        Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox1.FormattingEnabled = True
+        Me.ComboBox1.Items.AddRange(New Object() {"2019"})
+        Me.ComboBox1.Location = New System.Drawing.Point(122, 7)
+        Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Size = New System.Drawing.Size(70, 24)
+        Me.ComboBox1.TabIndex = 1359
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("微軟正黑體", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label1.Location = New System.Drawing.Point(11, 7)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(105, 24)
+        Me.Label1.TabIndex = 1358
+        Me.Label1.Text = "財務決算表"
+        '
+        '彙總_dgv_1
+        '
+        Me.彙總_dgv_1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.彙總_dgv_1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.彙總_dgv_1.BackgroundColor = System.Drawing.Color.White
+        Me.彙總_dgv_1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.彙總_dgv_1.Location = New System.Drawing.Point(15, 32)
+        Me.彙總_dgv_1.Name = "彙總_dgv_1"
+        Me.彙總_dgv_1.RowHeadersWidth = 5
+        DataGridViewCellStyle26.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        DataGridViewCellStyle26.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.彙總_dgv_1.RowsDefaultCellStyle = DataGridViewCellStyle26
+        Me.彙總_dgv_1.RowTemplate.Height = 24
+        Me.彙總_dgv_1.Size = New System.Drawing.Size(473, 740)
+        Me.彙總_dgv_1.TabIndex = 1357
+        '
+        'ContextMenuStrip1
+        '
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.重新整理ToolStripMenuItem})
+        Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
+        Me.ContextMenuStrip1.Size = New System.Drawing.Size(123, 26)
+        '
+        '重新整理ToolStripMenuItem
+        '
+        Me.重新整理ToolStripMenuItem.Name = "重新整理ToolStripMenuItem"
+        Me.重新整理ToolStripMenuItem.Size = New System.Drawing.Size(122, 22)
+        Me.重新整理ToolStripMenuItem.Text = "重新整理"
+        '
+        '營運成本收支_決算表
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1914, 981)
+        Me.Controls.Add(Me.項_tb_7)
+        Me.Controls.Add(Me.項_tb_6)
+        Me.Controls.Add(Me.項_tb_5)
+        Me.Controls.Add(Me.項_tb_4)
+        Me.Controls.Add(Me.項_tb_3)
+        Me.Controls.Add(Me.項_tb_2)
+        Me.Controls.Add(Me.項_tb_1)
+        Me.Controls.Add(Me.清空_bt)
+        Me.Controls.Add(Me.預設合計存檔_bt)
+        Me.Controls.Add(Me.彙總預設_dgv)
+        Me.Controls.Add(Me.CheckBox7)
+        Me.Controls.Add(Me.CheckBox6)
+        Me.Controls.Add(Me.CheckBox5)
+        Me.Controls.Add(Me.CheckBox4)
+        Me.Controls.Add(Me.CheckBox3)
+        Me.Controls.Add(Me.CheckBox2)
+        Me.Controls.Add(Me.CheckBox1)
+        Me.Controls.Add(Me.Label22)
+        Me.Controls.Add(Me.合計_tb_7)
+        Me.Controls.Add(Me.ComboBox8)
+        Me.Controls.Add(Me.Label21)
+        Me.Controls.Add(Me.合計_tb_102)
+        Me.Controls.Add(Me.合計_tb_94)
+        Me.Controls.Add(Me.合計_tb_86)
+        Me.Controls.Add(Me.合計_tb_78)
+        Me.Controls.Add(Me.合計_tb_70)
+        Me.Controls.Add(Me.合計_tb_62)
+        Me.Controls.Add(Me.合計_tb_54)
+        Me.Controls.Add(Me.合計_tb_46)
+        Me.Controls.Add(Me.合計_tb_38)
+        Me.Controls.Add(Me.合計_tb_30)
+        Me.Controls.Add(Me.合計_tb_22)
+        Me.Controls.Add(Me.合計_tb_14)
+        Me.Controls.Add(Me.合計_tb_6)
+        Me.Controls.Add(Me.ComboBox7)
+        Me.Controls.Add(Me.Label20)
+        Me.Controls.Add(Me.合計_tb_5)
+        Me.Controls.Add(Me.合計_tb_101)
+        Me.Controls.Add(Me.合計_tb_93)
+        Me.Controls.Add(Me.合計_tb_85)
+        Me.Controls.Add(Me.合計_tb_77)
+        Me.Controls.Add(Me.合計_tb_69)
+        Me.Controls.Add(Me.合計_tb_61)
+        Me.Controls.Add(Me.合計_tb_53)
+        Me.Controls.Add(Me.合計_tb_45)
+        Me.Controls.Add(Me.合計_tb_37)
+        Me.Controls.Add(Me.合計_tb_29)
+        Me.Controls.Add(Me.合計_tb_21)
+        Me.Controls.Add(Me.合計_tb_13)
+        Me.Controls.Add(Me.ComboBox6)
+        Me.Controls.Add(Me.合計_tb_4)
+        Me.Controls.Add(Me.ComboBox5)
+        Me.Controls.Add(Me.ComboBox4)
+        Me.Controls.Add(Me.ComboBox3)
+        Me.Controls.Add(Me.ComboBox2)
+        Me.Controls.Add(Me.Label19)
+        Me.Controls.Add(Me.合計_tb_8)
+        Me.Controls.Add(Me.合計_tb_100)
+        Me.Controls.Add(Me.合計_tb_92)
+        Me.Controls.Add(Me.合計_tb_84)
+        Me.Controls.Add(Me.合計_tb_76)
+        Me.Controls.Add(Me.合計_tb_68)
+        Me.Controls.Add(Me.合計_tb_60)
+        Me.Controls.Add(Me.合計_tb_52)
+        Me.Controls.Add(Me.合計_tb_44)
+        Me.Controls.Add(Me.合計_tb_36)
+        Me.Controls.Add(Me.合計_tb_28)
+        Me.Controls.Add(Me.合計_tb_20)
+        Me.Controls.Add(Me.合計_tb_12)
+        Me.Controls.Add(Me.合計_tb_3)
+        Me.Controls.Add(Me.合計_tb_2)
+        Me.Controls.Add(Me.合計_tb_1)
+        Me.Controls.Add(Me.合計_tb_103)
+        Me.Controls.Add(Me.合計_tb_104)
+        Me.Controls.Add(Me.合計_tb_99)
+        Me.Controls.Add(Me.合計_tb_98)
+        Me.Controls.Add(Me.合計_tb_97)
+        Me.Controls.Add(Me.合計_tb_95)
+        Me.Controls.Add(Me.合計_tb_96)
+        Me.Controls.Add(Me.合計_tb_91)
+        Me.Controls.Add(Me.合計_tb_90)
+        Me.Controls.Add(Me.合計_tb_89)
+        Me.Controls.Add(Me.合計_tb_87)
+        Me.Controls.Add(Me.合計_tb_88)
+        Me.Controls.Add(Me.合計_tb_83)
+        Me.Controls.Add(Me.合計_tb_82)
+        Me.Controls.Add(Me.合計_tb_81)
+        Me.Controls.Add(Me.合計_tb_79)
+        Me.Controls.Add(Me.合計_tb_80)
+        Me.Controls.Add(Me.合計_tb_75)
+        Me.Controls.Add(Me.合計_tb_74)
+        Me.Controls.Add(Me.合計_tb_73)
+        Me.Controls.Add(Me.合計_tb_71)
+        Me.Controls.Add(Me.合計_tb_72)
+        Me.Controls.Add(Me.合計_tb_67)
+        Me.Controls.Add(Me.合計_tb_66)
+        Me.Controls.Add(Me.合計_tb_65)
+        Me.Controls.Add(Me.合計_tb_63)
+        Me.Controls.Add(Me.合計_tb_64)
+        Me.Controls.Add(Me.合計_tb_59)
+        Me.Controls.Add(Me.合計_tb_58)
+        Me.Controls.Add(Me.合計_tb_57)
+        Me.Controls.Add(Me.Label18)
+        Me.Controls.Add(Me.合計_tb_55)
+        Me.Controls.Add(Me.合計_tb_47)
+        Me.Controls.Add(Me.合計_tb_39)
+        Me.Controls.Add(Me.合計_tb_31)
+        Me.Controls.Add(Me.合計_tb_23)
+        Me.Controls.Add(Me.合計_tb_15)
+        Me.Controls.Add(Me.合計_tb_56)
+        Me.Controls.Add(Me.合計_tb_51)
+        Me.Controls.Add(Me.合計_tb_50)
+        Me.Controls.Add(Me.合計_tb_49)
+        Me.Controls.Add(Me.合計_tb_48)
+        Me.Controls.Add(Me.合計_tb_43)
+        Me.Controls.Add(Me.合計_tb_42)
+        Me.Controls.Add(Me.合計_tb_41)
+        Me.Controls.Add(Me.合計_tb_40)
+        Me.Controls.Add(Me.合計_tb_35)
+        Me.Controls.Add(Me.合計_tb_34)
+        Me.Controls.Add(Me.合計_tb_33)
+        Me.Controls.Add(Me.合計_tb_32)
+        Me.Controls.Add(Me.合計_tb_27)
+        Me.Controls.Add(Me.合計_tb_26)
+        Me.Controls.Add(Me.合計_tb_25)
+        Me.Controls.Add(Me.合計_tb_24)
+        Me.Controls.Add(Me.合計_tb_19)
+        Me.Controls.Add(Me.合計_tb_18)
+        Me.Controls.Add(Me.合計_tb_17)
+        Me.Controls.Add(Me.合計_tb_16)
+        Me.Controls.Add(Me.Label17)
+        Me.Controls.Add(Me.合計_tb_11)
+        Me.Controls.Add(Me.Label16)
+        Me.Controls.Add(Me.合計_tb_10)
+        Me.Controls.Add(Me.Label15)
+        Me.Controls.Add(Me.合計_tb_9)
+        Me.Controls.Add(Me.Label14)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Label13)
+        Me.Controls.Add(Me.Label12)
+        Me.Controls.Add(Me.Label11)
+        Me.Controls.Add(Me.Label10)
+        Me.Controls.Add(Me.Label9)
+        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.彙總_dgv_13)
+        Me.Controls.Add(Me.彙總_dgv_12)
+        Me.Controls.Add(Me.彙總_dgv_11)
+        Me.Controls.Add(Me.彙總_dgv_10)
+        Me.Controls.Add(Me.彙總_dgv_9)
+        Me.Controls.Add(Me.彙總_dgv_8)
+        Me.Controls.Add(Me.彙總_dgv_7)
+        Me.Controls.Add(Me.彙總_dgv_6)
+        Me.Controls.Add(Me.彙總_dgv_5)
+        Me.Controls.Add(Me.彙總_dgv_4)
+        Me.Controls.Add(Me.彙總_dgv_3)
+        Me.Controls.Add(Me.彙總_dgv_2)
+        Me.Controls.Add(Me.ComboBox1)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.彙總_dgv_1)
+        Me.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.Margin = New System.Windows.Forms.Padding(4)
+        Me.Name = "營運成本收支_決算表"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "營運成本收支_決算表"
+        CType(Me.彙總預設_dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.彙總_dgv_13, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.彙總_dgv_12, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.彙總_dgv_11, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.彙總_dgv_10, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.彙總_dgv_9, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.彙總_dgv_8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.彙總_dgv_7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.彙總_dgv_6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.彙總_dgv_5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.彙總_dgv_4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.彙總_dgv_3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.彙總_dgv_2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.彙總_dgv_1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ContextMenuStrip1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+End Class
+End Namespace
