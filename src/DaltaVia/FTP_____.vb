@@ -27,7 +27,7 @@ Public Class FTP資料夾管理
     End Sub
 
     Private Sub FTP資料夾管理_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.MdiParent = ZENLATO
+        Me.MdiParent = My.Forms.ZENLATO
         Me.WindowState = FormWindowState.Maximized
         Me.AutoScroll = True
 

@@ -76,13 +76,13 @@ Public Class LoginForm1
 
     Private Sub 伺服器區域_ch_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 伺服器區域_ch.SelectedIndexChanged
         If 伺服器區域_ch.Text = "正式" Then
-            登入人IP = "192.168.0.199"
+            登入人IP = My.Settings.正式伺服器IP
             登入()
             確認_bt.Enabled = True
             取消_bt.Enabled = True
             刷卡登入_ch.Checked = True
         ElseIf 伺服器區域_ch.Text = "設計" Then
-            登入人IP = "203.0.113.79"
+            登入人IP = My.Settings.設計伺服器IP
             登入()
             確認_bt.Enabled = True
             取消_bt.Enabled = True
@@ -258,7 +258,7 @@ Public Class LoginForm1
                 MsgBox("帳號或密碼錯誤，請重新輸入!")
             Else
                 Me.Hide()
-                ZENLATO.Show()
+                My.Forms.ZENLATO.Show()
                 密碼_tb.Text = ""
                 帳號_tb.Text = ""
             End If

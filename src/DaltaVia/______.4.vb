@@ -191,7 +191,7 @@ Public Class 銷售退貨清單
     ''' summary grid so the combos can take values on the first row click.
     ''' </summary>
     Private Sub 銷售退貨清單_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.MdiParent = ZENLATO '繼承母視窗風格
+        Me.MdiParent = My.Forms.ZENLATO '繼承母視窗風格
         Me.WindowState = FormWindowState.Maximized '全螢幕
         Me.AutoScroll = True '捲軸啟動 
 
@@ -356,7 +356,7 @@ Public Class 銷售退貨清單
             xlApp.Visible = True '顯示EXCEL視窗
             xlApp.Application.WindowState = Excel.XlWindowState.xlMaximized '全螢幕
 
-            xlSheet.Cells.Item(1, 1) = ZENLATO.公司名稱_cb.Text
+            xlSheet.Cells.Item(1, 1) = My.Forms.ZENLATO.公司名稱_cb.Text
             xlSheet.Cells.Item(2, 1) = 公司地址
             xlSheet.Cells.Item(3, 1) = "銷售退貨單"
 

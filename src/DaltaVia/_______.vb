@@ -3,7 +3,7 @@ Public Class 系統執行檔版本管理
 
 
     Private Sub 系統執行檔版本管理_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.MdiParent = ZENLATO
+        Me.MdiParent = My.Forms.ZENLATO
         Me.WindowState = FormWindowState.Maximized
         Me.AutoScroll = True
         SQL_系統版本號驗證()

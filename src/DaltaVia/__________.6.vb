@@ -212,7 +212,7 @@ Partial Public Class 營運成本收支_決算表
     End Sub
 
     Private Sub 營運報表_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.MdiParent = ZENLATO
+        Me.MdiParent = My.Forms.ZENLATO
         Me.WindowState = FormWindowState.Maximized
         Me.AutoScroll = True
         彙總預設_dgv.Visible = False

@@ -15,7 +15,7 @@ Public Class 倉儲分區控制表
         倉編清單_dgv.AllowUserToAddRows = "false"
         倉編清單_dgv.RowTemplate.Height = 25
 
-        SQL_Module.SQL_倉儲分區控制表清單()
+        SQL_倉儲系統管理.SQL_倉儲分區控制表清單()
         da.Fill(ds)
         倉編清單_dgv.DataSource = ds.Tables(0)
         conn.Close()

@@ -470,5 +470,45 @@ Namespace My.Resources
                 Return CType(obj,Global.System.Drawing.Bitmap)
             End Get
         End Property
+        '''<summary>
+        '''  查詢 System.Drawing.Bitmap 類型的當地語系化資源。
+        '''</summary>
+        Friend ReadOnly Property _1980X10101() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("1980X10101", resourceCulture)
+                Return CType(obj,Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  查詢 System.Drawing.Bitmap 類型的當地語系化資源。
+        '''</summary>
+        Friend ReadOnly Property Pay_Artdesigner_lv() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Pay_Artdesigner.lv", resourceCulture)
+                Return CType(obj,Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  查詢 System.Drawing.Bitmap 類型的當地語系化資源。
+        '''</summary>
+        Friend ReadOnly Property timg01() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("timg01", resourceCulture)
+                Return CType(obj,Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  查詢 System.Drawing.Bitmap 類型的當地語系化資源。
+        '''</summary>
+        Friend ReadOnly Property timg02() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("timg02", resourceCulture)
+                Return CType(obj,Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+        
     End Module
 End Namespace

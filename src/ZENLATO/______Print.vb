@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 Imports Microsoft.Office.Interop
-Namespace DaltaVia
+Namespace ZENLATO
 Partial Public Class 維修單申請
     Inherits Form
 

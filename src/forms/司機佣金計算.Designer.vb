@@ -1,0 +1,53 @@
+' Compile-only class: the SQL module lines of this program read these controls of a screen that is not
+' part of this program. Designer style, no handlers, no menu entry.
+Namespace ZENLATO
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class 司機佣金計算
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.司機_cb = New System.Windows.Forms.ComboBox()
+        Me.開始日期_dtp = New System.Windows.Forms.DateTimePicker()
+        Me.結束日期_dtp = New System.Windows.Forms.DateTimePicker()
+        Me.SuspendLayout()
+        '
+        '司機_cb
+        '
+        Me.司機_cb.Location = New System.Drawing.Point(12, 12)
+        Me.司機_cb.Name = "司機_cb"
+        Me.司機_cb.Size = New System.Drawing.Size(160, 22)
+        Me.Controls.Add(Me.司機_cb)
+        '
+        '開始日期_dtp
+        '
+        Me.開始日期_dtp.Location = New System.Drawing.Point(12, 40)
+        Me.開始日期_dtp.Name = "開始日期_dtp"
+        Me.開始日期_dtp.Size = New System.Drawing.Size(160, 22)
+        Me.Controls.Add(Me.開始日期_dtp)
+        '
+        '結束日期_dtp
+        '
+        Me.結束日期_dtp.Location = New System.Drawing.Point(12, 68)
+        Me.結束日期_dtp.Name = "結束日期_dtp"
+        Me.結束日期_dtp.Size = New System.Drawing.Size(160, 22)
+        Me.Controls.Add(Me.結束日期_dtp)
+        '
+        '司機佣金計算
+        '
+        Me.ClientSize = New System.Drawing.Size(200, 600)
+        Me.Name = "司機佣金計算"
+        Me.Text = "司機佣金計算"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
+
+    Friend WithEvents 司機_cb As System.Windows.Forms.ComboBox
+    Friend WithEvents 開始日期_dtp As System.Windows.Forms.DateTimePicker
+    Friend WithEvents 結束日期_dtp As System.Windows.Forms.DateTimePicker
+End Class
+End Namespace

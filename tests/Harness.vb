@@ -1,0 +1,139 @@
+' Test helpers: the SQL Server stand-in for the run, one UI thread for the program's windows, and the
+' answers to the program's message boxes.
+Imports System.Data.SqlClient
+Imports System.Diagnostics
+Imports System.IO
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Module Repo
+    Public ReadOnly Root As String = FindRoot()
+
+    Private Function FindRoot() As String
+        Dim d = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        While Not File.Exists(Path.Combine(d.FullName, "src", "App.vbproj"))
+            d = d.Parent
+        End While
+        Return d.FullName
+    End Function
+End Module
+
+''' <summary>The SQL Server stand-in on port 1433 over a fresh database made from src/db, for the whole run.</summary>
+Public Module Server
+    Public Const ConnectionString = "Data Source=127.0.0.1,1433;Initial Catalog=LANROVIA-ERP-SYS;User ID=test;Password=test;Connection Timeout=10"
+    Private proc As Process
+
+    Public Sub Start()
+        If proc IsNot Nothing Then Return
+        Dim dll = Path.Combine(Root, "stubs", "SqlServer", "bin", "Debug", "net10.0", "SqlServer.dll")
+        Dim db = Path.Combine(Path.GetTempPath(), "erp-tests.db")
+        Dim psi As New ProcessStartInfo("dotnet", String.Format("""{0}"" --port 1433 --db ""{1}"" --schema ""{2}"" --seed ""{3}"" --fresh",
+            dll, db, Path.Combine(Root, "src", "db", "schema.sql"), Path.Combine(Root, "src", "db", "seed.sql"))) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        proc = Process.Start(psi)
+        If Not proc.StandardOutput.ReadLine().StartsWith("listening") Then Throw New Exception("SQL Server stand-in did not start")
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() proc.Kill()
+    End Sub
+
+    ''' <summary>Runs SQL for a test's rows; values go in as @p0, @p1, …</summary>
+    Public Function Exec(sql As String, ParamArray values() As Object) As Integer
+        Using c As New SqlConnection(ConnectionString), cmd As New SqlCommand(sql, c)
+            For i = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            c.Open()
+            Return cmd.ExecuteNonQuery()
+        End Using
+    End Function
+
+    Public Function Scalar(sql As String, ParamArray values() As Object) As Object
+        Using c As New SqlConnection(ConnectionString), cmd As New SqlCommand(sql, c)
+            For i = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            c.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+End Module
+
+''' <summary>
+''' The program's windows live on one thread with a message loop. Message boxes that the program shows
+''' are answered from Answers (OK when empty) and their texts kept in Messages.
+''' </summary>
+Public Module UI
+    Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly Answers As New Queue(Of DialogResult)
+    ''' <summary>Exceptions that the program's event handlers threw into the message loop.</summary>
+    Public ReadOnly Errors As New List(Of Exception)
+    Private host As Control
+
+    Private Sub Start()
+        If host IsNot Nothing Then Return
+        Server.Start()
+        Dim ready As New ManualResetEvent(False)
+        Dim t As New Thread(
+            Sub()
+                AddHandler Application.ThreadException, Sub(s, e) Errors.Add(e.Exception)
+                host = New Control()
+                host.CreateControl()
+                Dim timer As New System.Windows.Forms.Timer() With {.Interval = 50}
+                AddHandler timer.Tick, AddressOf AnswerMessageBoxes
+                timer.Start()
+                ready.Set()
+                Application.Run()
+            End Sub) With {.IsBackground = True}
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        ready.WaitOne()
+    End Sub
+
+    Public Sub Run(a As Action)
+        Start()
+        Dim err As Exception = Nothing
+        host.Invoke(Sub()
+                        Try
+                            a()
+                        Catch ex As Exception
+                            err = ex
+                        End Try
+                    End Sub)
+        If err IsNot Nothing Then Throw New Exception(err.Message, err)
+    End Sub
+
+    Public Function Run(Of T)(f As Func(Of T)) As T
+        Dim r As T
+        Run(Sub() r = f())
+        Return r
+    End Function
+
+    ''' <summary>Lets the program's timers and Shown events run for a while.</summary>
+    Public Sub Pump(Optional ms As Integer = 500)
+        Run(Sub()
+                Dim sw = Stopwatch.StartNew()
+                While sw.ElapsedMilliseconds < ms
+                    Application.DoEvents()
+                    Thread.Sleep(10)
+                End While
+            End Sub)
+    End Sub
+
+    Public Function LastMessage() As String
+        SyncLock Messages
+            Return If(Messages.Count = 0, "", Messages(Messages.Count - 1))
+        End SyncLock
+    End Function
+
+    Private Sub AnswerMessageBoxes(sender As Object, e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                SyncLock Messages
+                    Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+                End SyncLock
+                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+            End If
+        Next
+    End Sub
+End Module
