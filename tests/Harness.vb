@@ -19,21 +19,27 @@ Public Module Repo
     End Function
 End Module
 
-''' <summary>The SQL Server stand-in on port 1433 over a fresh database made from src/db, for the whole run.</summary>
+''' <summary>
+''' The SQL Server stand-in over a fresh database made from src/db, for the whole run, on port 1433 or
+''' $ERP_TEST_PORT; the program's server settings are pointed at it.
+''' </summary>
 Public Module Server
-    Public Const ConnectionString = "Data Source=127.0.0.1,1433;Initial Catalog=LANROVIA-ERP-SYS;User ID=test;Password=test;Connection Timeout=10"
+    Public ReadOnly Port As String = If(Environment.GetEnvironmentVariable("ERP_TEST_PORT"), "1433")
+    Public ReadOnly ConnectionString As String = "Data Source=127.0.0.1," & Port & ";Initial Catalog=LANROVIA-ERP-SYS;User ID=test;Password=test;Connection Timeout=10"
     Private proc As Process
 
     Public Sub Start()
         If proc IsNot Nothing Then Return
         Dim dll = Path.Combine(Root, "stubs", "SqlServer", "bin", "Debug", "net10.0", "SqlServer.dll")
-        Dim db = Path.Combine(Path.GetTempPath(), "erp-tests.db")
-        Dim psi As New ProcessStartInfo("dotnet", String.Format("""{0}"" --port 1433 --db ""{1}"" --schema ""{2}"" --seed ""{3}"" --fresh",
-            dll, db, Path.Combine(Root, "src", "db", "schema.sql"), Path.Combine(Root, "src", "db", "seed.sql"))) With {
-            .UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim db = Path.Combine(Path.GetTempPath(), "erp-tests-" & Port & ".db")
+        Dim psi As New ProcessStartInfo("dotnet", String.Format("""{0}"" --port {4} --db ""{1}"" --schema ""{2}"" --seed ""{3}"" --fresh",
+            dll, db, Path.Combine(Root, "src", "db", "schema.sql"), Path.Combine(Root, "src", "db", "seed.sql"), Port)) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         proc = Process.Start(psi)
         If Not proc.StandardOutput.ReadLine().StartsWith("listening") Then Throw New Exception("SQL Server stand-in did not start")
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() proc.Kill()
+        My.MySettings.Default("正式伺服器IP") = "127.0.0.1," & Port
+        My.MySettings.Default("設計伺服器IP") = "127.0.0.1," & Port
     End Sub
 
     ''' <summary>Runs SQL for a test's rows; values go in as @p0, @p1, …</summary>

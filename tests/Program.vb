@@ -18,3 +18,20 @@ Public Module Program
                    End Function)
     End Function
 End Module
+
+Public Module Screens
+    ''' <summary>Clicks a place of the main window (a flow-panel button) and returns the screen it opened.</summary>
+    Public Function Open(Of T As Form)(place As Func(Of ZENLATO.ZENLATO, Button)) As T
+        Dim main = My.MyProject.Forms.ZENLATO
+        If Not main.Visible Then main = Login()
+        Run(Sub() place(main).PerformClick())
+        Pump(300)
+        Return Run(Function() Application.OpenForms.OfType(Of T)().First())
+    End Function
+
+    ''' <summary>Closes a screen as the user does.</summary>
+    Public Sub Close(f As Form)
+        Run(Sub() f.Close())
+        Pump(100)
+    End Sub
+End Module
