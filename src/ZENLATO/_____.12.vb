@@ -431,5 +431,264 @@ Partial Public Class 票務控制表
         Call SQL_財務系統管理.SQL_營運成本明細表_轉現新增()
         conn.Close()
     End Sub
+
+    Private Sub 託收_Click(sender As Object, e As EventArgs) Handles 託收_bt.Click
+        Dim XX As Integer
+        If 轉換科目編號_cb.Text = "" Then
+            MsgBox("沒有選擇轉換科目。")
+        Else
+            PA1 = 收支單號_tb.Text
+            PA2 = 項次_tb.Text
+            ' Only a received cheque can be sent for collection. Any other status clears PA1 and
+            ' PA2 and leaves without writing anything.
+            If 狀態_tb.Text = "收票" Then
+                PA3 = "託收"
+                PA4 = "1"
+                PA5 = "0"
+                ' The date is written as yyyy/MM/dd text, the same format used for the export
+                ' heading.
+                DTP = Format(託收已付日_dtp.Value, "yyyy/MM/dd")
+            Else
+                PA1 = ""
+                PA2 = ""
+                Exit Sub
+            End If
+            If 批量操作_ch.Checked = False Then
+                SQL_財務系統管理.SQL_營運成本明細表_狀態更改()
+                ' The connection is closed after every database call, so the next call in the loop
+                ' starts with it closed.
+                conn.Close()
+                轉現新增()
+            Else
+                For XX = 0 To 票務清單_dgv.Rows.Count - 1
+                    If 票務清單_dgv.Rows(XX).Cells("選擇").Value = True Then
+                        ' In batch mode only PA2 changes per row; PA1 stays the receipt number
+                        ' from the text box, so every selected row is updated under that one
+                        ' receipt number.
+                        PA2 = 票務清單_dgv("項次", XX).Value.ToString
+                        SQL_財務系統管理.SQL_營運成本明細表_狀態更改()
+                        conn.Close()
+                        PA6 = 轉換科目編號_cb.Text
+                        PA7 = 票務清單_dgv("用途", XX).Value.ToString
+                        PA8 = 票務清單_dgv("備註", XX).Value.ToString
+                        PA9 = 票務清單_dgv("作帳日期", XX).Value.ToString
+                        PA10 = 票務清單_dgv("出納日期", XX).Value.ToString
+                        NU1 = 票務清單_dgv("開票", XX).Value.ToString
+                        NU2 = 票務清單_dgv("收票", XX).Value.ToString
+                        PA11 = 票務清單_dgv("倉儲單號", XX).Value.ToString
+                        PA12 = 票務清單_dgv("支票號碼", XX).Value.ToString
+                        DTP1 = 票務清單_dgv("到期日", XX).Value.ToString
+                        DTP2 = 票務清單_dgv("預定兌現日", XX).Value.ToString
+                        DTP3 = 票務清單_dgv("開收票日", XX).Value.ToString
+                        PA13 = 票務清單_dgv("付款銀行", XX).Value.ToString
+                        PA14 = 票務清單_dgv("開票人", XX).Value.ToString
+                        PA15 = 票務清單_dgv("發票人帳號", XX).Value.ToString
+                        SQL_財務系統管理.SQL_營運成本明細表_轉現新增()
+                        conn.Close()
+                    End If
+                Next
+            End If
+            ' The list and dropdown are reloaded and the status box shows the new status, so a
+            ' second click acts on the updated state.
+            Set_票務清單()
+            ComboBox2下拉表單資料載入()
+            狀態_tb.Text = PA3
+        End If
+    End Sub
+    Private Sub 已付_Click(sender As Object, e As EventArgs) Handles 已付_bt.Click
+        Dim XX As Integer
+        If 轉換科目編號_cb.Text = "" Then
+            MsgBox("沒有選擇轉換科目。")
+        Else
+            PA1 = 收支單號_tb.Text
+            PA2 = 項次_tb.Text
+            ' Only an issued cheque can be marked paid. Any other status clears PA1 and PA2 and
+            ' exits.
+            If 狀態_tb.Text = "開票" Then
+                PA3 = "已付"
+                PA4 = "1"
+                PA5 = "0"
+                DTP = Format(託收已付日_dtp.Value, "yyyy/MM/dd")
+            Else
+                PA1 = ""
+                PA2 = ""
+                Exit Sub
+            End If
+            If 批量操作_ch.Checked = False Then
+                SQL_財務系統管理.SQL_營運成本明細表_狀態更改()
+                conn.Close()
+                轉現新增()
+            Else
+                For XX = 0 To 票務清單_dgv.Rows.Count - 1
+                    If 票務清單_dgv.Rows(XX).Cells("選擇").Value = True Then
+                        PA2 = 票務清單_dgv("項次", XX).Value.ToString
+                        SQL_財務系統管理.SQL_營運成本明細表_狀態更改()
+                        conn.Close()
+                        PA6 = 轉換科目編號_cb.Text
+                        PA7 = 票務清單_dgv("用途", XX).Value.ToString
+                        PA8 = 票務清單_dgv("備註", XX).Value.ToString
+                        PA9 = 票務清單_dgv("作帳日期", XX).Value.ToString
+                        PA10 = 票務清單_dgv("出納日期", XX).Value.ToString
+                        NU1 = 票務清單_dgv("開票", XX).Value.ToString
+                        NU2 = 票務清單_dgv("收票", XX).Value.ToString
+                        PA11 = 票務清單_dgv("倉儲單號", XX).Value.ToString
+                        PA12 = 票務清單_dgv("支票號碼", XX).Value.ToString
+                        DTP1 = 票務清單_dgv("到期日", XX).Value.ToString
+                        DTP2 = 票務清單_dgv("預定兌現日", XX).Value.ToString
+                        DTP3 = 票務清單_dgv("開收票日", XX).Value.ToString
+                        PA13 = 票務清單_dgv("付款銀行", XX).Value.ToString
+                        PA14 = 票務清單_dgv("開票人", XX).Value.ToString
+                        PA15 = 票務清單_dgv("發票人帳號", XX).Value.ToString
+                        SQL_財務系統管理.SQL_營運成本明細表_轉現新增()
+                        conn.Close()
+                    End If
+                Next
+            End If
+            Set_票務清單()
+            ComboBox2下拉表單資料載入()
+            狀態_tb.Text = PA3
+        End If
+    End Sub
+
+    Private Sub 退票_撤票_Click(sender As Object, e As EventArgs) Handles 退票_撤票_bt.Click
+        Dim XX As Integer
+        If 狀態_tb.Text = "" Then
+            MsgBox("做撤退票之前需要先選擇狀態。")
+        Else
+
+
+            ' A cheque already bounced or withdrawn is left alone here; reversing that is done by
+            ' the cancel button.
+            If 狀態_tb.Text = "退票" Or 狀態_tb.Text = "撤票" Then
+
+            Else
+                PA1 = 收支單號_tb.Text
+                PA2 = 項次_tb.Text
+                If 狀態_tb.Text = "收票" Then
+                    ' 收票 becomes 退票 and 開票 becomes 撤票. 託收 and 已付 step back to 收票 and 開票.
+                    PA3 = "退票"
+                ElseIf 狀態_tb.Text = "開票" Then
+                    PA3 = "撤票"
+                ElseIf 狀態_tb.Text = "託收" Then
+                    PA3 = "收票"
+                ElseIf 狀態_tb.Text = "已付" Then
+                    PA3 = "開票"
+                End If
+                If 批量操作_ch.Checked = False Then
+                    ' Undoing 託收 or 已付 deletes the conversion entry before the status is rolled
+                    ' back. Undoing 收票 or 開票 has no such entry, so only the status changes.
+                    If 狀態_tb.Text = "託收" Or 狀態_tb.Text = "已付" Then
+                        SQL_財務系統管理.SQL_營運成本明細表_轉現刪除()
+                        conn.Close()
+                    End If
+                    ' Reversals set PA4 back to "0" and clear DTP, undoing what the collection and
+                    ' paid buttons set.
+                    PA4 = "0"
+                    PA5 = "0"
+                    DTP = ""
+                    SQL_財務系統管理.SQL_營運成本明細表_狀態更改()
+                    conn.Close()
+                Else
+                    For XX = 0 To 票務清單_dgv.Rows.Count - 1
+                        If 票務清單_dgv.Rows(XX).Cells("選擇").Value = True Then
+                            PA2 = 票務清單_dgv("項次", XX).Value.ToString
+                            ' The status test reads the text box, not each row, so every selected
+                            ' row is treated as having the status shown there.
+                            If 狀態_tb.Text = "託收" Or 狀態_tb.Text = "已付" Then
+                                SQL_財務系統管理.SQL_營運成本明細表_轉現刪除()
+                                conn.Close()
+                            End If
+                            PA4 = "0"
+                            PA5 = "0"
+                            DTP = ""
+                            SQL_財務系統管理.SQL_營運成本明細表_狀態更改()
+                            conn.Close()
+                        End If
+                    Next
+                End If
+                Set_票務清單()
+                ComboBox2下拉表單資料載入()
+                狀態_tb.Text = PA3
+            End If
+        End If
+    End Sub
+
+    Private Sub 退票_撤票取消_Click(sender As Object, e As EventArgs) Handles 退票_撤票取消_bt.Click
+        Dim XX As Integer
+        PA1 = 收支單號_tb.Text
+        PA2 = 項次_tb.Text
+        ' Only 退票 and 撤票 can be reverted. Any other status clears PA1 and PA2 and exits.
+        If 狀態_tb.Text = "退票" Then
+            PA3 = "收票"
+        ElseIf 狀態_tb.Text = "撤票" Then
+            PA3 = "開票"
+        Else
+            PA1 = ""
+            PA2 = ""
+            Exit Sub
+        End If
+        If 批量操作_ch.Checked = False Then
+
+            PA4 = "0"
+            PA5 = "0"
+            DTP = ""
+            SQL_財務系統管理.SQL_營運成本明細表_狀態更改()
+            conn.Close()
+        Else
+            For XX = 0 To 票務清單_dgv.Rows.Count - 1
+                If 票務清單_dgv.Rows(XX).Cells("選擇").Value = True Then
+                    PA2 = 票務清單_dgv("項次", XX).Value.ToString
+                    PA4 = "0"
+                    PA5 = "0"
+                    DTP = ""
+                    SQL_財務系統管理.SQL_營運成本明細表_狀態更改()
+                    conn.Close()
+                End If
+            Next
+        End If
+        Set_票務清單()
+        ComboBox2下拉表單資料載入()
+        狀態_tb.Text = PA3
+    End Sub
+
+
+    ''' <summary>
+    ''' The action buttons stay disabled until a status is chosen again.
+    ''' </summary>
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles 不計票況_bt.Click
+        已付_bt.Enabled = False
+        託收_bt.Enabled = False
+        退票_撤票_bt.Enabled = False
+        轉換科目_cb.Items.Clear()
+        轉換科目編號_cb.Items.Clear()
+        ' The reader is read to the end and the connection closed before the list reloads.
+        SQL_財務系統管理.SQL_票務控制表票況區分()
+        票況_cb.Items.Clear()
+        While dr.Read
+            票況_cb.Items.Add(dr("狀態"))
+        End While
+        conn.Close()
+        Set_票務清單()
+    End Sub
+
+    ''' <summary>
+    ''' Select all marks every row, so a batch action then applies to the whole list.
+    ''' </summary>
+    Private Sub Button13_Click(sender As Object, e As EventArgs) Handles 全部選擇_bt.Click
+        Dim XX As Integer
+        For XX = 0 To 票務清單_dgv.Rows.Count - 1
+            票務清單_dgv.Rows(XX).Cells("選擇").Value = True
+        Next
+    End Sub
+
+    Private Sub Button12_Click(sender As Object, e As EventArgs) Handles 全部取消_bt.Click
+        Dim XX As Integer
+        For XX = 0 To 票務清單_dgv.Rows.Count - 1
+            票務清單_dgv.Rows(XX).Cells("選擇").Value = False
+        Next
+    End Sub
+    Private Sub 列印成EXCEL_bt_MouseEnter(sender As Object, e As EventArgs) Handles 列印成EXCEL_bt.MouseEnter
+        ToolTip1.SetToolTip(列印成EXCEL_bt, "列印成EXCEL")
+    End Sub
 End Class
 End Namespace
