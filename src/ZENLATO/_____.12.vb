@@ -212,8 +212,8 @@ Partial Public Class 票務控制表
         End If
 
         收支單號_tb.Text = 票務清單_dgv.Item("流水號", e.RowIndex).Value.ToString
-        收票金額_nud.Text = 票務清單_dgv.Item("收票", e.RowIndex).Value.ToString
-        開票金額_nud.Text = 票務清單_dgv.Item("開票", e.RowIndex).Value.ToString
+        收票金額_nud.Value = 票務清單_dgv.Item("收票", e.RowIndex).Value.ToString
+        開票金額_nud.Value = 票務清單_dgv.Item("開票", e.RowIndex).Value.ToString
         發票人帳號_tb.Text = 票務清單_dgv.Item("發票人帳號", e.RowIndex).Value.ToString
         用途_tb.Text = 票務清單_dgv.Item("用途", e.RowIndex).Value.ToString
         項次_tb.Text = 票務清單_dgv.Item("項次", e.RowIndex).Value.ToString
@@ -355,7 +355,7 @@ Partial Public Class 票務控制表
             退票_撤票_bt.Enabled = True
             Call ComboBox8下拉表單資料載入_收票()
             Call Set_票務清單()
-        ElseIf 票況_cb.Text = "託收" Or 狀態_tb.Text = "已付" Then
+        ElseIf 票況_cb.Text = "託收" Or 票況_cb.Text = "已付" Then
             已付_bt.Enabled = False
             託收_bt.Enabled = False
             退票_撤票_bt.Enabled = True
@@ -462,9 +462,9 @@ Partial Public Class 票務控制表
             Else
                 For XX = 0 To 票務清單_dgv.Rows.Count - 1
                     If 票務清單_dgv.Rows(XX).Cells("選擇").Value = True Then
-                        ' In batch mode only PA2 changes per row; PA1 stays the receipt number
-                        ' from the text box, so every selected row is updated under that one
-                        ' receipt number.
+                        ' In batch mode each selected row is updated under its own receipt number
+                        ' and item.
+                        PA1 = 票務清單_dgv("流水號", XX).Value.ToString
                         PA2 = 票務清單_dgv("項次", XX).Value.ToString
                         SQL_財務系統管理.SQL_營運成本明細表_狀態更改()
                         conn.Close()
@@ -521,6 +521,7 @@ Partial Public Class 票務控制表
             Else
                 For XX = 0 To 票務清單_dgv.Rows.Count - 1
                     If 票務清單_dgv.Rows(XX).Cells("選擇").Value = True Then
+                        PA1 = 票務清單_dgv("流水號", XX).Value.ToString
                         PA2 = 票務清單_dgv("項次", XX).Value.ToString
                         SQL_財務系統管理.SQL_營運成本明細表_狀態更改()
                         conn.Close()
@@ -591,6 +592,7 @@ Partial Public Class 票務控制表
                 Else
                     For XX = 0 To 票務清單_dgv.Rows.Count - 1
                         If 票務清單_dgv.Rows(XX).Cells("選擇").Value = True Then
+                            PA1 = 票務清單_dgv("流水號", XX).Value.ToString
                             PA2 = 票務清單_dgv("項次", XX).Value.ToString
                             ' The status test reads the text box, not each row, so every selected
                             ' row is treated as having the status shown there.
@@ -637,6 +639,7 @@ Partial Public Class 票務控制表
         Else
             For XX = 0 To 票務清單_dgv.Rows.Count - 1
                 If 票務清單_dgv.Rows(XX).Cells("選擇").Value = True Then
+                    PA1 = 票務清單_dgv("流水號", XX).Value.ToString
                     PA2 = 票務清單_dgv("項次", XX).Value.ToString
                     PA4 = "0"
                     PA5 = "0"
