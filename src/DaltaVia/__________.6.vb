@@ -227,6 +227,14 @@ Partial Public Class 營運成本收支_決算表
 
     End Sub
 
+    Private Sub 介面關閉_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
+
+        ' Puts the main window back to normal size.
+        My.Forms.ZENLATO.WindowState = FormWindowState.Normal
+
+        Call MyModule1.虛擬桌面開啟()
+    End Sub
+
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles 清空_bt.Click
         ' Only the heading lists are rebuilt; the grids and total boxes are not reloaded.
         ComboBox2下拉表單資料載入()

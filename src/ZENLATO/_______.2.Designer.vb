@@ -290,6 +290,7 @@ Partial Class 零售客戶記錄表
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1249, 611)
+        Me.ContextMenuStrip = Me.ContextMenuStrip1
         Me.Controls.Add(Me.修改存檔_bt)
         Me.Controls.Add(Me.資料流水號_tb)
         Me.Controls.Add(Me.Label1)

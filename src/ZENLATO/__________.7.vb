@@ -266,15 +266,6 @@ Partial Public Class 營運成本收支_決算表
         計算分流.Enabled = False
     End Sub
 #End Region
-#Region "關閉時執行函式"
-    Private Sub 介面關閉_Closed(sender As Object, e As EventArgs)
-
-        ' Puts the parent back to normal size. The Load handler had maximized it.
-        ZENLATO.WindowState = FormWindowState.Normal
-
-        Call MyModule1.虛擬桌面開啟()
-    End Sub
-#End Region
 
     ''' <summary>
     ''' Reloads the subject lists, which clears the user's picks. It does not reapply the 合計預設值
