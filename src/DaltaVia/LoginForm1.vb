@@ -163,8 +163,8 @@ Public Class LoginForm1
 
             Me.SaveFileDialog1.FileName = "BELMETO-ERP-SYS - " & 版本號 & ".exe"
             Me.SaveFileDialog1.ShowDialog()
-            If Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 30) = "BELMETO-ERP-SYS - " & 版本號 & ".exe" Then
-                My.Computer.Network.DownloadFile(Target & AA(0) & "/BELMETO-ERP-SYS - " & 版本號 & ".exe", Me.SaveFileDialog1.FileName, "", "", True, 10000, True)
+            If Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 32) = "BELMETO-ERP-SYS - " & 版本號 & ".exe" Then
+                My.Computer.Network.DownloadFile(Target & AA(0) & "/BELMETO-ERP-SYS - " & 版本號 & ".exe", Me.SaveFileDialog1.FileName, FTP帳號, FTP密碼, False, 10000, True)
                 MsgBox("下載完成，請手動刪除就的執行檔，並且用新的執行檔開啟。")
                 Me.Close()
             Else
@@ -188,8 +188,8 @@ Public Class LoginForm1
 
             Me.SaveFileDialog1.FileName = "BELMETO-ERP-SYS - " & 版本號 & ".exe"
             Me.SaveFileDialog1.ShowDialog()
-            If Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 30) = "BELMETO-ERP-SYS - " & 版本號 & ".exe" Then
-                My.Computer.Network.DownloadFile(Target & AA(0) & "/BELMETO-ERP-SYS - " & 版本號 & ".exe", Me.SaveFileDialog1.FileName, "", "", True, 10000, True)
+            If Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 32) = "BELMETO-ERP-SYS - " & 版本號 & ".exe" Then
+                My.Computer.Network.DownloadFile(Target & AA(0) & "/BELMETO-ERP-SYS - " & 版本號 & ".exe", Me.SaveFileDialog1.FileName, FTP帳號, FTP密碼, False, 10000, True)
                 MsgBox("下載完成，請手動刪除就的執行檔，並且用新的執行檔開啟。")
                 Me.Close()
             Else
