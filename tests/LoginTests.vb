@@ -153,6 +153,7 @@ Public Class LoginTests
             Server.Exec("UPDATE FTP資料庫管理 SET FTP地址 = @p0 WHERE 地區 = @p1", "ftp://127.0.0.1:2121/", "正式")
             Run(Sub() My.MyProject.Forms.LoginForm1.Dispose())
             ftp.Kill()
+            Directory.Delete(dir, True)
         End Try
     End Sub
 
