@@ -90,7 +90,6 @@ Public Class LoginTests
     <Fact>
     Public Sub ProgramSqlThroughTheStandIn()
         Login()
-        Server.Exec("INSERT INTO 財務決算表合計預設 (項次, 名稱, 年度合計) VALUES (@p0, @p1, @p2)", "LT1", "x", False)
         Server.Exec("INSERT INTO 倉儲明細表 (資料流水號) VALUES (@p0), (@p1)", "ZZLT0002", "ZZLT0001")
         Server.Exec("INSERT INTO 物料資料庫 (料號, 頁碼, 停用) VALUES (@p0, @p1, 0), (@p2, @p3, 0), (@p4, @p5, 0)", "LT-P1", "LTA-1", "LT-P2", "LTA-2", "LT-P3", "LTB")
         Server.Exec("INSERT INTO 客戶資料表 (編號, 簡稱) VALUES (@p0, @p1)", "LTC1", "LT客戶")
@@ -98,11 +97,11 @@ Public Class LoginTests
         Server.Exec("INSERT INTO 訂單明細表 (資料流水號, 訂單流水號, 料號, 出貨情況) VALUES (@p0, @p1, @p2, @p3)", "LTD1", "LTO1", "LT-P1", "")
         Run(Sub()
                 For Each b In {True, False}
-                    PA1 = "合計" : PA2 = "LT1" : 布林1 = b
+                    PA1 = "" : PA2 = "7" : 布林1 = b
                     SQL_財務決算表合計預設修改() : dr.Close()
                     SQL_財務決算表合計預設()
                     Dim ds As New DataSet : da.Fill(ds) : conn.Close()
-                    Assert.Equal(b, ds.Tables(0).Select("項次 = 'LT1'")(0)("年度合計"))
+                    Assert.Equal(b, ds.Tables(0).Select("項次 = '7'")(0)("年度合計"))
                 Next
                 SQL_倉儲明細表流水號最後一筆()
                 Assert.True(dr.Read()) : Assert.Equal("ZZLT0002", dr(0)) : Assert.False(dr.Read()) : conn.Close()
@@ -118,6 +117,7 @@ Public Class LoginTests
                 公司編號 = company
                 Assert.Equal("LT客戶", orders.Tables(0).Rows.Cast(Of DataRow).Single()("簡稱"))
             End Sub)
+        Server.Exec("DELETE FROM 倉儲明細表 WHERE 資料流水號 LIKE @p0", "ZZLT%") ' other screens number from the last 資料流水號
     End Sub
 
     ' ---- update offered when the database's version differs (LoginForm1.自動更新1/2) ----
