@@ -93,6 +93,8 @@ Public Module UI
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
         ready.WaitOne()
+        ' Windows left open are disposed on their thread: Mono's finalizers fail on them once the display is gone.
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() host.Invoke(Sub() Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(f) f.Dispose()))
     End Sub
 
     Public Sub Run(a As Action)

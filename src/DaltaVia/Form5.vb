@@ -271,21 +271,6 @@ Partial Public Class 採購單申請
         Set_物料清單()
     End Sub
 
-    Private Sub TextBox5_TextChanged(sender As Object, e As EventArgs) Handles 供應商關鍵字_tb.TextChanged
-        ' PA is the shared query parameter. It is reset after the query so later queries do not
-        ' inherit the keyword.
-        PA = 供應商關鍵字_tb.Text
-        SQL_跨介面共用.SQL_供應商資料表關鍵字查詢()
-        供應商_cb.Items.Clear()
-        供應商編號_cb.Items.Clear()
-        ' Both lists are refilled together so the index pairing still holds after filtering.
-        While dr.Read
-            供應商_cb.Items.Add(dr.Item("簡稱"))
-            供應商編號_cb.Items.Add(dr.Item("編號"))
-        End While
-        conn.Close()
-        PA = ""
-    End Sub
     '=========================================================================================================
     '供應商資料()
     Private Sub 供應商資料()

@@ -341,7 +341,7 @@ Partial Public Class 採購單申請
         xlSheet.Cells(4, 9) = "統一編號 : "
         xlSheet.Cells(4, 10) = 公司統編
         xlSheet.Cells(7, 1) = "TO : "
-        xlSheet.Cells(9, 1) = "郵號1 : "
+        xlSheet.Cells(9, 1) = "郵號2 : "
         xlSheet.Cells(7, 2) = 供應商_tb.Text
         xlSheet.Cells(8, 2) = 郵號1_tb.Text
         xlSheet.Cells(9, 2) = 郵號2_tb.Text
@@ -401,6 +401,8 @@ Partial Public Class 採購單申請
         xlSheet.Range("B1").Select() '選擇B1儲存格
         xlApp.Application.WindowState = Excel.XlWindowState.xlMinimized '讓Excel最小化
         xlSheet.Cells.Select() '選擇工作表的所有儲存格
+        xlApp.ActiveSheet.Protect(DrawingObjects:=True, Contents:=True, Scenarios:=True, Password:="SHEET_PASSWORD")
+        xlApp.ActiveSheet.EnableSelection = 1
 
         MsgBox("列印完成。")
     End Sub

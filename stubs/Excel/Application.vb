@@ -1,6 +1,7 @@
 ' Stands in for Microsoft Excel (the Excel.Application object and its workbooks, sheets and cells).
-' Workbooks live in memory; each time the window would show or change state, every open workbook
-' is written as an .xlsx file into the folder named by EXCEL_STANDIN_DIR, else the temp folder.
+' Workbooks live in memory; each time the window would show or change state, or a shown sheet is
+' protected, every open workbook is written as an .xlsx file into the folder named by
+' EXCEL_STANDIN_DIR, else the temp folder.
 Imports System.IO
 Imports System.Runtime.InteropServices
 Imports ClosedXML.Excel
@@ -69,7 +70,7 @@ Public Class Application
         Return Inches * 72
     End Function
 
-    Private Sub Write()
+    Friend Sub Write()
         Dim dir = Environment.GetEnvironmentVariable("EXCEL_STANDIN_DIR")
         If String.IsNullOrEmpty(dir) Then dir = Path.GetTempPath()
         Directory.CreateDirectory(dir)
@@ -109,7 +110,7 @@ Public Class Workbooks
 End Class
 
 Public Class Workbook
-    Private ReadOnly App As Application
+    Friend ReadOnly App As Application
     Friend ReadOnly Name As String
     Friend ActiveSheet As Worksheet
     Public ReadOnly Property Worksheets As Sheets
@@ -222,6 +223,7 @@ Public Class Worksheet
 
     Public Sub Protect(Optional Password As Object = Nothing, Optional DrawingObjects As Object = Nothing, Optional Contents As Object = Nothing, Optional Scenarios As Object = Nothing)
         Me.Password = CStr(If(Password, ""))
+        If Book.App.Visible Then Book.App.Write()
     End Sub
 End Class
 
