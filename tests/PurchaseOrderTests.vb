@@ -1,7 +1,6 @@
 ' 採購單申請 (purchase orders) as the main window opens it, and the picker 下拉清單_1.
 Imports System.IO
 Imports System.Reflection
-Imports System.Text.RegularExpressions
 Imports ClosedXML.Excel
 
 Public Class PurchaseOrderTests
@@ -88,7 +87,7 @@ Public Class PurchaseOrderTests
         Return Errors.Where(Function(e) Not (TypeOf e Is ObjectDisposedException AndAlso e.StackTrace.Contains("Control.WndProc")))
     End Function
 
-    Private Shared Function Rows(sql As String, ParamArray values() As Object) As Integer
+    Private Shared Function Number(sql As String, ParamArray values() As Object) As Integer
         Return CInt(Server.Scalar(sql, values))
     End Function
 
@@ -165,8 +164,8 @@ Public Class PurchaseOrderTests
         Assert.Equal("資料新增完畢 。", LastMessage())
         Assert.Matches("^WD-" & Today.ToString("yyyyMMdd") & "-\d{3}$", no)
         Assert.Equal(25.0, CDbl(Server.Scalar("SELECT 成本 FROM 物料資料庫 WHERE 料號 = N'PO-A1'")))
-        Assert.Equal(3, Rows("SELECT 入庫 FROM 倉儲明細表 WHERE 單據編號 = @p0 AND 料號 = N'PO-A1' AND 金額 = 25 AND 入庫日期 = N''", no))
-        Assert.Equal(1, Rows("SELECT 入庫 FROM 倉儲明細表 WHERE 單據編號 = @p0 AND 料號 = N'PO-M2'", no))
+        Assert.Equal(3, Number("SELECT 入庫 FROM 倉儲明細表 WHERE 單據編號 = @p0 AND 料號 = N'PO-A1' AND 金額 = 25 AND 入庫日期 = N''", no))
+        Assert.Equal(1, Number("SELECT 入庫 FROM 倉儲明細表 WHERE 單據編號 = @p0 AND 料號 = N'PO-M2'", no))
         Assert.Empty(ProgramErrors())
     End Sub
 
@@ -181,7 +180,7 @@ Public Class PurchaseOrderTests
                 Assert.Equal(2 * 10 * 30.5 + 4 * 5 * 30.5, CDbl(f.明細_dgv.Rows.Cast(Of DataGridViewRow).Sum(Function(r) CDbl(r.Cells("台幣總價").Value))))
             End Sub)
         Assert.Equal("資料修改，存檔完畢 。", LastMessage())
-        Assert.Equal(2, Rows("SELECT COUNT(*) FROM 倉儲明細表 WHERE 單據編號 = N'WD-20260105-901' AND 匯率 = 30.5"))
+        Assert.Equal(2, Number("SELECT COUNT(*) FROM 倉儲明細表 WHERE 單據編號 = N'WD-20260105-901' AND 匯率 = 30.5"))
         Assert.Empty(ProgramErrors())
     End Sub
 
@@ -200,8 +199,8 @@ Public Class PurchaseOrderTests
                 f.修改存檔_bt.PerformClick()
             End Sub)
         Assert.Equal({"共有 1筆資料已入庫，沒有變更。", "資料修改，存檔完畢 。"}, Messages.Skip(Messages.Count - 2))
-        Assert.Equal(1, Rows("SELECT COUNT(*) FROM 倉儲明細表 WHERE 資料流水號 = N'WD90000021' AND 入庫 = 7 AND 金額 = 8.5 AND 備註 = N'加急' AND 交期 = N'2026/02/01'"))
-        Assert.Equal(1, Rows("SELECT COUNT(*) FROM 倉儲明細表 WHERE 資料流水號 = N'WD90000022' AND 入庫 = 4 AND 金額 = 5 AND 備註 = N''"))
+        Assert.Equal(1, Number("SELECT COUNT(*) FROM 倉儲明細表 WHERE 資料流水號 = N'WD90000021' AND 入庫 = 7 AND 金額 = 8.5 AND 備註 = N'加急' AND 交期 = N'2026/02/01'"))
+        Assert.Equal(1, Number("SELECT COUNT(*) FROM 倉儲明細表 WHERE 資料流水號 = N'WD90000022' AND 入庫 = 4 AND 金額 = 5 AND 備註 = N''"))
         Assert.Empty(ProgramErrors())
     End Sub
 
@@ -217,7 +216,7 @@ Public Class PurchaseOrderTests
         Assert.Equal("單據複製完畢 。", LastMessage())
         Assert.Matches("^WD-20260105-\d{3}$", no)
         Assert.NotEqual("WD-20260105-903", no)
-        Assert.Equal(2, Rows("SELECT COUNT(*) FROM 倉儲明細表 WHERE 單據編號 = @p0 AND 入庫日期 = N'' AND ((料號 = N'PO-M1' AND 入庫 = 2 AND 金額 = 10) OR (料號 = N'PO-M3' AND 入庫 = 6 AND 金額 = 3))", no))
+        Assert.Equal(2, Number("SELECT COUNT(*) FROM 倉儲明細表 WHERE 單據編號 = @p0 AND 入庫日期 = N'' AND ((料號 = N'PO-M1' AND 入庫 = 2 AND 金額 = 10) OR (料號 = N'PO-M3' AND 入庫 = 6 AND 金額 = 3))", no))
         Assert.Empty(ProgramErrors())
     End Sub
 
