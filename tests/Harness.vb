@@ -81,7 +81,8 @@ Public Module UI
         Dim ready As New ManualResetEvent(False)
         Dim t As New Thread(
             Sub()
-                AddHandler Application.ThreadException, Sub(s, e) Errors.Add(e.Exception)
+                ' Mono goes on sending paint and mouse messages to a closed window: those ObjectDisposedExceptions are not the program's.
+                AddHandler Application.ThreadException, Sub(s, e) If Not TypeOf e.Exception Is ObjectDisposedException Then Errors.Add(e.Exception)
                 host = New Control()
                 host.CreateControl()
                 Dim timer As New System.Windows.Forms.Timer() With {.Interval = 50}
