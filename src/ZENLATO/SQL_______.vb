@@ -145,12 +145,12 @@ Module SQL_採購系統管理
     End Sub
 
     ' 取得供應商基本資料
-    Friend Sub SQL_採購單申請_供應商資料表讀取()
+    Friend Sub SQL_採購單申請_供應商資料表讀取(Optional 供應商編號 As String = Nothing)
         Call ConnOpen()
         SQL1 = "SELECT      供應商資料表.名稱, 供應商資料表.公司電話1, 供應商資料表.公司電話2, 供應商資料表.傳真1, 供應商資料表.地址1, 供應商資料表.郵遞區號1, 供應商資料表.地址2, 供應商資料表.郵遞區號2, 
                             供應商資料表.統一編號, MJ付款方式.付款方式
                 FROM        供應商資料表 INNER JOIN MJ付款方式 ON 供應商資料表.付款方式 = MJ付款方式.編號
-                WHERE      (供應商資料表.編號 LIKE N'%" & SQL字串(採購單申請.供應商編號_cb.Text) & "%') AND (供應商資料表.停用 = 0 OR 供應商資料表.停用 IS NULL)
+                WHERE      (供應商資料表.編號 LIKE N'%" & SQL字串(If(供應商編號, 採購單申請.供應商編號_cb.Text)) & "%') AND (供應商資料表.停用 = 0 OR 供應商資料表.停用 IS NULL)
                 ORDER BY    名稱"
         Call CmdSet_For_dr()
     End Sub

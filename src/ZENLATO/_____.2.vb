@@ -196,7 +196,7 @@ Partial Public Class 物料資料庫
         Next
     End Sub
     Private Sub 供應商資料()
-        SQL_採購單申請_供應商資料表讀取()
+        SQL_採購單申請_供應商資料表讀取(供應商編號_cb.Text)
         ' If no supplier row is found, 供應商_tb keeps its previous text, but the material list is
         ' still reloaded.
         If dr.Read = True Then

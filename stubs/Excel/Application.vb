@@ -1,6 +1,7 @@
 ' Stands in for Microsoft Excel (the Excel.Application object and its workbooks, sheets and cells).
 ' Workbooks live in memory; each time the window would show or change state, every open workbook
 ' is written as an .xlsx file into the folder named by EXCEL_STANDIN_DIR, else the temp folder.
+' Workbooks.Open reads an .xlsx file's cell values into a new workbook.
 Imports System.IO
 Imports System.Runtime.InteropServices
 Imports ClosedXML.Excel
@@ -65,6 +66,10 @@ Public Class Application
         End Get
     End Property
 
+    Public Sub Quit()
+        Workbooks.List.Clear()
+    End Sub
+
     Public Function InchesToPoints(Inches As Double) As Double
         Return Inches * 72
     End Function
@@ -104,6 +109,23 @@ Public Class Workbooks
         Dim b As New Workbook(App, "Book" & List.Count + 1)
         List.Add(b)
         b.Activate()
+        Return b
+    End Function
+
+    ' Reads an .xlsx file's sheets and cell values into a new workbook; its first sheet is active.
+    Public Function Open(Filename As String) As Workbook
+        Dim b = Add()
+        b.Worksheets.List.Clear()
+        Using x As New XLWorkbook(Filename)
+            For Each w In x.Worksheets
+                Dim s As New Worksheet(b, w.Name)
+                For Each c In w.CellsUsed()
+                    s.Values((c.Address.RowNumber, c.Address.ColumnNumber)) = c.Value
+                Next
+                b.Worksheets.List.Add(s)
+            Next
+        End Using
+        b.Worksheets.List(0).Activate()
         Return b
     End Function
 End Class
