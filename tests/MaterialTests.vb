@@ -146,7 +146,13 @@ Public Class MaterialTests
         Assert.Equal("資料新增完畢 。", LastMessage())
         Assert.Equal("新增料", Stored("品名", expected))
         Assert.Equal(5.0, CDbl(Stored("成本", expected)))
-        Assert.True(Run(Function() f.物料清單_dgv.Enabled AndAlso Keys(f.物料清單_dgv).Contains(expected)))
+        Run(Sub()
+                ClickRow(f, expected)
+                f.品名_tb.Text = "新增料改"
+                f.單筆存檔_bt.PerformClick()
+            End Sub)
+        Assert.Equal("資料存檔完畢 。", LastMessage())
+        Assert.Equal("新增料改", Stored("品名", expected))
     End Sub
 
     <Fact>

@@ -24,11 +24,11 @@ Partial Public Class 物料資料庫
         xlApp = CreateObject("Excel.Application")
         xlBook = xlApp.Workbooks.Open(OpenFileDialog1.FileName)
         xlSheet = xlBook.Worksheets(1)
-        N = 4
-        Do Until xlSheet.Cells(N, 1).Value & xlSheet.Cells(N, 3).Value & "" = ""
+        Dim 列 = 4
+        Do Until xlSheet.Cells(列, 1).Value & xlSheet.Cells(列, 3).Value & "" = ""
             Dim v(10) As Object '料號, 頁碼, 品名, 成本, 售價, 件數, 尺寸, 材質, 備註, 最低庫存量, 停用
             For c = 0 To 10
-                v(c) = xlSheet.Cells(N, c + 1).Value
+                v(c) = xlSheet.Cells(列, c + 1).Value
             Next
             Dim 舊 As DataRow = 已存.Rows.Find(v(0) & "")
             料號_tb.Text = v(0) & ""
@@ -67,7 +67,7 @@ Partial Public Class 物料資料庫
             NU4 = 最低庫存量_nud.Value
             Call SQL_物料資料庫修改()
             conn.Close()
-            N = N + 1
+            列 += 1
         Loop
         xlApp.Quit()
         MsgBox("導入完成")
