@@ -26,10 +26,10 @@ Public Class PurchaseOrderTests
             Server.Exec("INSERT INTO 供應商資料表 (編號, 名稱, 簡稱, 公司電話1, 公司電話2, 傳真1, 地址1, 郵遞區號1, 地址2, 郵遞區號2, 統一編號, 付款方式, 停用)
                          VALUES (@p0, @p1, @p2, N'02-1111', N'02-2222', N'02-3333', N'甲路1號', N'100', N'乙路2號', N'200', N'11223344', N'PO1', 0)", s(0), s(1), s(2))
         Next
-        For Each m In {({"PO-M1", "P9-1", "PO螺絲", "FPO0000001"}), ({"PO-M2", "P9-2", "PO螺帽", "FPO0000001"}), ({"PO-M3", "P8-1", "PO墊片", "FPO0000001"}),
-                       ({"PO-M4", "P9-3", "PO墊圈", "FPO0000002"}), ({"PO-A1", "P7-1", "PO新料", "FPO0000001"})}
+        For Each m In {({"BO-M1", "P9-1", "PO螺絲", "FPO0000001"}), ({"BO-M2", "P9-2", "PO螺帽", "FPO0000001"}), ({"BO-M3", "P8-1", "PO墊片", "FPO0000001"}),
+                       ({"BO-M4", "P9-3", "PO墊圈", "FPO0000002"}), ({"BO-A1", "P7-1", "PO新料", "FPO0000001"})}
             Server.Exec("INSERT INTO 物料資料庫 (料號, 頁碼, 品名, 成本, 售價, 件數, 尺寸, 材質, 圖片編碼, 備註, 停用) VALUES (@p0, @p1, @p2, @p3, 0, 1, N'', N'', N'', N'', 0)",
-                        m(0), m(1), m(2), If(m(0) = "PO-A1", 0, 12))
+                        m(0), m(1), m(2), If(m(0) = "BO-A1", 0, 12))
             Server.Exec("INSERT INTO 供應商銷售物料明細 (廠商編號, 料號, 成本, 售價, 選擇) VALUES (@p0, @p1, 12, 0, 0)", m(3), m(0))
         Next
     End Sub
@@ -131,15 +131,15 @@ Public Class PurchaseOrderTests
     <Fact>
     Public Sub FiltersMaterialsBySupplierPageAndKeyword()
         Dim f = OpenScreen()
-        Dim 料號 = Function() f.物料檔案_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("料號").Value)).Where(Function(x) x.StartsWith("PO-")).ToArray()
+        Dim 料號 = Function() f.物料檔案_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("料號").Value)).Where(Function(x) x.StartsWith("BO-")).ToArray()
         Run(Sub()
                 f.指定廠商_ch.Checked = True
                 f.供應商_cb.SelectedIndex = f.供應商_cb.Items.IndexOf("PO甲商")
                 f.頁碼_cb.Text = "P9"
-                Assert.Equal({"PO-M2", "PO-M1"}, 料號())
+                Assert.Equal({"BO-M2", "BO-M1"}, 料號())
                 f.物料關鍵字_tb.Text = "螺帽"
                 Raise(f.物料關鍵字_tb, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-                Assert.Equal({"PO-M2"}, 料號())
+                Assert.Equal({"BO-M2"}, 料號())
             End Sub)
         Assert.Empty(ProgramErrors())
     End Sub
@@ -151,27 +151,27 @@ Public Class PurchaseOrderTests
         Run(Sub()
                 f.新增_bt.PerformClick()
                 f.供應商_cb.SelectedIndex = f.供應商_cb.Items.IndexOf("PO甲商")
-                Raise(f.物料檔案_dgv, "OnCellClick", New DataGridViewCellEventArgs(0, RowOf(f.物料檔案_dgv, "料號", "PO-A1")))
+                Raise(f.物料檔案_dgv, "OnCellClick", New DataGridViewCellEventArgs(0, RowOf(f.物料檔案_dgv, "料號", "BO-A1")))
                 f.採購金額_nud.Value = 25
                 f.申請數_nud.Value = 3
                 f.新增物料_bt.PerformClick()
                 no = f.單據編號_tb.Text
-                Raise(f.物料檔案_dgv, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, RowOf(f.物料檔案_dgv, "料號", "PO-M2")))
+                Raise(f.物料檔案_dgv, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, RowOf(f.物料檔案_dgv, "料號", "BO-M2")))
                 Assert.Equal(no, f.單據編號_tb.Text)
                 Assert.Equal(2, f.明細_dgv.Rows.Count)
                 Assert.Contains(no, f.彙總_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("單據編號").Value)))
             End Sub)
         Assert.Equal("資料新增完畢 。", LastMessage())
         Assert.Matches("^WD-" & Today.ToString("yyyyMMdd") & "-\d{3}$", no)
-        Assert.Equal(25.0, CDbl(Server.Scalar("SELECT 成本 FROM 物料資料庫 WHERE 料號 = N'PO-A1'")))
-        Assert.Equal(3, Number("SELECT 入庫 FROM 倉儲明細表 WHERE 單據編號 = @p0 AND 料號 = N'PO-A1' AND 金額 = 25 AND 入庫日期 = N''", no))
-        Assert.Equal(1, Number("SELECT 入庫 FROM 倉儲明細表 WHERE 單據編號 = @p0 AND 料號 = N'PO-M2'", no))
+        Assert.Equal(25.0, CDbl(Server.Scalar("SELECT 成本 FROM 物料資料庫 WHERE 料號 = N'BO-A1'")))
+        Assert.Equal(3, Number("SELECT 入庫 FROM 倉儲明細表 WHERE 單據編號 = @p0 AND 料號 = N'BO-A1' AND 金額 = 25 AND 入庫日期 = N''", no))
+        Assert.Equal(1, Number("SELECT 入庫 FROM 倉儲明細表 WHERE 單據編號 = @p0 AND 料號 = N'BO-M2'", no))
         Assert.Empty(ProgramErrors())
     End Sub
 
     <Fact>
     Public Sub ChangesExchangeRateOfEveryLine()
-        Order("WD-20260105-901", {"WD90000011", "PO-M1", 2, 10.0, ""}, {"WD90000012", "PO-M2", 4, 5.0, ""})
+        Order("WD-20260105-901", {"WD90000011", "BO-M1", 2, 10.0, ""}, {"WD90000012", "BO-M2", 4, 5.0, ""})
         Dim f = OpenScreen(costs:=True)
         ShowOrder(f, "WD-20260105-901")
         Run(Sub()
@@ -186,7 +186,7 @@ Public Class PurchaseOrderTests
 
     <Fact>
     Public Sub SavesLinesNotYetReceivedAndSkipsReceivedOnes()
-        Order("WD-20260105-902", {"WD90000021", "PO-M1", 2, 10.0, ""}, {"WD90000022", "PO-M2", 4, 5.0, "2026/01/10"})
+        Order("WD-20260105-902", {"WD90000021", "BO-M1", 2, 10.0, ""}, {"WD90000022", "BO-M2", 4, 5.0, "2026/01/10"})
         Dim f = OpenScreen()
         ShowOrder(f, "WD-20260105-902")
         Run(Sub()
@@ -206,7 +206,7 @@ Public Class PurchaseOrderTests
 
     <Fact>
     Public Sub CopiesOrderUnderNewNumber()
-        Order("WD-20260105-903", {"WD90000031", "PO-M1", 2, 10.0, ""}, {"WD90000032", "PO-M3", 6, 3.0, ""})
+        Order("WD-20260105-903", {"WD90000031", "BO-M1", 2, 10.0, ""}, {"WD90000032", "BO-M3", 6, 3.0, ""})
         Dim f = OpenScreen()
         ShowOrder(f, "WD-20260105-903")
         Dim no = Run(Function()
@@ -216,13 +216,13 @@ Public Class PurchaseOrderTests
         Assert.Equal("單據複製完畢 。", LastMessage())
         Assert.Matches("^WD-20260105-\d{3}$", no)
         Assert.NotEqual("WD-20260105-903", no)
-        Assert.Equal(2, Number("SELECT COUNT(*) FROM 倉儲明細表 WHERE 單據編號 = @p0 AND 入庫日期 = N'' AND ((料號 = N'PO-M1' AND 入庫 = 2 AND 金額 = 10) OR (料號 = N'PO-M3' AND 入庫 = 6 AND 金額 = 3))", no))
+        Assert.Equal(2, Number("SELECT COUNT(*) FROM 倉儲明細表 WHERE 單據編號 = @p0 AND 入庫日期 = N'' AND ((料號 = N'BO-M1' AND 入庫 = 2 AND 金額 = 10) OR (料號 = N'BO-M3' AND 入庫 = 6 AND 金額 = 3))", no))
         Assert.Empty(ProgramErrors())
     End Sub
 
     <Fact>
     Public Sub DeletesLineNotYetReceivedOnly()
-        Order("WD-20260105-904", {"WD90000041", "PO-M1", 2, 10.0, ""}, {"WD90000042", "PO-M2", 4, 5.0, "2026/01/10"})
+        Order("WD-20260105-904", {"WD90000041", "BO-M1", 2, 10.0, ""}, {"WD90000042", "BO-M2", 4, 5.0, "2026/01/10"})
         Dim f = OpenScreen()
         ShowOrder(f, "WD-20260105-904")
         Run(Sub()
@@ -241,7 +241,7 @@ Public Class PurchaseOrderTests
 
     <Fact>
     Public Sub SwitchesBetweenOpenAndFullyReceivedOrders()
-        Order("WD-20260105-905", {"WD90000051", "PO-M1", 2, 10.0, "2026/01/10"})
+        Order("WD-20260105-905", {"WD90000051", "BO-M1", 2, 10.0, "2026/01/10"})
         Dim f = OpenScreen()
         Dim listed = Function() f.彙總_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("單據編號").Value)).ToList()
         Run(Sub()
@@ -257,7 +257,7 @@ Public Class PurchaseOrderTests
 
     <Fact>
     Public Sub PrintsOrderToProtectedSheet()
-        Order("WD-20260105-906", {"WD90000061", "PO-M1", 2, 10.0, ""}, {"WD90000062", "PO-M2", 4, 5.0, ""})
+        Order("WD-20260105-906", {"WD90000061", "BO-M1", 2, 10.0, ""}, {"WD90000062", "BO-M2", 4, 5.0, ""})
         Dim f = OpenScreen()
         ShowOrder(f, "WD-20260105-906")
         Run(Sub() f.列印採購單_bt.PerformClick())
@@ -269,7 +269,7 @@ Public Class PurchaseOrderTests
             Assert.Equal("採購甲有限公司", s.Cell("B7").GetString())
             Assert.Equal("郵號2 : ", s.Cell("A9").GetString())
             Assert.Equal("200", s.Cell("B9").GetString())
-            Assert.Equal({"PO-M1", "PO-M2"}, {s.Cell("B12").GetString(), s.Cell("B13").GetString()})
+            Assert.Equal({"BO-M1", "BO-M2"}, {s.Cell("B12").GetString(), s.Cell("B13").GetString()})
             Assert.Equal("F13*G13*H13", s.Cell("I13").FormulaA1)
             Assert.Equal("SUM(I12:I13)", s.Cell("I14").FormulaA1)
             Assert.Equal("系統管理員", s.Cell("J15").GetString())
@@ -279,7 +279,7 @@ Public Class PurchaseOrderTests
 
     <Fact>
     Public Sub PrintsLabelsThroughLabelScreen()
-        Order("WD-20260105-907", {"WD90000071", "PO-M3", 2, 10.0, ""})
+        Order("WD-20260105-907", {"WD90000071", "BO-M3", 2, 10.0, ""})
         Dim f = OpenScreen()
         ShowOrder(f, "WD-20260105-907")
         Run(Sub()
@@ -288,8 +288,8 @@ Public Class PurchaseOrderTests
             End Sub)
         Assert.Equal("列印完成。", LastMessage())
         Using b = NewestWorkbook()
-            Dim s = b.Worksheet("PO-M3")
-            Assert.Equal({"採購訂貨單-入庫", "WD-20260105-907", "PO-M3", "2"}, {s.Cell("A2").GetString(), s.Cell("B3").GetString(), s.Cell("B4").GetString(), s.Cell("C4").GetString()})
+            Dim s = b.Worksheet("BO-M3")
+            Assert.Equal({"採購訂貨單-入庫", "WD-20260105-907", "BO-M3", "2"}, {s.Cell("A2").GetString(), s.Cell("B3").GetString(), s.Cell("B4").GetString(), s.Cell("C4").GetString()})
             Assert.Equal("PO墊片", s.Cell("B14").GetString())
         End Using
         Assert.Empty(ProgramErrors())
@@ -306,7 +306,7 @@ Public Class PurchaseOrderTests
                 f.申請數_nud.Value = 1
                 f.新增物料_bt.PerformClick()
                 said.Add(LastMessage())
-                Raise(f.物料檔案_dgv, "OnCellClick", New DataGridViewCellEventArgs(0, RowOf(f.物料檔案_dgv, "料號", "PO-M1")))
+                Raise(f.物料檔案_dgv, "OnCellClick", New DataGridViewCellEventArgs(0, RowOf(f.物料檔案_dgv, "料號", "BO-M1")))
                 f.新增物料_bt.PerformClick()
                 said.Add(LastMessage())
                 f.供應商_cb.SelectedIndex = f.供應商_cb.Items.IndexOf("PO甲商")
