@@ -589,6 +589,7 @@ Partial Class 銷售退貨清單
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1249, 611)
+        Me.ContextMenuStrip = Me.ContextMenuStrip1
         Me.Controls.Add(Me.單號查詢_bt)
         Me.Controls.Add(Me.列印產品標籤_bt)
         Me.Controls.Add(Me.列印退貨單_bt)

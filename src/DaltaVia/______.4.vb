@@ -224,6 +224,11 @@ Public Class 銷售退貨清單
         Set_銷售清單() '彙總清單更新
     End Sub
 
+    ' The main window hid its flow panel when it opened this screen; closing shows it again.
+    Private Sub 介面關閉_Closed(sender As Object, e As EventArgs) Handles Me.Closed
+        MyModule1.虛擬桌面開啟()
+    End Sub
+
     ''' <summary>
     ''' Header clicks give RowIndex -1 and are ignored. Setting 客戶編號_cb.Text can raise its
     ''' SelectedIndexChanged, which syncs 客戶_cb and loads customer data before the detail grid is

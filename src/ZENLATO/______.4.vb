@@ -3,7 +3,7 @@ Partial Public Class 採購退賀清單
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles 列印產品標籤_bt.Click
 
         ' An empty document number stops here, leaving the shared print values unchanged and the
         ' label dialog closed.

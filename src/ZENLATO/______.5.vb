@@ -219,14 +219,14 @@ Public Class 列印_出貨單
                 ' the next item overwrites that cell in column B. Only the mark under the last
                 ' item survives, and none is written when exactly ten remain.
                 If N3 < 10 Then xlSheet.Cells(N + 12 + N2 + 1, 2) = "（以下空白）"
-                If N3 > 10 Then N3 -= 10
                 N5 += 1
             Next
+            If N3 > 10 Then N3 -= 10
 
             ' Formatting is applied after the values are written and uses the row offset of the
             ' page just filled.
             BB(xlApp, xlSheet)
-            N2 = 27
+            N2 += 27
         Next
         ' An empty string clears any print area so the whole used range prints.
         xlSheet.PageSetup.PrintArea = ""
