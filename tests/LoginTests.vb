@@ -91,7 +91,7 @@ Public Class LoginTests
     Public Sub ProgramSqlThroughTheStandIn()
         Login()
         Server.Exec("INSERT INTO 倉儲明細表 (資料流水號) VALUES (@p0), (@p1)", "ZZLT0002", "ZZLT0001")
-        Server.Exec("INSERT INTO 物料資料庫 (料號, 頁碼, 停用) VALUES (@p0, @p1, 0), (@p2, @p3, 0), (@p4, @p5, 0)", "LT-P1", "LTA-1", "LT-P2", "LTA-2", "LT-P3", "LTB")
+        Server.Exec("INSERT INTO 物料資料庫 (料號, 頁碼, 停用, 成本, 售價) VALUES (@p0, @p1, 0, 0, 0), (@p2, @p3, 0, 0, 0), (@p4, @p5, 0, 0, 0)", "LT-P1", "LTA-1", "LT-P2", "LTA-2", "LT-P3", "LTB")
         Server.Exec("INSERT INTO 客戶資料表 (編號, 簡稱) VALUES (@p0, @p1)", "LTC1", "LT客戶")
         Server.Exec("INSERT INTO 訂單控制表 (訂單流水號, 客戶編號, 公司編號) VALUES (@p0, @p1, @p2)", "LTO1", "LTC1", "LTCO")
         Server.Exec("INSERT INTO 訂單明細表 (資料流水號, 訂單流水號, 料號, 出貨情況) VALUES (@p0, @p1, @p2, @p3)", "LTD1", "LTO1", "LT-P1", "")

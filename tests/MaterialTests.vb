@@ -27,6 +27,7 @@ Public Class MaterialTests
     End Sub
 
     Private Shared Function Screen() As 物料資料庫
+        Run(Sub() PA = "") ' the list filters on the shared keyword PA, which other screens' keyword searches leave set
         Dim s = Open(Of 物料資料庫)(Function(m) m.物料資料庫_bt)
         Pump(800)
         Return s

@@ -19,20 +19,20 @@ Public Class MiscScreensTests
 
     <Fact>
     Public Sub RetailRecordsListEditSaveRefresh()
-        Server.Exec("INSERT INTO 零售客戶記錄表 (零售流水號, 客戶名稱, 電話, 送貨地址) VALUES (@p0, @p1, @p2, @p3)", "RT-0001", "王小姐", "02-1111", "台中市一路1號")
+        Server.Exec("INSERT INTO 零售客戶記錄表 (零售流水號, 客戶名稱, 電話, 送貨地址) VALUES (@p0, @p1, @p2, @p3)", "AT-0001", "王小姐", "02-1111", "台中市一路1號")
         Dim f = Open(Of 零售客戶記錄表)(Function(m) m.零售客戶記錄表_bt)
         Run(Sub()
-                ClickRow(f.零售清單_tb, "零售流水號", "RT-0001")
+                ClickRow(f.零售清單_tb, "零售流水號", "AT-0001")
                 Assert.Equal("王小姐", f.客戶_tb.Text)
                 Assert.Equal("台中市一路1號", f.送貨地址_tb.Text)
                 f.電話_tb.Text = "02-2222"
                 f.修改存檔_bt.PerformClick()
             End Sub)
         Assert.Equal("資料存檔完畢 。", LastMessage())
-        Assert.Equal("02-2222", Server.Scalar("SELECT 電話 FROM 零售客戶記錄表 WHERE 零售流水號 = @p0", "RT-0001"))
-        Server.Exec("INSERT INTO 零售客戶記錄表 (零售流水號, 客戶名稱) VALUES (@p0, @p1)", "RT-0002", "李先生")
+        Assert.Equal("02-2222", Server.Scalar("SELECT 電話 FROM 零售客戶記錄表 WHERE 零售流水號 = @p0", "AT-0001"))
+        Server.Exec("INSERT INTO 零售客戶記錄表 (零售流水號, 客戶名稱) VALUES (@p0, @p1)", "AT-0002", "李先生")
         Run(Sub() f.ContextMenuStrip.Items(0).PerformClick())
-        Run(Sub() Assert.Equal("RT-0002", f.零售清單_tb.Rows(0).Cells("零售流水號").Value))
+        Run(Sub() Assert.Equal("AT-0002", f.零售清單_tb.Rows(0).Cells("零售流水號").Value))
         Close(f)
     End Sub
 
