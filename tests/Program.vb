@@ -22,7 +22,7 @@ End Module
 Public Module Screens
     ''' <summary>Clicks a place of the main window (a flow-panel button) and returns the screen it opened.</summary>
     Public Function Open(Of T As Form)(place As Func(Of ZENLATO.ZENLATO, Button)) As T
-        Dim main = My.MyProject.Forms.ZENLATO
+        Dim main = Run(Function() My.MyProject.Forms.ZENLATO)
         If Not main.Visible Then main = Login()
         Run(Sub() place(main).PerformClick())
         Pump(300)

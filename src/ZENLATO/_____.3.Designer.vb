@@ -497,6 +497,7 @@ Partial Class 維修單申請
         Me.維修出庫_tb.Name = "維修出庫_tb"
         Me.維修出庫_tb.Size = New System.Drawing.Size(75, 22)
         Me.維修出庫_tb.TabIndex = 44
+        Me.維修出庫_tb.Text = "維修出庫"
         '
         'Label22
         '

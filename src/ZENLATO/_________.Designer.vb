@@ -41,7 +41,7 @@ Partial Class 列印_產品標籤介面
         'CheckBox2
         '
         Me.CheckBox2.AutoSize = True
-        Me.CheckBox2.Location = New System.Drawing.Point(-36, -132)
+        Me.CheckBox2.Location = New System.Drawing.Point(117, 0)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(134, 20)
         Me.CheckBox2.TabIndex = 1167
@@ -51,7 +51,7 @@ Partial Class 列印_產品標籤介面
         'CheckBox1
         '
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Location = New System.Drawing.Point(-153, -132)
+        Me.CheckBox1.Location = New System.Drawing.Point(0, 0)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(110, 20)
         Me.CheckBox1.TabIndex = 1166
@@ -69,7 +69,7 @@ Partial Class 列印_產品標籤介面
         '
         Me.Button1.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Button1.ForeColor = System.Drawing.Color.Red
-        Me.Button1.Location = New System.Drawing.Point(-20, -111)
+        Me.Button1.Location = New System.Drawing.Point(133, 21)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(110, 54)
         Me.Button1.TabIndex = 1164
@@ -80,7 +80,7 @@ Partial Class 列印_產品標籤介面
         '
         Me.Button11.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Button11.ForeColor = System.Drawing.Color.Blue
-        Me.Button11.Location = New System.Drawing.Point(-153, -111)
+        Me.Button11.Location = New System.Drawing.Point(0, 21)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(110, 54)
         Me.Button11.TabIndex = 1163
@@ -90,7 +90,7 @@ Partial Class 列印_產品標籤介面
         'CheckBox3
         '
         Me.CheckBox3.AutoSize = True
-        Me.CheckBox3.Location = New System.Drawing.Point(117, 0)
+        Me.CheckBox3.Location = New System.Drawing.Point(-36, -132)
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(134, 20)
         Me.CheckBox3.TabIndex = 1173
@@ -100,7 +100,7 @@ Partial Class 列印_產品標籤介面
         'CheckBox4
         '
         Me.CheckBox4.AutoSize = True
-        Me.CheckBox4.Location = New System.Drawing.Point(0, 0)
+        Me.CheckBox4.Location = New System.Drawing.Point(-153, -132)
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(110, 20)
         Me.CheckBox4.TabIndex = 1172
@@ -118,7 +118,7 @@ Partial Class 列印_產品標籤介面
         '
         Me.Button2.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Button2.ForeColor = System.Drawing.Color.Red
-        Me.Button2.Location = New System.Drawing.Point(133, 21)
+        Me.Button2.Location = New System.Drawing.Point(-20, -111)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(110, 54)
         Me.Button2.TabIndex = 1170
@@ -129,7 +129,7 @@ Partial Class 列印_產品標籤介面
         '
         Me.Button3.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Button3.ForeColor = System.Drawing.Color.Blue
-        Me.Button3.Location = New System.Drawing.Point(0, 21)
+        Me.Button3.Location = New System.Drawing.Point(-153, -111)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(110, 54)
         Me.Button3.TabIndex = 1169
