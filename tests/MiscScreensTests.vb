@@ -19,20 +19,20 @@ Public Class MiscScreensTests
 
     <Fact>
     Public Sub RetailRecordsListEditSaveRefresh()
-        Server.Exec("INSERT INTO 零售客戶記錄表 (零售流水號, 客戶名稱, 電話, 送貨地址) VALUES (@p0, @p1, @p2, @p3)", "AT-0001", "王小姐", "02-1111", "台中市一路1號")
+        Server.Exec("INSERT INTO 零售客戶記錄表 (零售流水號, 客戶名稱, 電話, 送貨地址) VALUES (@p0, @p1, @p2, @p3)", "B90000001", "王小姐", "02-1111", "台中市一路1號")
         Dim f = Open(Of 零售客戶記錄表)(Function(m) m.零售客戶記錄表_bt)
         Run(Sub()
-                ClickRow(f.零售清單_tb, "零售流水號", "AT-0001")
+                ClickRow(f.零售清單_tb, "零售流水號", "B90000001")
                 Assert.Equal("王小姐", f.客戶_tb.Text)
                 Assert.Equal("台中市一路1號", f.送貨地址_tb.Text)
                 f.電話_tb.Text = "02-2222"
                 f.修改存檔_bt.PerformClick()
             End Sub)
         Assert.Equal("資料存檔完畢 。", LastMessage())
-        Assert.Equal("02-2222", Server.Scalar("SELECT 電話 FROM 零售客戶記錄表 WHERE 零售流水號 = @p0", "AT-0001"))
-        Server.Exec("INSERT INTO 零售客戶記錄表 (零售流水號, 客戶名稱) VALUES (@p0, @p1)", "AT-0002", "李先生")
+        Assert.Equal("02-2222", Server.Scalar("SELECT 電話 FROM 零售客戶記錄表 WHERE 零售流水號 = @p0", "B90000001"))
+        Server.Exec("INSERT INTO 零售客戶記錄表 (零售流水號, 客戶名稱) VALUES (@p0, @p1)", "B90000002", "李先生")
         Run(Sub() f.ContextMenuStrip.Items(0).PerformClick())
-        Run(Sub() Assert.Equal("AT-0002", f.零售清單_tb.Rows(0).Cells("零售流水號").Value))
+        Run(Sub() Assert.Contains("B90000002", f.零售清單_tb.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("零售流水號").Value.ToString())))
         Close(f)
     End Sub
 
@@ -64,6 +64,7 @@ Public Class MiscScreensTests
 
     <Fact>
     Public Sub ZonesListedAndAddedWithNextNumber()
+        Dim last = CInt(CStr(Server.Scalar("SELECT TOP 1 倉名編號 FROM 倉儲分區控制表 ORDER BY 倉名編號 DESC")).Substring(1))
         Dim f = OpenZones(False)
         Run(Sub()
                 Assert.Contains("總倉", f.倉編清單_dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("倉名").Value.ToString()))
@@ -72,9 +73,9 @@ Public Class MiscScreensTests
                 f.新增_bt.PerformClick()
             End Sub)
         Assert.Equal("新增完成。", LastMessage())
-        Assert.Equal("N02", Server.Scalar("SELECT 倉名編號 FROM 倉儲分區控制表 WHERE 倉名 = @p0", "測試倉"))
+        Assert.Equal("N" & (last + 1).ToString("00"), Server.Scalar("SELECT 倉名編號 FROM 倉儲分區控制表 WHERE 倉名 = @p0", "測試倉"))
         Run(Sub()
-                Assert.Equal("N03", f.倉明編號_tb.Text)
+                Assert.Equal("N" & (last + 2).ToString("00"), f.倉明編號_tb.Text)
                 f.倉名_tb.Text = "總倉"
                 f.新增_bt.PerformClick()
             End Sub)

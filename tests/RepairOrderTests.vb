@@ -19,7 +19,7 @@ Public Class RepairOrderTests
         Server.Exec("INSERT INTO MJ付款方式 (編號, 付款方式) VALUES (@p0, N'月結')", "PAY" & key)
         Server.Exec("INSERT INTO 客戶資料表 (編號, 店名, 簡稱, 送貨地址, 聯絡人, 電話, 統編, 付款方式) VALUES (@p0, @p1, @p2, N'台中市修理路5號', N'王先生', N'04-5555', N'11223344', @p3)",
                     "CU-" & key, "店" & key, "客" & key, "PAY" & key)
-        Server.Exec("INSERT INTO 物料資料庫 (料號, 頁碼, 品名, 尺寸, 材質, 售價, 停用) VALUES (@p0, @p1, @p2, N'10x10', N'鐵', 150, 0)", "M-" & key, page, "品" & key)
+        Server.Exec("INSERT INTO 物料資料庫 (料號, 頁碼, 品名, 尺寸, 材質, 成本, 售價, 停用) VALUES (@p0, @p1, @p2, N'10x10', N'鐵', 0, 150, 0)", "M-" & key, page, "品" & key)
         Server.Exec("INSERT INTO 倉儲明細表 (資料流水號, 單據編號, 供應商編號, 料號, 金額, 匯率, 入庫, 出庫, 狀態, 入庫日期, 出庫日期, 倉儲作業, 公司編號, 倉名編號) VALUES (@p0, @p1, N'FI00000000', @p2, 100, 1, 10, 0, N'採購入庫', N'2026/01/01', N'', N'Y', @p3, @p4)",
                     "ST" & Interlocked.Increment(Serial).ToString("00000000"), "PO-" & key, "M-" & key, c, warehouse)
     End Sub

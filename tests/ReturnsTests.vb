@@ -122,7 +122,7 @@ Public Class ReturnsTests
         Part("KT-S1", "螺帽")
         Line("SRT-1", "SRT-DOC1", "KT-S1", 0, -2, "銷售出庫", "FI00000000", "CU-RT1")
         Line("SRT-2", "SRT-DOC2", "KT-S1", 0, -1, "銷售出庫", "FI00000000", "CI00000000")
-        Retail("A0-SRT", "王小明", "SRT-DOC2")
+        Retail("B80000001", "王小明", "SRT-DOC2")
         Dim f = Open(Of 銷售退貨清單)(Function(m) m.銷售退貨清單_bt)
         Pump(300)
         Run(Sub() f.列印退貨單_bt.PerformClick())
@@ -217,7 +217,7 @@ Public Class ReturnsTests
         For i = 1 To 21
             Line("SH-W" & i, "SH-DOC2", "KH-P3", 0, 1, "銷售出庫", "FI00000000", "CI00000000")
         Next
-        Retail("A0-SH", "林小姐", "SH-DOC2")
+        Retail("B80000002", "林小姐", "SH-DOC2")
         Dim f = OpenShippingPrint("SH-DOC2")
         Run(Sub()
                 Assert.Equal("林小姐", f.客戶聯絡人_tb.Text)
