@@ -9,6 +9,7 @@ Public Module Program
         Return Run(Function()
                        Dim main = My.MyProject.Forms.ZENLATO
                        If main.Visible Then main.Close()
+                       My.MyProject.Forms.網段 = Nothing ' Mono raises no second Shown on a form shown before: 網段 probes and closes there
                        Dim f = My.MyProject.Forms.LoginForm1
                        f.Show()
                        f.使用者帳號_cb.Text = account
@@ -22,7 +23,7 @@ End Module
 Public Module Screens
     ''' <summary>Clicks a place of the main window (a flow-panel button) and returns the screen it opened.</summary>
     Public Function Open(Of T As Form)(place As Func(Of ZENLATO.ZENLATO, Button)) As T
-        Dim main = My.MyProject.Forms.ZENLATO
+        Dim main = Run(Function() My.MyProject.Forms.ZENLATO)
         If Not main.Visible Then main = Login()
         Run(Sub() place(main).PerformClick())
         Pump(300)

@@ -46,6 +46,10 @@ Public Class 系統執行檔版本管理
 
     End Sub
 
+    Private Sub 介面關閉_Closed(sender As Object, e As EventArgs) Handles Me.Closed
+        MyModule1.虛擬桌面開啟()
+    End Sub
+
     Private Sub Button14_Click(sender As Object, e As EventArgs) Handles 讀取資料夾路徑_bt.Click
 
 
