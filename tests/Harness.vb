@@ -95,7 +95,14 @@ Public Module UI
         t.Start()
         ready.WaitOne()
         ' Windows left open are disposed on their thread: Mono's finalizers fail on them once the display is gone.
-        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() host.Invoke(Sub() Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(f) f.Dispose()))
+        AddHandler AppDomain.CurrentDomain.DomainUnload,
+            Sub() host.Invoke(Sub()
+                                  Dim forms = My.MyProject.Forms ' the program's default instances, hidden ones too
+                                  Dim kept = forms.GetType().GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Select(Function(x) TryCast(x.GetValue(forms), Form))
+                                  For Each f In Application.OpenForms.Cast(Of Form)().Concat(kept).Where(Function(x) x IsNot Nothing).Distinct().ToList()
+                                      f.Dispose()
+                                  Next
+                              End Sub)
     End Sub
 
     Public Sub Run(a As Action)
