@@ -6,6 +6,7 @@ Imports System.IO
 Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+<Assembly: TestCollectionOrderer("ByName", "Tests")>
 
 Public Module Repo
     Public ReadOnly Root As String = FindRoot()
@@ -153,3 +154,16 @@ Public Module UI
         Next
     End Sub
 End Module
+
+''' <summary>
+''' Runs the test classes in one fixed order, so that every run meets the shared database in the same state
+''' (RepairOrderTests still depends on running before rows some other classes leave).
+''' </summary>
+Public Class ByName
+    Implements ITestCollectionOrderer
+
+    Public Function OrderTestCollections(collections As IEnumerable(Of Abstractions.ITestCollection)) As IEnumerable(Of Abstractions.ITestCollection) Implements ITestCollectionOrderer.OrderTestCollections
+        Dim order = {"RepairOrderTests", "PurchaseOrderTests", "ReturnsTests", "SettingsTests", "MaterialTests", "MiscScreensTests", "ChequeTests", "LoginTests"}
+        Return collections.OrderBy(Function(c) Array.FindIndex(order, Function(n) c.DisplayName.EndsWith(" " & n)))
+    End Function
+End Class
