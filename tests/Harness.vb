@@ -6,7 +6,7 @@ Imports System.IO
 Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-<Assembly: TestCollectionOrderer("ByName", "Tests")>
+<Assembly: TestCollectionOrderer("FixedOrder", "Tests")>
 
 Public Module Repo
     Public ReadOnly Root As String = FindRoot()
@@ -159,7 +159,7 @@ End Module
 ''' Runs the test classes in one fixed order, so that every run meets the shared database in the same state
 ''' (RepairOrderTests still depends on running before rows some other classes leave).
 ''' </summary>
-Public Class ByName
+Public Class FixedOrder
     Implements ITestCollectionOrderer
 
     Public Function OrderTestCollections(collections As IEnumerable(Of Abstractions.ITestCollection)) As IEnumerable(Of Abstractions.ITestCollection) Implements ITestCollectionOrderer.OrderTestCollections
