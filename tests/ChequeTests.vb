@@ -64,10 +64,9 @@ Public Class ChequeTests
         Return String.Join(" ", {"會計科目", "零用金", "支票數", "託收已付日"}.Select(Function(c) Server.Scalar("SELECT " & c & " FROM 營運成本明細表 WHERE 流水號 = @p0 AND 狀態 = N'轉現'", no)))
     End Function
 
-    ' Asserts the handlers threw nothing and closes the screen. Mono later sends the closed window messages that
-    ' throw ObjectDisposedException into the message loop: those are left out.
+    ' Asserts the handlers threw nothing and closes the screen.
     Private Sub Done()
-        Dim thrown = Run(Function() Errors.Skip(n).Where(Function(e) Not (TypeOf e Is ObjectDisposedException AndAlso e.StackTrace.Contains("Control.WndProc"))).ToList())
+        Dim thrown = Run(Function() Errors.Skip(n).ToList())
         If f IsNot Nothing Then Close(f)
         Assert.Empty(thrown)
     End Sub

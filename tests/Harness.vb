@@ -54,6 +54,14 @@ Public Module Server
         End Using
     End Function
 
+    ''' <summary>A user of the program holding the rights CC{n} whose numbers n are given, none else.</summary>
+    Public Sub AddUser(name As String, account As String, password As String, ParamArray rights() As Integer)
+        Dim n = Enumerable.Range(0, 權限數量 + 1)
+        Exec("INSERT INTO 使用者權限管理表 (姓名, 帳號, 密碼, " & String.Join(", ", n.Select(Function(i) "CC" & i.ToString("00"))) &
+             ") VALUES (@p0, @p1, @p2, " & String.Join(", ", n.Select(Function(i) "@p" & (i + 3))) & ")",
+             New Object() {name, account, password}.Concat(n.Select(Function(i) CObj(rights.Contains(i)))).ToArray())
+    End Sub
+
     Public Function Scalar(sql As String, ParamArray values() As Object) As Object
         Using c As New SqlConnection(ConnectionString), cmd As New SqlCommand(sql, c)
             For i = 0 To values.Length - 1
@@ -82,8 +90,7 @@ Public Module UI
         Dim ready As New ManualResetEvent(False)
         Dim t As New Thread(
             Sub()
-                ' Mono goes on sending paint and mouse messages to a closed window: those ObjectDisposedExceptions are not the program's.
-                AddHandler Application.ThreadException, Sub(s, e) If Not TypeOf e.Exception Is ObjectDisposedException Then Errors.Add(e.Exception)
+                AddHandler Application.ThreadException, Sub(s, e) Errors.Add(e.Exception)
                 host = New Control()
                 host.CreateControl()
                 Dim timer As New System.Windows.Forms.Timer() With {.Interval = 50}

@@ -33,13 +33,6 @@ Public Class LoginTests
                    End Function)
     End Function
 
-    Private Shared Sub AddUser(account As String, ParamArray flagsOn() As Integer)
-        Dim n = Enumerable.Range(0, 60)
-        Server.Exec("INSERT INTO 使用者權限管理表 (姓名, 帳號, 密碼, " & String.Join(", ", n.Select(Function(i) "CC" & i.ToString("00"))) &
-                    ") VALUES (@p0, @p0, @p1, " & String.Join(", ", n.Select(Function(i) "@p" & (i + 2))) & ")",
-                    New Object() {account, "pw"}.Concat(n.Select(Function(i) CObj(flagsOn.Contains(i)))).ToArray())
-    End Sub
-
     <Fact>
     Public Sub AdministratorReachesMainWindowWithCompanies()
         Dim f = ShowLogin()
@@ -61,7 +54,7 @@ Public Class LoginTests
 
     <Fact>
     Public Sub FlagsOffDisableMenuItemsAndButtons()
-        AddUser("lt_flags", 13, 14)
+        AddUser("lt_flags", "lt_flags", "pw", 13, 14)
         Try
             Assert.True(Enter(ShowLogin(), "lt_flags", "pw"), String.Join(" | ", Messages))
             Run(Sub()
@@ -197,7 +190,7 @@ Public Class LoginTests
 
     <Fact>
     Public Sub OnlyZ12345MayDeclineTheUpdateAndLogIn()
-        AddUser("z12345", Enumerable.Range(0, 60).ToArray())
+        AddUser("z12345", "z12345", "pw", Enumerable.Range(0, 權限數量 + 1).ToArray())
         WithNewVersion(Sub(dir)
                            Answers.Enqueue(DialogResult.Cancel)
                            Dim f = ShowLogin()

@@ -14,10 +14,9 @@ Public Class MaterialTests
         errorsBefore = Errors.Count
     End Sub
 
-    ' Closes the screen. Its handlers must have thrown nothing; Mono's mouse moves to closed windows throw
-    ' ObjectDisposedException into the message loop: those are left out.
+    ' Closes the screen. Its handlers must have thrown nothing.
     Public Sub Dispose() Implements IDisposable.Dispose
-        Dim thrown = Run(Function() Errors.Skip(errorsBefore).Where(Function(e) Not (TypeOf e Is ObjectDisposedException AndAlso e.StackTrace.Contains("Control.WndProc"))).ToList())
+        Dim thrown = Run(Function() Errors.Skip(errorsBefore).ToList())
         If f IsNot Nothing Then Close(f)
         Assert.Empty(thrown)
     End Sub

@@ -40,8 +40,7 @@ Public Class MiscScreensTests
     Private Shared Function OpenZones(asWang As Boolean) As 倉儲分區控制表
         If asWang Then
             If CInt(Server.Scalar("SELECT COUNT(*) FROM 使用者權限管理表 WHERE 帳號 = @p0", "wdm")) = 0 Then
-                Server.Exec("INSERT INTO 使用者權限管理表 (姓名, 帳號, 密碼, " & String.Join(", ", Enumerable.Range(0, 60).Select(Function(i) "CC" & i.ToString("00"))) &
-                            ") VALUES (@p0, @p1, @p2" & String.Concat(Enumerable.Repeat(", 1", 60)) & ")", "王大明", "wdm", "5678")
+                AddUser("王大明", "wdm", "5678", Enumerable.Range(0, 權限數量 + 1).ToArray())
             End If
             Login("wdm", "5678")
         Else

@@ -10,13 +10,11 @@ Public Class PurchaseOrderTests
         Errors.Clear()
     End Sub
 
-    ' Closes the screen as the user does. The login loads permissions CC00 to CC59; CC(60), the cost
-    ' permission the screen asks for, is set by OpenScreen for a test that needs it.
+    ' Closes the screen as the user does.
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f In Run(Function() Application.OpenForms.OfType(Of 採購單申請)().ToList())
             Close(f)
         Next
-        全域變數.CC(60) = False
     End Sub
 
     Shared Sub New()
@@ -43,8 +41,9 @@ Public Class PurchaseOrderTests
         Next
     End Sub
 
-    Private Shared Function OpenScreen(Optional costs As Boolean = False) As 採購單申請
-        全域變數.CC(60) = costs
+    ' The screen opened by the administrator (who holds the cost right CC60) or by another account.
+    Private Shared Function OpenScreen(Optional account As String = "admin", Optional password As String = "1234") As 採購單申請
+        If Run(Function() 全域變數.gUserName) <> CStr(Server.Scalar("SELECT 姓名 FROM 使用者權限管理表 WHERE 帳號 = @p0", account)) Then Login(account, password)
         Dim f = Open(Of 採購單申請)(Function(m) m.採購單申請_bt)
         Pump(300)
         Return f
@@ -82,11 +81,6 @@ Public Class PurchaseOrderTests
         Return New XLWorkbook(dir.GetFiles("*.xlsx").OrderBy(Function(x) x.LastWriteTimeUtc).Last().FullName)
     End Function
 
-    ' Exceptions from the program's handlers; those of Mono sending window messages to a closed screen are left out.
-    Private Shared Function ProgramErrors() As IEnumerable(Of Exception)
-        Return Errors.Where(Function(e) Not (TypeOf e Is ObjectDisposedException AndAlso e.StackTrace.Contains("Control.WndProc")))
-    End Function
-
     Private Shared Function Number(sql As String, ParamArray values() As Object) As Integer
         Return CInt(Server.Scalar(sql, values))
     End Function
@@ -102,7 +96,7 @@ Public Class PurchaseOrderTests
                 Assert.Equal("採購甲有限公司", f.供應商_tb.Text)
                 Assert.Equal("月結30天", f.付款方式_tb.Text)
             End Sub)
-        Assert.Empty(ProgramErrors())
+        Assert.Empty(Errors)
     End Sub
 
     <Fact>
@@ -125,7 +119,7 @@ Public Class PurchaseOrderTests
                 Assert.Equal("FPO0000002", f.供應商編號_cb.Text)
                 Assert.Equal("採購乙有限公司", f.供應商_tb.Text)
             End Sub)
-        Assert.Empty(ProgramErrors())
+        Assert.Empty(Errors)
     End Sub
 
     <Fact>
@@ -141,12 +135,12 @@ Public Class PurchaseOrderTests
                 Raise(f.物料關鍵字_tb, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                 Assert.Equal({"BO-M2"}, 料號())
             End Sub)
-        Assert.Empty(ProgramErrors())
+        Assert.Empty(Errors)
     End Sub
 
     <Fact>
     Public Sub AddsMaterialLinesToNewOrderAndSetsZeroCost()
-        Dim f = OpenScreen(costs:=True)
+        Dim f = OpenScreen()
         Dim no As String = Nothing
         Run(Sub()
                 f.新增_bt.PerformClick()
@@ -166,22 +160,34 @@ Public Class PurchaseOrderTests
         Assert.Equal(25.0, CDbl(Server.Scalar("SELECT 成本 FROM 物料資料庫 WHERE 料號 = N'BO-A1'")))
         Assert.Equal(3, Number("SELECT 入庫 FROM 倉儲明細表 WHERE 單據編號 = @p0 AND 料號 = N'BO-A1' AND 金額 = 25 AND 入庫日期 = N''", no))
         Assert.Equal(1, Number("SELECT 入庫 FROM 倉儲明細表 WHERE 單據編號 = @p0 AND 料號 = N'BO-M2'", no))
-        Assert.Empty(ProgramErrors())
+        Assert.Empty(Errors)
     End Sub
 
     <Fact>
     Public Sub ChangesExchangeRateOfEveryLine()
         Order("WD-20260105-901", {"WD90000011", "BO-M1", 2, 10.0, ""}, {"WD90000012", "BO-M2", 4, 5.0, ""})
-        Dim f = OpenScreen(costs:=True)
+        Dim f = OpenScreen()
         ShowOrder(f, "WD-20260105-901")
         Run(Sub()
+                Assert.True(f.修改匯率_bt.Visible AndAlso f.採購金額_nud.Visible AndAlso f.明細_dgv.Columns(8).Visible)
                 f.匯率_nud.Value = 30.5D
                 f.修改匯率_bt.PerformClick()
                 Assert.Equal(2 * 10 * 30.5 + 4 * 5 * 30.5, CDbl(f.明細_dgv.Rows.Cast(Of DataGridViewRow).Sum(Function(r) CDbl(r.Cells("台幣總價").Value))))
             End Sub)
         Assert.Equal("資料修改，存檔完畢 。", LastMessage())
         Assert.Equal(2, Number("SELECT COUNT(*) FROM 倉儲明細表 WHERE 單據編號 = N'WD-20260105-901' AND 匯率 = 30.5"))
-        Assert.Empty(ProgramErrors())
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub CostsAreHiddenFromUserWithoutCostRight()
+        AddUser("採購員", "po_nocost", "pw", Enumerable.Range(0, 權限數量).ToArray()) ' every right but CC60
+        Dim f = OpenScreen("po_nocost", "pw")
+        Run(Sub()
+                Assert.False(f.修改匯率_bt.Visible OrElse f.匯率_nud.Visible OrElse f.採購金額_nud.Visible OrElse f.總金額_tb.Visible)
+                Assert.False(f.物料檔案_dgv.Columns(3).Visible)
+            End Sub)
+        Assert.Empty(Errors)
     End Sub
 
     <Fact>
@@ -201,7 +207,7 @@ Public Class PurchaseOrderTests
         Assert.Equal({"共有 1筆資料已入庫，沒有變更。", "資料修改，存檔完畢 。"}, Messages.Skip(Messages.Count - 2))
         Assert.Equal(1, Number("SELECT COUNT(*) FROM 倉儲明細表 WHERE 資料流水號 = N'WD90000021' AND 入庫 = 7 AND 金額 = 8.5 AND 備註 = N'加急' AND 交期 = N'2026/02/01'"))
         Assert.Equal(1, Number("SELECT COUNT(*) FROM 倉儲明細表 WHERE 資料流水號 = N'WD90000022' AND 入庫 = 4 AND 金額 = 5 AND 備註 = N''"))
-        Assert.Empty(ProgramErrors())
+        Assert.Empty(Errors)
     End Sub
 
     <Fact>
@@ -217,7 +223,7 @@ Public Class PurchaseOrderTests
         Assert.Matches("^WD-20260105-\d{3}$", no)
         Assert.NotEqual("WD-20260105-903", no)
         Assert.Equal(2, Number("SELECT COUNT(*) FROM 倉儲明細表 WHERE 單據編號 = @p0 AND 入庫日期 = N'' AND ((料號 = N'BO-M1' AND 入庫 = 2 AND 金額 = 10) OR (料號 = N'BO-M3' AND 入庫 = 6 AND 金額 = 3))", no))
-        Assert.Empty(ProgramErrors())
+        Assert.Empty(Errors)
     End Sub
 
     <Fact>
@@ -236,7 +242,7 @@ Public Class PurchaseOrderTests
             End Sub)
         Assert.Equal("確定要刪除該筆資料?", LastMessage())
         Assert.Equal("WD90000042", Server.Scalar("SELECT 資料流水號 FROM 倉儲明細表 WHERE 單據編號 = N'WD-20260105-904'"))
-        Assert.Empty(ProgramErrors())
+        Assert.Empty(Errors)
     End Sub
 
     <Fact>
@@ -252,7 +258,7 @@ Public Class PurchaseOrderTests
                 f.未完全入庫的單據_rb.PerformClick()
                 Assert.DoesNotContain("WD-20260105-905", listed())
             End Sub)
-        Assert.Empty(ProgramErrors())
+        Assert.Empty(Errors)
     End Sub
 
     <Fact>
@@ -274,7 +280,7 @@ Public Class PurchaseOrderTests
             Assert.Equal("SUM(I12:I13)", s.Cell("I14").FormulaA1)
             Assert.Equal("系統管理員", s.Cell("J15").GetString())
         End Using
-        Assert.Empty(ProgramErrors())
+        Assert.Empty(Errors)
     End Sub
 
     <Fact>
@@ -292,7 +298,7 @@ Public Class PurchaseOrderTests
             Assert.Equal({"採購訂貨單-入庫", "WD-20260105-907", "BO-M3", "2"}, {s.Cell("A2").GetString(), s.Cell("B3").GetString(), s.Cell("B4").GetString(), s.Cell("C4").GetString()})
             Assert.Equal("PO墊片", s.Cell("B14").GetString())
         End Using
-        Assert.Empty(ProgramErrors())
+        Assert.Empty(Errors)
     End Sub
 
     <Fact>
@@ -322,6 +328,6 @@ Public Class PurchaseOrderTests
             End Sub)
         Assert.Equal({"沒有選擇要列印的單號 。", "料號沒有選擇!!", "供應商沒有選擇!!", "數量不可為零!!", "採購金額沒有數值，請主管先新增完才可以加入採購單!!", "匯率不可為零!!"}, said)
         Assert.Equal("", Run(Function() f.單據編號_tb.Text))
-        Assert.Empty(ProgramErrors())
+        Assert.Empty(Errors)
     End Sub
 End Class

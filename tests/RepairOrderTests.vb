@@ -30,11 +30,9 @@ Public Class RepairOrderTests
         Return f
     End Function
 
-    ''' <summary>Closes the screen. Mono then still sends the closed MDI child's window a few mouse and paint
-    ''' messages, which throw ObjectDisposedException into the message loop: those are dropped.</summary>
+    ''' <summary>Closes the screen; its handlers must have thrown nothing.</summary>
     Private Shared Sub Done(f As Form)
         Close(f)
-        Run(Sub() Errors.RemoveAll(Function(e) TypeOf e Is ObjectDisposedException))
         Assert.Empty(Errors)
     End Sub
 
@@ -93,6 +91,7 @@ Public Class RepairOrderTests
         Return New XLWorkbook(New DirectoryInfo(d).GetFiles("*.xlsx").OrderBy(Function(x) x.LastWriteTimeUtc).Last().FullName)
     End Function
 
+    ''' <summary>A screen opens inside the main window; after it closes, another opens by its menu item and the program runs on.</summary>
     <Fact>
     Public Sub MainWindowPlaceOpensScreenInsideIt()
         Company()
@@ -106,10 +105,11 @@ Public Class RepairOrderTests
         Done(f)
         Run(Sub()
                 Assert.True(main.流程空間_p.Visible)
-                main.維修單申請_tsm.PerformClick()
+                main.系統通用變數管理_tsm.PerformClick()
             End Sub)
         Pump(300)
-        Done(Run(Function() Application.OpenForms.OfType(Of 維修單申請)().First()))
+        Done(Run(Function() Application.OpenForms.OfType(Of 系統通用變數管理)().Single()))
+        Run(Sub() Assert.True(main.Visible AndAlso main.流程空間_p.Visible))
     End Sub
 
     <Fact>

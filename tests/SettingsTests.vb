@@ -35,11 +35,6 @@ Public Class SettingsTests
         Close(f)
     End Sub
 
-    Private Shared Sub AddUser(name As String, account As String, password As String)
-        Server.Exec("INSERT INTO 使用者權限管理表 (姓名, 帳號, 密碼, " & String.Join(", ", Enumerable.Range(0, 60).Select(Function(i) "CC" & i.ToString("00"))) &
-                    ") VALUES (@p0, @p1, @p2" & String.Concat(Enumerable.Repeat(", 0", 60)) & ")", name, account, password)
-    End Sub
-
     <Fact>
     Public Sub IdCardPairedThenCardNumberLogsIn()
         Server.Start()
@@ -147,9 +142,6 @@ Public Class SettingsTests
                 Target1 = Nothing
                 Target2 = Nothing
                 CancelDialog()
-                ' Mono makes a new window when Load sets MdiParent, runs Load again inside it and leaves the first
-                ' window behind, where later paints reach the closed screen: with the parent set first, Load runs once.
-                My.MyProject.Forms.系統執行檔版本管理.MdiParent = My.MyProject.Forms.ZENLATO
             End Sub)
         Dim f = Open(Of 系統執行檔版本管理)(Function(m) m.系統執行檔版本管理_bt)
         Try
@@ -167,8 +159,6 @@ Public Class SettingsTests
             Server.Exec("UPDATE 版本號管理 SET 系統認證版本號 = '2024120201'")
         End Try
         CloseScreen(f)
-        ' The folder dialog exposes such windows that screens closed before left behind (see above). Not the program's.
-        Run(Sub() Errors.RemoveAll(Function(e) TypeOf e Is ObjectDisposedException))
         Assert.Empty(Errors)
     End Sub
 

@@ -6,8 +6,8 @@ Module SQL_Module
     Public ConString As String, SQL1 As String, SQL2 As String, conn As New SqlConnection, cmd As New SqlCommand, da As New SqlDataAdapter, dr As SqlDataReader, DTP As String, DTP1 As String, DTP2 As String, DTP3 As String
     Public 登入權限 As String = "姓名, 帳號, 密碼, CC00, CC01, CC02, CC03, CC04, CC05, CC06, CC07, CC08, CC09, CC10, CC11, CC12, CC13, CC14, CC15, CC16, CC17, CC18, CC19, CC20, CC21, CC22, CC23, 
                                  CC24, CC25, CC26, CC27, CC28, CC29, CC30, CC31, CC32, CC33, CC34, CC35, CC36, CC37, CC38, CC39, CC40, CC41, CC42, CC43, CC44, CC45, CC46, CC47, CC48, CC49, CC50, 
-                                 CC51, CC52, CC53, CC54, CC55, CC56, CC57, CC58, CC59 "
-    Public 權限數量 As Integer = 59
+                                 CC51, CC52, CC53, CC54, CC55, CC56, CC57, CC58, CC59, CC60 "
+    Public 權限數量 As Integer = 60
 
     Friend Sub SQL_連線字串_測試()
         ' Connection Timeout=0 makes Open wait without limit.

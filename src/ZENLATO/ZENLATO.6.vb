@@ -1,4 +1,4 @@
-Namespace ZENLATO
+﻿Namespace ZENLATO
 Partial Public Class ZENLATO
     Inherits System.Windows.Forms.Form
 
@@ -17,8 +17,11 @@ Partial Public Class ZENLATO
     End Sub
 
     ' MDI screens: the flow panel hides while one is open; its FormClosed shows the panel again (MyModule1.虛擬桌面開啟).
+    ' The parent is set before Show: the screen's Load sets it again, and under Mono a parent first set inside Load
+    ' makes a second window whose leftover gets messages after the screen closes.
     Private Sub 開啟畫面(畫面 As Form)
         流程空間_p.Visible = False
+        畫面.MdiParent = Me
         畫面.Show()
         畫面.Activate()
     End Sub

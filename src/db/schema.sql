@@ -117,6 +117,7 @@ CREATE TABLE 使用者權限管理表 (
     CC57 bit,
     CC58 bit,
     CC59 bit,
+    CC60 bit,
     ID卡號 nvarchar(max)
 );
 
