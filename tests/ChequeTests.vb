@@ -235,7 +235,7 @@ Public Class ChequeTests
         Cheque(co, "CK10-B", True, "收票", M.AddDays(5), "甲存10", 2500)
         Try
             Show("甲存10", "收票")
-            Run(Sub() f.列印成EXCEL_bt.GetType().GetMethod("OnMouseEnter", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.列印成EXCEL_bt, {EventArgs.Empty}))
+            Assert.True(TipShows(f.ToolTip1, f.列印成EXCEL_bt))
             Assert.Equal("列印成EXCEL", Run(Function() f.ToolTip1.GetToolTip(f.列印成EXCEL_bt)))
             Run(Sub() f.列印成EXCEL_bt.PerformClick())
             Pump(200)

@@ -143,6 +143,22 @@ Public Module UI
             End Sub)
     End Sub
 
+    ''' <summary>The user's pointer passes over a control and comes back to rest on it (the screens set a tip in
+    ''' MouseEnter, which the ToolTip follows from the next entering on): whether the tip pops up over it.</summary>
+    Public Function TipShows(tip As ToolTip, c As Control) As Boolean
+        Dim shown = False
+        Dim popped As PopupEventHandler = Sub(s, e) shown = shown OrElse e.AssociatedControl Is c
+        Run(Sub()
+                AddHandler tip.Popup, popped
+                For Each m In {"OnMouseEnter", "OnMouseLeave", "OnMouseEnter"}
+                    GetType(Control).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+                Next
+            End Sub)
+        Pump(tip.InitialDelay + 300)
+        Run(Sub() RemoveHandler tip.Popup, popped)
+        Return shown
+    End Function
+
     Public Function LastMessage() As String
         SyncLock Messages
             Return If(Messages.Count = 0, "", Messages(Messages.Count - 1))

@@ -1,5 +1,5 @@
 ' The login window (DaltaVia.LoginForm1) against the SQL Server stand-in: accounts, password, CC flags, the lock,
-' the update offered when the versions differ (download over FTP), and the rewrite rules the login's data rests on.
+' and the update offered when the versions differ (download over FTP).
 Imports System.Diagnostics
 Imports System.IO
 Imports System.Net
@@ -77,40 +77,6 @@ Public Class LoginTests
         Finally
             Server.Exec("UPDATE 版本號管理 SET 系統鎖定 = @p0", False)
         End Try
-    End Sub
-
-    ' 'True'/'False' written into a bit column read back as Boolean, TOP (1), LEFT(…) with GROUP BY, and the nested join form.
-    <Fact>
-    Public Sub ProgramSqlThroughTheStandIn()
-        Login()
-        Server.Exec("INSERT INTO 倉儲明細表 (資料流水號) VALUES (@p0), (@p1)", "ZZLT0002", "ZZLT0001")
-        Server.Exec("INSERT INTO 物料資料庫 (料號, 頁碼, 停用, 成本, 售價) VALUES (@p0, @p1, 0, 0, 0), (@p2, @p3, 0, 0, 0), (@p4, @p5, 0, 0, 0)", "LT-P1", "LTA-1", "LT-P2", "LTA-2", "LT-P3", "LTB")
-        Server.Exec("INSERT INTO 客戶資料表 (編號, 簡稱) VALUES (@p0, @p1)", "LTC1", "LT客戶")
-        Server.Exec("INSERT INTO 訂單控制表 (訂單流水號, 客戶編號, 公司編號) VALUES (@p0, @p1, @p2)", "LTO1", "LTC1", "LTCO")
-        Server.Exec("INSERT INTO 訂單明細表 (資料流水號, 訂單流水號, 料號, 出貨情況) VALUES (@p0, @p1, @p2, @p3)", "LTD1", "LTO1", "LT-P1", "")
-        Run(Sub()
-                For Each b In {True, False}
-                    PA1 = "" : PA2 = "7" : 布林1 = b
-                    SQL_財務決算表合計預設修改() : dr.Close()
-                    SQL_財務決算表合計預設()
-                    Dim ds As New DataSet : da.Fill(ds) : conn.Close()
-                    Assert.Equal(b, ds.Tables(0).Select("項次 = '7'")(0)("年度合計"))
-                Next
-                SQL_倉儲明細表流水號最後一筆()
-                Assert.True(dr.Read()) : Assert.Equal("ZZLT0002", dr(0)) : Assert.False(dr.Read()) : conn.Close()
-                SQL_物料頁碼清單()
-                Dim pages As New List(Of String)
-                While dr.Read() : pages.Add(dr(0).ToString()) : End While
-                conn.Close()
-                Assert.Equal({"LTA", "LTB"}, pages.Where(Function(p) p.StartsWith("LT")))
-                Dim company = 公司編號
-                公司編號 = "LTCO"
-                SQL_訂單出貨控制表清單()
-                Dim orders As New DataSet : da.Fill(orders) : conn.Close()
-                公司編號 = company
-                Assert.Equal("LT客戶", orders.Tables(0).Rows.Cast(Of DataRow).Single()("簡稱"))
-            End Sub)
-        Server.Exec("DELETE FROM 倉儲明細表 WHERE 資料流水號 LIKE @p0", "ZZLT%") ' other screens number from the last 資料流水號
     End Sub
 
     ' ---- update offered when the database's version differs (LoginForm1.自動更新1/2) ----

@@ -309,8 +309,18 @@ Public Class RepairOrderTests
                          {"A2", "B3", "B4", "C4", "B6", "B11", "B19"}.Select(Function(a) s.Cell(a).GetString()).ToArray())
             Assert.True(s.Cell("A1").IsMerged())
         End Using
-        ' The dialog stays for the next print (closed, not disposed); Mono's finalizer of an undisposed dialog
-        ' crashes the test run at its end, so it is disposed here.
+        ' The dialog stays for the next print (closed, not disposed): one label per item, after the two per piece above, is laid out on rows 1-7.
+        WhenShown(Of 列印_產品標籤介面)(Sub(d)
+                                      d.CheckBox1.Checked = False
+                                      d.Button11.PerformClick()
+                                  End Sub)
+        Run(Sub() f.列印產品標籤_bt.PerformClick())
+        Using b = LastBook()
+            Dim s = b.Worksheets.Single()
+            Assert.Equal({"M-L1", "品L1", ""}, {"B4", "B6", "B11"}.Select(Function(a) s.Cell(a).GetString()).ToArray())
+            Assert.True(s.Cell("A1").IsMerged() AndAlso s.Cell("A2").IsMerged() AndAlso Not s.Cell("A17").IsMerged())
+        End Using
+        ' Mono's finalizer of an undisposed dialog crashes the test run at its end, so it is disposed here.
         Run(Sub() My.MyProject.Forms.列印_產品標籤介面.Dispose())
         Done(f)
     End Sub
@@ -319,12 +329,10 @@ Public Class RepairOrderTests
     Public Sub ButtonsShowTheirTooltipOnHover()
         Company()
         Dim f = Screen()
-        Run(Sub()
-                For Each b In {f.修改存檔_bt, f.列印產品標籤_bt, f.列印維修單_bt, f.刪除採購單中選中的物料_bt, f.新增物料到維修單_bt, f.重新整理_bt, f.開新維修單_bt}
-                    b.GetType().GetMethod("OnMouseEnter", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
-                    Assert.Equal(b.Text, f.ToolTip1.GetToolTip(b))
-                Next
-            End Sub)
+        For Each b In {f.修改存檔_bt, f.列印產品標籤_bt, f.列印維修單_bt, f.刪除採購單中選中的物料_bt, f.新增物料到維修單_bt, f.重新整理_bt, f.開新維修單_bt}
+            Assert.True(TipShows(f.ToolTip1, b), b.Name)
+            Assert.Equal(b.Text, Run(Function() f.ToolTip1.GetToolTip(b)))
+        Next
         Done(f)
     End Sub
 

@@ -7,7 +7,6 @@ dotnet build -nologo -v q "$root/tests/Tests.vbproj" || exit 1
 cd "$root/tests/bin/Debug/net48" && rm -f r.xml
 export MONO_IOMAP=all EXCEL_STANDIN_DIR="${EXCEL_STANDIN_DIR:-$(mktemp -d)}"
 timeout 1800 xvfb-run -a -s "-screen 0 1400x900x24" mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" Tests.dll -xml r.xml -noshadow "$@"
-pkill -f "SqlServer.dll --port ${ERP_TEST_PORT:-1433} " || true
 python3 - <<'PY'
 import sys, xml.etree.ElementTree as ET
 a = ET.parse("r.xml").getroot().find("assembly")

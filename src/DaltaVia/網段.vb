@@ -2,7 +2,7 @@ Namespace DaltaVia
 Public Class 網段
     ' Probes the 正式 (LAN) and 設計 servers named in the settings before the login window reads 登入判斷, each time it
     ' is shown (Shown comes once per window, and a login window loaded again shows this one again).
-    Private Sub 網段_Shown(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+    Private Sub 網段_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         If Not Visible Then Return
         Me.Refresh()
         登入判斷 = ConnectTest1(My.Settings.正式伺服器IP)

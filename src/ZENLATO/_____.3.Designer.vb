@@ -605,6 +605,10 @@ Partial Class 維修單申請
         Me.明細_dgv.Size = New System.Drawing.Size(1180, 162)
         Me.明細_dgv.TabIndex = 56
         '
+        'ToolTip1
+        '
+        Me.ToolTip1.ShowAlways = True
+        '
         '計算分流
         '
         Me.計算分流.Interval = 100

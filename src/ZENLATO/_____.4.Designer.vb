@@ -165,6 +165,10 @@ Partial Class 票務控制表
         CType(Me.收票金額_nud, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
+        'ToolTip1
+        '
+        Me.ToolTip1.ShowAlways = True
+        '
         '計算分流
         '
         Me.計算分流.Interval = 100

@@ -112,6 +112,7 @@ Public Class 列印_產品標籤介面
                     N1 += 8  ''隔8行
                 Next
             Else
+                N1 = 0  ''起始行數A=0
                 xlSheet.Cells(1, 1) = My.Forms.ZENLATO.公司名稱_cb.Text
                 xlSheet.Cells(2, 1) = PA1
                 xlSheet.Cells(3, 1) = "系統單號 : "
@@ -125,8 +126,8 @@ Public Class 列印_產品標籤介面
                 xlSheet.Cells(6, 1) = "產品名稱 : "
                 xlSheet.Cells(6, 2) = DataGridView1.Rows(i).Cells("品名").Value
                 xlSheet.Cells(7, 1) = "產品件數 : " & "共 (                              )"
-                ' BB reads the field N1, not a parameter, so N1 must be 0 here to match the cells
-                ' written at rows 1 to 7.
+                ' BB reads the field N1, not a parameter: N1 = 0 above matches the cells written at
+                ' rows 1 to 7, whatever a per-piece print before left in it.
                 Call BB(xlApp, xlSheet)
             End If
             Call CC(xlApp, xlSheet)
