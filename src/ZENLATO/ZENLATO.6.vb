@@ -1,4 +1,4 @@
-﻿Namespace ZENLATO
+Namespace ZENLATO
 Partial Public Class ZENLATO
     Inherits System.Windows.Forms.Form
 
