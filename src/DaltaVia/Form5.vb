@@ -277,16 +277,16 @@ Partial Public Class 採購單申請
         SQL_採購系統管理.SQL_採購單申請_供應商資料表讀取()
         ' If no supplier matches, the fields keep the previous supplier's values.
         If dr.Read Then
-            供應商_tb.Text = dr.Item("名稱")
-            公司電話1_tb.Text = dr.Item("公司電話1")
-            公司電話2_tb.Text = dr.Item("公司電話2")
-            傳真1_tb.Text = dr.Item("傳真1")
-            郵號1_tb.Text = dr.Item("郵遞區號1")
-            地址1_tb.Text = dr.Item("地址1")
-            郵號2_tb.Text = dr.Item("郵遞區號2")
-            地址2_tb.Text = dr.Item("地址2")
-            統編_tb.Text = dr.Item("統一編號")
-            付款方式_tb.Text = dr.Item("付款方式")
+            供應商_tb.Text = dr.Item("名稱").ToString
+            公司電話1_tb.Text = dr.Item("公司電話1").ToString
+            公司電話2_tb.Text = dr.Item("公司電話2").ToString
+            傳真1_tb.Text = dr.Item("傳真1").ToString
+            郵號1_tb.Text = dr.Item("郵遞區號1").ToString
+            地址1_tb.Text = dr.Item("地址1").ToString
+            郵號2_tb.Text = dr.Item("郵遞區號2").ToString
+            地址2_tb.Text = dr.Item("地址2").ToString
+            統編_tb.Text = dr.Item("統一編號").ToString
+            付款方式_tb.Text = dr.Item("付款方式").ToString
         End If
         conn.Close()
     End Sub
