@@ -162,7 +162,7 @@ Public Class LoginForm1
             End With
 
             Me.SaveFileDialog1.FileName = "BELMETO-ERP-SYS - " & 版本號 & ".exe"
-            Me.SaveFileDialog1.ShowDialog()
+            If Me.SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             If Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 32) = "BELMETO-ERP-SYS - " & 版本號 & ".exe" Then
                 My.Computer.Network.DownloadFile(Target & AA(0) & "/BELMETO-ERP-SYS - " & 版本號 & ".exe", Me.SaveFileDialog1.FileName, FTP帳號, FTP密碼, False, 10000, True)
                 MsgBox("下載完成，請手動刪除就的執行檔，並且用新的執行檔開啟。")
@@ -187,7 +187,7 @@ Public Class LoginForm1
             End With
 
             Me.SaveFileDialog1.FileName = "BELMETO-ERP-SYS - " & 版本號 & ".exe"
-            Me.SaveFileDialog1.ShowDialog()
+            If Me.SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             If Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 32) = "BELMETO-ERP-SYS - " & 版本號 & ".exe" Then
                 My.Computer.Network.DownloadFile(Target & AA(0) & "/BELMETO-ERP-SYS - " & 版本號 & ".exe", Me.SaveFileDialog1.FileName, FTP帳號, FTP密碼, False, 10000, True)
                 MsgBox("下載完成，請手動刪除就的執行檔，並且用新的執行檔開啟。")
