@@ -10,13 +10,13 @@ Module SQL_Module
     Public 權限數量 As Integer = 60
 
     Friend Sub SQL_連線字串_測試()
-        ' Connection Timeout=0 makes Open wait without limit.
-        ConString = "Data Source=" & 登入人IP & ";Initial Catalog=LANROVIA-ERP-SYS;Persist Security Info=True;User ID=<db-user>;Password=<test-db-password>;Max pool size = 200;Connection Timeout=0"
+        ' Connection Timeout is left at its default, so Open gives up and raises an error.
+        ConString = "Data Source=" & 登入人IP & ";Initial Catalog=LANROVIA-ERP-SYS;Persist Security Info=True;User ID=<db-user>;Password=<test-db-password>;Max pool size = 200"
         '240506因Sql SeverManagement Studio連線數量不足，新增MPS參數
     End Sub
 
     Friend Sub SQL_連線字串_正式()
-        ConString = "Data Source=" & 登入人IP & ";Initial Catalog=LANROVIA-ERP-SYS;Persist Security Info=True;User ID=<db-user>;Password=<db-password>;Max pool size = 200;Connection Timeout=0"
+        ConString = "Data Source=" & 登入人IP & ";Initial Catalog=LANROVIA-ERP-SYS;Persist Security Info=True;User ID=<db-user>;Password=<db-password>;Max pool size = 200"
         '240506因Sql SeverManagement Studio連線數量不足，新增MPS參數
     End Sub
 
