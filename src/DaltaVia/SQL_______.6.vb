@@ -203,12 +203,12 @@ Module SQL_採購系統管理
     Friend Sub SQL_採購單申請_供應商資料表讀取()
         Call ConnOpen()
 
-        ' Because the match is a contains-match, several suppliers may be returned; they come
-        ' sorted by 名稱. Disabled suppliers are excluded, and a NULL 停用 counts as active.
+        ' The 編號 must match exactly; any rows returned come sorted by 名稱. Disabled suppliers
+        ' are excluded, and a NULL 停用 counts as active.
         SQL1 = "SELECT      供應商資料表.名稱, 供應商資料表.公司電話1, 供應商資料表.公司電話2, 供應商資料表.傳真1, 供應商資料表.地址1, 供應商資料表.郵遞區號1, 供應商資料表.地址2, 供應商資料表.郵遞區號2, 
                             供應商資料表.統一編號, MJ付款方式.付款方式
                 FROM        供應商資料表 INNER JOIN MJ付款方式 ON 供應商資料表.付款方式 = MJ付款方式.編號
-                WHERE      (供應商資料表.編號 LIKE '%" & SqlStr(採購單申請.供應商編號_cb.Text) & "%') AND (供應商資料表.停用 = 0 OR 供應商資料表.停用 IS NULL)
+                WHERE      (供應商資料表.編號 = N'" & SqlStr(採購單申請.供應商編號_cb.Text) & "') AND (供應商資料表.停用 = 0 OR 供應商資料表.停用 IS NULL)
                 ORDER BY    名稱"
         Call CmdSet_For_dr()
     End Sub
@@ -269,7 +269,7 @@ Module SQL_採購系統管理
         SQL1 = "SELECT      供應商資料表.名稱, 供應商資料表.公司電話1, 供應商資料表.公司電話2, 供應商資料表.傳真1, 供應商資料表.地址1, 供應商資料表.郵遞區號1, 供應商資料表.地址2, 供應商資料表.郵遞區號2, 
                             供應商資料表.統一編號, MJ付款方式.付款方式
                 FROM        供應商資料表 INNER JOIN MJ付款方式 ON 供應商資料表.付款方式 = MJ付款方式.編號
-                WHERE      (供應商資料表.編號 LIKE '%" & SqlStr(採購退貨申請.供應商編號_cb.Text) & "%') AND (供應商資料表.停用 = 0 OR 供應商資料表.停用 IS NULL)
+                WHERE      (供應商資料表.編號 = N'" & SqlStr(採購退貨申請.供應商編號_cb.Text) & "') AND (供應商資料表.停用 = 0 OR 供應商資料表.停用 IS NULL)
                 ORDER BY    名稱"
         Call CmdSet_For_dr()
     End Sub
@@ -366,7 +366,7 @@ Module SQL_採購系統管理
         SQL1 = "SELECT      供應商資料表.名稱, 供應商資料表.公司電話1, 供應商資料表.公司電話2, 供應商資料表.傳真1, 供應商資料表.地址1, 供應商資料表.郵遞區號1, 供應商資料表.地址2, 供應商資料表.郵遞區號2, 
                             供應商資料表.統一編號, MJ付款方式.付款方式
                 FROM        供應商資料表 INNER JOIN MJ付款方式 ON 供應商資料表.付款方式 = MJ付款方式.編號
-                WHERE      (供應商資料表.編號 LIKE '%" & SqlStr(採購退貨清單.供應商編號_cb.Text) & "%') AND (供應商資料表.停用 = 0 OR 供應商資料表.停用 IS NULL)
+                WHERE      (供應商資料表.編號 = N'" & SqlStr(採購退貨清單.供應商編號_cb.Text) & "') AND (供應商資料表.停用 = 0 OR 供應商資料表.停用 IS NULL)
                 ORDER BY    名稱"
         Call CmdSet_For_dr()
     End Sub
