@@ -186,17 +186,18 @@ Public Class 計算機
     Private Sub Button11_Click(sender As Object, e As EventArgs) Handles 消除_bt.Click
 
 
-        ' Dropping the last digit is done arithmetically, so "123.45" becomes Int(12.345) = 12 and
-        ' the fraction is lost. An entry of "7" becomes "0" rather than empty.
+        ' Dropping the last digit cuts one character from the text, so "123.45" becomes "123.4".
+        ' An entry of "7" becomes empty.
         If 計算前_tb.Text <> "" Then
-            計算前_tb.Text = Int(Val(計算前_tb.Text) / 10)
+            計算前_tb.Text = Microsoft.VisualBasic.Left(計算前_tb.Text, Len(計算前_tb.Text) - 1)
         ElseIf 計算前_tb.Text = "" And 計算後_tb.Text <> "" Then
 
             ' With no entry pending, the last character of the running result's text is cut
-            ' instead. The TextChanged handler then refreshes the display.
+            ' instead, along with a minus sign left alone. The TextChanged handler then refreshes the display.
             Dim 長度 As Integer
             '長度現在是一個整數。
             長度 = Len(計算後_tb.Text)
+            If 計算後_tb.Text Like "-?" Then 長度 = 1
             計算後_tb.Text = Microsoft.VisualBasic.Left(計算後_tb.Text, 長度 - 1)
             '是在字符串計算後_tb.Text向左切一位(消除)，-1是指向左切。
         Else
@@ -280,7 +281,7 @@ Public Class 計算機
     End Sub
     Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles 計算後_tb.TextChanged
         答案_tb.Text = 計算後_tb.Text
-        If 計算後_tb.Text = "" Then
+        If 計算後_tb.Text = "" OrElse Double.IsNaN(CDbl(計算後_tb.Text)) OrElse Double.IsInfinity(CDbl(計算後_tb.Text)) Then
         Else
             ' The text is converted to Double implicitly. A nonzero fraction shows four decimals
             ' (2.5 gives "2.5000"); otherwise only thousands separators appear (1234567 gives
