@@ -336,6 +336,8 @@ Partial Public Class 採購單申請
             .Cells(11, 10) = "備註"
 
             Dim N1 As Integer
+            ' With no items, row 12 is left blank and the totals go on row 13.
+            Me.N1 = 12
             For N1 = 0 To 明細_dgv.Rows.Count - 1
                 .Cells(N1 + 12, 1) = 明細_dgv.Rows(N1).Cells("項次").Value
                 .Cells(N1 + 12, 2) = 明細_dgv.Rows(N1).Cells("料號").Value
