@@ -312,16 +312,18 @@ Partial Public Class 票務控制表
     ''' checked.
     ''' </summary>
     Private Sub 會計月_CheckedChanged(sender As Object, e As EventArgs) Handles 會計月_ch.Click
+        Dim 已是會計月 As Boolean = Not 一般月_ch.Checked
         會計月_ch.Checked = True
         一般月_ch.Checked = False
-        日期格式()
+        If Not 已是會計月 Then 日期格式()
         Set_票務清單()
     End Sub
 
     Private Sub 一般月_CheckedChanged(sender As Object, e As EventArgs) Handles 一般月_ch.Click
+        Dim 已是一般月 As Boolean = Not 會計月_ch.Checked
         會計月_ch.Checked = False
         一般月_ch.Checked = True
-        日期格式()
+        If Not 已是一般月 Then 日期格式()
         Set_票務清單()
     End Sub
     Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 票況_cb.SelectedIndexChanged
@@ -341,7 +343,7 @@ Partial Public Class 票務控制表
             退票_撤票_bt.Enabled = True
             ComboBox8下拉表單資料載入_收票()
             Set_票務清單()
-        ElseIf 票況_cb.Text = "託收" Or 狀態_tb.Text = "已付" Then
+        ElseIf 票況_cb.Text = "託收" Or 票況_cb.Text = "已付" Then
             '已付
             已付_bt.Enabled = False
             '託收
