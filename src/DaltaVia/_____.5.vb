@@ -115,6 +115,7 @@ Partial Public Class 採購退貨清單
 
 
         Dim i As Integer
+        N1 = 11
         For i = 0 To 明細_dgv.Rows.Count - 1
             xlSheet.Cells(12 + i, 1) = 明細_dgv.Rows(i).Cells("項次").Value
             xlSheet.Cells(12 + i, 2) = 明細_dgv.Rows(i).Cells("料號").Value
@@ -126,8 +127,8 @@ Partial Public Class 採購退貨清單
             ' i = 0 it writes =F12*G12*H12.
             xlSheet.Cells(12 + i, 9) = "=" & "F" & i + 12 & "*" & "G" & i + 12 & "*" & "H" & i + 12
             xlSheet.Cells(12 + i, 10) = 明細_dgv.Rows(i).Cells("備註").Value
-            ' N1 ends as the last item row. With no grid rows the loop does not run, so N1 keeps
-            ' its value from an earlier print, or 0 on the first.
+            ' N1 ends as the last item row. With no grid rows the loop does not run, so N1 stays
+            ' at the header row 11.
             N1 = i + 12
         Next
         xlSheet.Cells(N1 + 1, 5) = "TOTAL : "
