@@ -353,7 +353,7 @@ Partial Public Class 維修單申請
 
         ' A new Pen is created for every row paint. Rows are split into groups by a blue line
         ' under the last row of each group.
-        Dim Brush As New System.Drawing.Pen(System.Drawing.Color.Blue, 2.0!)
+        Using Brush As New System.Drawing.Pen(System.Drawing.Color.Blue, 2.0!)
         Dim 目前的索引 As Integer = 庫存_dgv.Rows.Count - 1
 
         ' The last row has no next row to compare with, so comparing it would read past the end of
@@ -412,6 +412,7 @@ Partial Public Class 維修單申請
                 庫存_dgv.Rows(j).DefaultCellStyle.BackColor = Color.LightPink
             End If
         Next
+        End Using
 
     End Sub
 
