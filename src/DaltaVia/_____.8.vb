@@ -20,11 +20,11 @@ Partial Public Class 維修單申請
         Else
             Call SQL_維修單申請_客戶資料_銷售二()
             If dr.Read Then
-                客戶公司_tb.Text = dr.Item("店名")
-                電話_tb.Text = dr.Item("電話")
-                聯絡人_tb.Text = dr.Item("聯絡人")
-                維修地址_tb.Text = dr.Item("送貨地址")
-                統編_tb.Text = dr.Item("統編")
+                客戶公司_tb.Text = dr.Item("店名").ToString
+                電話_tb.Text = dr.Item("電話").ToString
+                聯絡人_tb.Text = dr.Item("聯絡人").ToString
+                維修地址_tb.Text = dr.Item("送貨地址").ToString
+                統編_tb.Text = dr.Item("統編").ToString
             End If
             conn.Close()
         End If
@@ -43,7 +43,7 @@ Partial Public Class 維修單申請
     End Sub
     Private Sub NumericUpDown1_ValueChanged(sender As Object, e As EventArgs) Handles 申請數_nud.TextChanged
         ' Val gives 0 for a non-numeric stock figure, so any positive amount is then reset to 0.
-        If 申請數_nud.Value > Val(可出庫_tb.Text) Then
+        If 申請數_nud.Value > Val(可出庫_tb.Text.Replace(System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator, "")) Then
             MsgBox("可申請數只剩下 " + 可出庫_tb.Text + " ，不可大於可申請數。")
             申請數_nud.Value = 0
         End If
@@ -343,7 +343,7 @@ Partial Public Class 維修單申請
             xlSheet.Cells(8, 4) = "材質"
             xlSheet.Cells(8, 5) = "數量"
             xlSheet.Cells(8, 6) = "備註"
-            N1 = 0
+            N1 = 8
             For Y As Integer = 0 To 明細_dgv.Rows.Count - 1
                 xlSheet.Cells(Y + 9, 1) = 明細_dgv.Rows(Y).Cells("項次").Value
                 xlSheet.Cells(Y + 9, 2) = 明細_dgv.Rows(Y).Cells("品名").Value
