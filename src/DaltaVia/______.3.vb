@@ -56,10 +56,10 @@ Public Class 列印_出貨單
         '=================================================================
         合計_tb.Text = "0"
 
-        ' Page count is rows \ 10 + 1, computed before printing and shown in 幾頁_tb. For example,
+        ' Page count is (rows - 1) \ 10 + 1, computed before printing and shown in 幾頁_tb. For example,
         ' 25 rows gives 2 + 1 = 3 pages. The print loop reads this box back, so an edited value
         ' changes how many pages are laid out.
-        N1 = 出貨明細_dgv.Rows.Count \ 10 + 1
+        N1 = (出貨明細_dgv.Rows.Count - 1) \ 10 + 1
         幾頁_tb.Text = N1
 
         For i = 0 To 5 '唯獨可換步驟1
@@ -67,11 +67,11 @@ Public Class 列印_出貨單
         Next
 
         ' Column A is renumbered from 1 and F is overwritten with a fixed unit. 合計 is rebuilt as
-        ' the running sum of G.
+        ' the running sum of E * G.
         For i = 0 To 出貨明細_dgv.Rows.Count - 1 '自動填寫A欄位
             出貨明細_dgv.Rows(i).Cells("A").Value = i + 1
             出貨明細_dgv.Rows(i).Cells("F").Value = "只"
-            合計_tb.Text = Val(合計_tb.Text) + 出貨明細_dgv.Rows(i).Cells("G").Value
+            合計_tb.Text = Val(合計_tb.Text) + 出貨明細_dgv.Rows(i).Cells("E").Value * 出貨明細_dgv.Rows(i).Cells("G").Value
         Next
 
 
