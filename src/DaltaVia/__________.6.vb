@@ -280,8 +280,7 @@ Partial Public Class 營運成本收支_決算表
     End Sub
 
     Private Sub DataGridView2_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_1.RowPostPaint
-        Dim bluePen As New Pen(Color.Blue, 2)
-        Dim redPen As New Pen(Color.Red, 2)
+        Using bluePen As New Pen(Color.Blue, 2), redPen As New Pen(Color.Red, 2)
 
         ' The last row has no next row to compare with, so it never gets a rule.
         If e.RowIndex = 彙總_dgv_1.Rows.Count - 1 Then
@@ -329,6 +328,7 @@ Partial Public Class 營運成本收支_決算表
             Next
         End If
 
+        End Using
     End Sub
 
 
@@ -336,8 +336,7 @@ Partial Public Class 營運成本收支_決算表
     ''' Same rules as the 彙總_dgv_1 handler, applied to 彙總_dgv_2.
     ''' </summary>
     Private Sub DataGridView1_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_2.RowPostPaint
-        Dim bluePen As New Pen(Color.Blue, 2)
-        Dim redPen As New Pen(Color.Red, 2)
+        Using bluePen As New Pen(Color.Blue, 2), redPen As New Pen(Color.Red, 2)
 
         If e.RowIndex = 彙總_dgv_2.Rows.Count - 1 Then
             Return ' 如果是最後一列，则直接返回
@@ -376,14 +375,14 @@ Partial Public Class 營運成本收支_決算表
             Next
         End If
 
+        End Using
     End Sub
 
     ''' <summary>
     ''' Same rules as the 彙總_dgv_1 handler, applied to 彙總_dgv_3.
     ''' </summary>
     Private Sub DataGridView3_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_3.RowPostPaint
-        Dim bluePen As New Pen(Color.Blue, 2)
-        Dim redPen As New Pen(Color.Red, 2)
+        Using bluePen As New Pen(Color.Blue, 2), redPen As New Pen(Color.Red, 2)
 
         If e.RowIndex = 彙總_dgv_3.Rows.Count - 1 Then
             Return ' 如果是最後一列，则直接返回
@@ -421,14 +420,14 @@ Partial Public Class 營運成本收支_決算表
             Next
         End If
 
+        End Using
     End Sub
 
     ''' <summary>
     ''' Same rules as the 彙總_dgv_1 handler, applied to 彙總_dgv_4.
     ''' </summary>
     Private Sub DataGridView4_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_4.RowPostPaint
-        Dim bluePen As New Pen(Color.Blue, 2)
-        Dim redPen As New Pen(Color.Red, 2)
+        Using bluePen As New Pen(Color.Blue, 2), redPen As New Pen(Color.Red, 2)
 
         If e.RowIndex = 彙總_dgv_4.Rows.Count - 1 Then
             Return ' 如果是最後一列，则直接返回
@@ -467,14 +466,14 @@ Partial Public Class 營運成本收支_決算表
         End If
 
 
+        End Using
     End Sub
 
     ''' <summary>
     ''' Same rules as the 彙總_dgv_1 handler, applied to 彙總_dgv_5.
     ''' </summary>
     Private Sub DataGridView5_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_5.RowPostPaint
-        Dim bluePen As New Pen(Color.Blue, 2)
-        Dim redPen As New Pen(Color.Red, 2)
+        Using bluePen As New Pen(Color.Blue, 2), redPen As New Pen(Color.Red, 2)
 
         If e.RowIndex = 彙總_dgv_5.Rows.Count - 1 Then
             Return ' 如果是最後一列，则直接返回
@@ -512,6 +511,7 @@ Partial Public Class 營運成本收支_決算表
             Next
         End If
 
+        End Using
     End Sub
 
 
