@@ -11,8 +11,8 @@ Partial Public Class 營運成本收支_決算表
     Private Sub DataGridView6_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_6.RowPostPaint
         ' Blue marks a change in column 1, the larger grouping; red marks a change only in column
         ' 2.
-        Dim Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
-        Dim Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
+        Static Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
+        Static Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
 
         ' 如果現在的最後一列，那就沒有下一列和它比較相異點，所以直接離開這個程式。
         If e.RowIndex = 彙總_dgv_6.Rows.Count - 1 Then Exit Sub
@@ -68,8 +68,8 @@ Partial Public Class 營運成本收支_決算表
     ''' Same rules as the 彙總_dgv_6 handler, applied to 彙總_dgv_7.
     ''' </summary>
     Private Sub DataGridView7_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_7.RowPostPaint
-        Dim Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
-        Dim Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
+        Static Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
+        Static Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
 
         ' 如果現在的最後一列，那就沒有下一列和它比較相異點，所以直接離開這個程式。
         If e.RowIndex = 彙總_dgv_7.Rows.Count - 1 Then Exit Sub
@@ -115,8 +115,8 @@ Partial Public Class 營運成本收支_決算表
     ''' Same rules as the 彙總_dgv_6 handler, applied to 彙總_dgv_8.
     ''' </summary>
     Private Sub DataGridView8_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_8.RowPostPaint
-        Dim Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
-        Dim Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
+        Static Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
+        Static Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
 
         ' 如果現在的最後一列，那就沒有下一列和它比較相異點，所以直接離開這個程式。
         If e.RowIndex = 彙總_dgv_8.Rows.Count - 1 Then Exit Sub
@@ -160,8 +160,8 @@ Partial Public Class 營運成本收支_決算表
     ''' Same rules as the 彙總_dgv_6 handler, applied to 彙總_dgv_9.
     ''' </summary>
     Private Sub DataGridView9_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_9.RowPostPaint
-        Dim Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
-        Dim Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
+        Static Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
+        Static Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
 
         ' 如果現在的最後一列，那就沒有下一列和它比較相異點，所以直接離開這個程式。
         If e.RowIndex = 彙總_dgv_9.Rows.Count - 1 Then Exit Sub
@@ -205,8 +205,8 @@ Partial Public Class 營運成本收支_決算表
     ''' Same rules as the 彙總_dgv_6 handler, applied to 彙總_dgv_10.
     ''' </summary>
     Private Sub DataGridView10_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_10.RowPostPaint
-        Dim Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
-        Dim Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
+        Static Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
+        Static Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
 
         ' 如果現在的最後一列，那就沒有下一列和它比較相異點，所以直接離開這個程式。
         If e.RowIndex = 彙總_dgv_10.Rows.Count - 1 Then Exit Sub
@@ -250,8 +250,8 @@ Partial Public Class 營運成本收支_決算表
     ''' Same rules as the 彙總_dgv_6 handler, applied to 彙總_dgv_11.
     ''' </summary>
     Private Sub DataGridView11_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_11.RowPostPaint
-        Dim Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
-        Dim Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
+        Static Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
+        Static Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
 
         ' 如果現在的最後一列，那就沒有下一列和它比較相異點，所以直接離開這個程式。
         If e.RowIndex = 彙總_dgv_11.Rows.Count - 1 Then Exit Sub
@@ -295,8 +295,8 @@ Partial Public Class 營運成本收支_決算表
     ''' Same rules as the 彙總_dgv_6 handler, applied to 彙總_dgv_12.
     ''' </summary>
     Private Sub DataGridView12_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_12.RowPostPaint
-        Dim Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
-        Dim Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
+        Static Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
+        Static Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
 
         ' 如果現在的最後一列，那就沒有下一列和它比較相異點，所以直接離開這個程式。
         If e.RowIndex = 彙總_dgv_12.Rows.Count - 1 Then Exit Sub
@@ -340,8 +340,8 @@ Partial Public Class 營運成本收支_決算表
     ''' Same rules as the 彙總_dgv_6 handler, applied to 彙總_dgv_13.
     ''' </summary>
     Private Sub DataGridView13_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_13.RowPostPaint
-        Dim Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
-        Dim Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
+        Static Pen1 As Pen = New Pen(Color.Blue, 2)  '自己設定。
+        Static Pen2 As Pen = New Pen(Color.Red, 2)    '自己設定。
 
         ' 如果現在的最後一列，那就沒有下一列和它比較相異點，所以直接離開這個程式。
         If e.RowIndex = 彙總_dgv_13.Rows.Count - 1 Then Exit Sub
