@@ -14,6 +14,7 @@ Module SQL_連線狀態模組1
     ''' <param name="varTimeout">等待時間</param>
     ''' <returns></returns>
     Public Function ConnectTest1(ByVal varServerIP As String, Optional varTimeout As Decimal = 1.5) As Boolean 'SQL_連線狀態1
+        If BgWorker1.IsBusy Then BgWorker1 = New BackgroundWorker   '前一次背景作業仍在執行時改用新的 BackgroundWorker
         AddHandler BgWorker1.DoWork, AddressOf BgWorker1_DoWork
         If BgWorker1.CancellationPending Then BgWorker1.CancelAsync()               '保險起見，先確認前一次是否被Cancel()
         Try
@@ -75,12 +76,12 @@ Module SQL_連線狀態模組1
             '資料庫連線成功
             '資料庫連線關閉
             conODSOracle.Close()
+            ' This is set only after Open succeeds, so True from ConnectTest1 means the server
+            ' accepted the login within the timeout.
+            bConnect = True
 
         Catch ex As Exception
         Finally
-            ' This is set in Finally, so a failed Open sets it too. True from ConnectTest1 means
-            ' the attempt ended within the timeout, not that the server accepted the login.
-            bConnect = True
         End Try
 
 
