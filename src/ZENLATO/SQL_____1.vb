@@ -18,6 +18,7 @@ Module SQL_連線狀態模組2
     ''' <param name="varTimeout">等待時間</param>
     ''' <returns></returns>
     Public Function ConnectTest2(ByVal varServerIP As String, Optional varTimeout As Decimal = 1) As Boolean 'SQL_連線狀態2
+        If BgWorker2.IsBusy Then BgWorker2 = New BackgroundWorker    '前一次作業仍在執行時改用新的背景作業
         AddHandler BgWorker2.DoWork, AddressOf BgWorker2_DoWork
         If BgWorker2.CancellationPending Then BgWorker2.CancelAsync()               '保險起見，先確認前一次是否被Cancel()
         Try
@@ -76,14 +77,14 @@ Module SQL_連線狀態模組2
 
             conODSOracle.Open()         '建立資料庫連線
             '資料庫連線成功
+            bConnect = True
             '資料庫連線關閉
             conODSOracle.Close()
 
         Catch ex As Exception
         Finally
-            ' This runs even when Open throws, so ConnectTest2 returns True once the attempt ends
-            ' in time, whatever its outcome.
-            bConnect = True
+            ' bConnect is set only after Open succeeds, so ConnectTest2 returns True only for a
+            ' working connection.
         End Try
 
 
