@@ -150,7 +150,7 @@ Module SQL_採購系統管理
         SQL1 = "SELECT      供應商資料表.名稱, 供應商資料表.公司電話1, 供應商資料表.公司電話2, 供應商資料表.傳真1, 供應商資料表.地址1, 供應商資料表.郵遞區號1, 供應商資料表.地址2, 供應商資料表.郵遞區號2, 
                             供應商資料表.統一編號, MJ付款方式.付款方式
                 FROM        供應商資料表 INNER JOIN MJ付款方式 ON 供應商資料表.付款方式 = MJ付款方式.編號
-                WHERE      (供應商資料表.編號 LIKE N'%" & SQL字串(If(供應商編號, 採購單申請.供應商編號_cb.Text)) & "%') AND (供應商資料表.停用 = 0 OR 供應商資料表.停用 IS NULL)
+                WHERE      (供應商資料表.編號 = N'" & SQL字串(If(供應商編號, 採購單申請.供應商編號_cb.Text)) & "') AND (供應商資料表.停用 = 0 OR 供應商資料表.停用 IS NULL)
                 ORDER BY    名稱"
         Call CmdSet_For_dr()
     End Sub
@@ -210,7 +210,7 @@ Module SQL_採購系統管理
         SQL1 = "SELECT      供應商資料表.名稱, 供應商資料表.公司電話1, 供應商資料表.公司電話2, 供應商資料表.傳真1, 供應商資料表.地址1, 供應商資料表.郵遞區號1, 供應商資料表.地址2, 供應商資料表.郵遞區號2, 
                             供應商資料表.統一編號, MJ付款方式.付款方式
                 FROM        供應商資料表 INNER JOIN MJ付款方式 ON 供應商資料表.付款方式 = MJ付款方式.編號
-                WHERE      (供應商資料表.編號 LIKE N'%" & SQL字串(採購退貨申請.供應商編號_cb.Text) & "%') AND (供應商資料表.停用 = 0 OR 供應商資料表.停用 IS NULL)
+                WHERE      (供應商資料表.編號 = N'" & SQL字串(採購退貨申請.供應商編號_cb.Text) & "') AND (供應商資料表.停用 = 0 OR 供應商資料表.停用 IS NULL)
                 ORDER BY    名稱"
         Call CmdSet_For_dr()
     End Sub
@@ -226,7 +226,7 @@ Module SQL_採購系統管理
         ElseIf 採購退貨申請.物料關鍵字_tb.Text = "" And 採購退貨申請.頁碼_cb.Text <> "" Then
             KKKJJ2 = " AND (物料資料庫.頁碼 LIKE N'" & SQL字串(採購退貨申請.頁碼_cb.Text) & "%') "
         ElseIf 採購退貨申請.物料關鍵字_tb.Text <> "" And 採購退貨申請.頁碼_cb.Text <> "" Then
-            KKKJJ2 = " AND (物料資料庫.品名 LIKE N'%" & SQL字串(採購退貨申請.物料關鍵字_tb.Text) & "%' OR 物料資料庫.頁碼 LIKE N'" & SQL字串(採購退貨申請.頁碼_cb.Text) & "%') "
+            KKKJJ2 = " AND (物料資料庫.品名 LIKE N'%" & SQL字串(採購退貨申請.物料關鍵字_tb.Text) & "%' AND 物料資料庫.頁碼 LIKE N'" & SQL字串(採購退貨申請.頁碼_cb.Text) & "%') "
         End If
         SQL1 = "SELECT      供應商資料表.簡稱 AS 供應商, 倉儲明細表.供應商編號, 倉儲明細表.料號, 物料資料庫.品名, 物料資料庫.尺寸, 物料資料庫.材質, 
                             SUM(倉儲明細表.金額 * 倉儲明細表.匯率 * 倉儲明細表.入庫) / SUM(倉儲明細表.入庫) AS 加權成本_台幣, SUM(倉儲明細表.入庫) - SUM(倉儲明細表.出庫) AS 庫存, 
@@ -285,7 +285,7 @@ Module SQL_採購系統管理
         SQL1 = "SELECT      供應商資料表.名稱, 供應商資料表.公司電話1, 供應商資料表.公司電話2, 供應商資料表.傳真1, 供應商資料表.地址1, 供應商資料表.郵遞區號1, 供應商資料表.地址2, 供應商資料表.郵遞區號2, 
                             供應商資料表.統一編號, MJ付款方式.付款方式
                 FROM        供應商資料表 INNER JOIN MJ付款方式 ON 供應商資料表.付款方式 = MJ付款方式.編號
-                WHERE      (供應商資料表.編號 LIKE N'%" & SQL字串(採購退賀清單.供應商編號_cb.Text) & "%') AND (供應商資料表.停用 = 0 OR 供應商資料表.停用 IS NULL)
+                WHERE      (供應商資料表.編號 = N'" & SQL字串(採購退賀清單.供應商編號_cb.Text) & "') AND (供應商資料表.停用 = 0 OR 供應商資料表.停用 IS NULL)
                 ORDER BY    名稱"
         Call CmdSet_For_dr()
     End Sub
