@@ -14,7 +14,9 @@ Partial Public Class ZENLATO
     Private Sub MDIParentbreak_SIZE(sender As Object, e As EventArgs) Handles Me.SizeChanged
         ' This is set before the guard, so the form background is applied even when scaling is
         ' skipped.
+        Dim oldFormImage As Image = Me.BackgroundImage
         Me.BackgroundImage = My.Resources._1980X1010
+        If oldFormImage IsNot Nothing Then oldFormImage.Dispose()
         ' Stretch fills the client area at any window size rather than tiling the image.
         Me.BackgroundImageLayout = ImageLayout.Stretch
 
@@ -24,6 +26,7 @@ Partial Public Class ZENLATO
         ' ZX2 and ZY2 must already be allocated by the first resize, even while ZX1 is still zero.
         ' Only element 0 of ZX2 and ZY2 is tested. Later entries and the other coordinate arrays
         ' are used as they stand.
+        Dim oldPanelImage As Image = 流程空間_p.BackgroundImage
         If ZX1 = Nothing Or ZY1 = Nothing Or ZX2(0) = Nothing Or ZY2(0) = Nothing Then
         Else
             流程空間_p.BackgroundImage = Nothing
@@ -400,6 +403,7 @@ Partial Public Class ZENLATO
         End If
 
         流程空間_p.BackgroundImage = My.Resources.SOP
+        If oldPanelImage IsNot Nothing Then oldPanelImage.Dispose()
         流程空間_p.BackgroundImageLayout = ImageLayout.Stretch
 
     End Sub
