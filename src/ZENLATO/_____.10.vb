@@ -300,7 +300,7 @@ Partial Public Class 維修單申請
         xlSheet.Cells(8, 5) = "數量"
         xlSheet.Cells(8, 6) = "備註"
 
-        N1 = 0
+        N1 = 8
         ' Detail lines start at row 9, below the header in row 8. N1 ends as the last row written.
         ' For example, 3 lines fill rows 9 to 11, so the footer goes to rows 12 and 14.
         For I1 = 0 To 明細_dgv.Rows.Count - 1 Step 1
