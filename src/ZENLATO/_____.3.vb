@@ -91,6 +91,7 @@ Partial Public Class 物料資料庫
                 Next
             End If
         End If
+        regionPen.Dispose()
     End Sub
 
     ''' <summary>
@@ -384,7 +385,7 @@ Partial Public Class 物料資料庫
             ' The default file name is the picture code plus today's date, for example
             ' "<code>-20240105.jpg".
             SaveFileDialog1.FileName = 圖片編碼_tb.Text & "-" & Format(Today, "yyyyMMdd") & ".jpg"
-            SaveFileDialog1.ShowDialog()
+            If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
             下載檔名_tb.Text = SaveFileDialog1.FileName
             ds2.Clear()
             Call SQL_物料圖庫_圖片下載()
