@@ -310,6 +310,7 @@ Partial Public Class 維修單申請
     Private Sub DataGridView1_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 庫存_dgv.RowPostPaint
         Dim drawBrush As Pen
         drawBrush = New Pen(Color.Blue, 2)
+        Try
         ' The last row has no next row to compare with, and reading e.RowIndex + 1 there would
         ' fail.
         If e.RowIndex = 庫存_DGV.Rows.Count - 1 Then Return
@@ -344,6 +345,9 @@ Partial Public Class 維修單申請
                 庫存_DGV.Rows(i).DefaultCellStyle.BackColor = Color.LightPink
             End If
         Next
+        Finally
+            drawBrush.Dispose()
+        End Try
     End Sub
 
     Private Sub DataGridView2_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 彙總_dgv.CellClick
@@ -448,11 +452,11 @@ Partial Public Class 維修單申請
         Else
             SQL_業務系統管理.SQL_維修單申請_客戶資料_銷售二()
             If dr.Read = True Then
-                客戶公司_tb.Text = dr("店名")
-                電話_tb.Text = dr("電話")
-                聯絡人_tb.Text = dr("聯絡人")
-                維修地址_tb.Text = dr("送貨地址")
-                統編_tb.Text = dr("統編")
+                客戶公司_tb.Text = dr("店名").ToString
+                電話_tb.Text = dr("電話").ToString
+                聯絡人_tb.Text = dr("聯絡人").ToString
+                維修地址_tb.Text = dr("送貨地址").ToString
+                統編_tb.Text = dr("統編").ToString
             End If
             conn.Close()
         End If
@@ -476,7 +480,7 @@ Partial Public Class 維修單申請
     Private Sub NumericUpDown1_ValueChanged(sender As Object, e As EventArgs) Handles 申請數_nud.TextChanged
         ' Until a stock row is clicked, 可出庫 holds "0", so any positive request is rejected and
         ' reset to 0. The check runs on every text change, not only on confirmed values.
-        If Convert.ToDouble(申請數_nud.Value) > Val(可出庫_tb.Text) Then
+        If Convert.ToDouble(申請數_nud.Value) > Val(可出庫_tb.Text.Replace(System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator, "")) Then
             MsgBox("可申請數只剩下 " & 可出庫_tb.Text & " ，不可大於可申請數。")
             申請數_nud.Value = 0
         End If
