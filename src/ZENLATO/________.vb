@@ -121,9 +121,9 @@ Public Class 系統通用變數管理
             '取得目前最大流水號
             SQL_資料庫系統管理.SQL_系統通用變數管理流水號查詢()
             If dr.Read Then
-                ' Only the last three characters of the highest serial are parsed, so "DV042"
-                ' gives 42.
-                EDR = CInt(Double.Parse(Strings.Right(dr.Item("流水號").ToString, 3)))
+                ' All characters after the two-letter prefix of the highest serial are parsed, so
+                ' "DV042" gives 42 and "DV1000" gives 1000.
+                EDR = CInt(Double.Parse(Strings.Mid(dr.Item("流水號").ToString, 3)))
             Else
                 EDR = 0
             End If
