@@ -63,8 +63,14 @@ Public Class 列印_產品標籤介面
             ' active before AA, BB and CC.
             xlSheet.Activate()
             ' Sheets(1) is the sheet just added, because each Add goes in front. Excel sheet names
-            ' must be unique, so two rows with the same 料號 raise an error here.
-            xlApp.Sheets(1).Name = DataGridView1.Rows(i).Cells("料號").Value ''設定明細表名稱
+            ' must be unique, so a second row with the same 料號 keeps the default name.
+            Dim 名稱已用 As Boolean = False
+            For Each sh As Microsoft.Office.Interop.Excel.Worksheet In xlBook.Worksheets
+                If String.Compare(sh.Name, Convert.ToString(DataGridView1.Rows(i).Cells("料號").Value), True) = 0 Then 名稱已用 = True
+            Next
+            If Not 名稱已用 Then
+                xlApp.Sheets(1).Name = DataGridView1.Rows(i).Cells("料號").Value ''設定明細表名稱
+            End If
             Call AA(xlApp, xlSheet)
             ' If PA matches none of these, TextBox1 and PA1 keep whatever the previous row or
             ' earlier state left in them.
@@ -136,15 +142,17 @@ Public Class 列印_產品標籤介面
         N2 = DataGridView1.Rows.Count + 1
         ' Worksheets.Add puts each new sheet before the active one, so the workbook's starting
         ' sheet ends up last, at position row count + 1. With three rows it is Sheets(4). With an
-        ' empty grid N2 is 1, the only sheet, and Excel will not delete the last sheet of a
-        ' workbook.
-        xlApp.Sheets(N2).Delete  ''移除多出來的第一個工作表
-        ' An empty PrintArea clears any set area, so the last sheet prints its used range.
-        xlSheet.PageSetup.PrintArea = ""
-        xlApp.Cells.Select()
-        xlSheet.Range("B1").Select()
-        xlApp.Application.WindowState = XlWindowState.xlMinimized    '顯示須放在選到B1欄後，縮小視窗
-        xlSheet.Cells.Select()      '將游標移到選取範圍
+        ' empty grid N2 is 1, the only sheet: Excel will not delete the last sheet of a workbook
+        ' and no label sheet was made, so this step is skipped.
+        If N2 > 1 Then
+            xlApp.Sheets(N2).Delete  ''移除多出來的第一個工作表
+            ' An empty PrintArea clears any set area, so the last sheet prints its used range.
+            xlSheet.PageSetup.PrintArea = ""
+            xlApp.Cells.Select()
+            xlSheet.Range("B1").Select()
+            xlApp.Application.WindowState = XlWindowState.xlMinimized    '顯示須放在選到B1欄後，縮小視窗
+            xlSheet.Cells.Select()      '將游標移到選取範圍
+        End If
         MsgBox("列印完成。")
         列印用SQL = ""
         PA = ""

@@ -149,6 +149,7 @@ Public Class Workbook
 End Class
 
 Public Class Sheets
+    Implements IEnumerable
     Private ReadOnly Book As Workbook
     Private Made As Integer
     Friend ReadOnly List As New List(Of Worksheet)
@@ -171,6 +172,10 @@ Public Class Sheets
         s.Activate()
         Return s
     End Function
+
+    Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+        Return List.ToList().GetEnumerator()
+    End Function
 End Class
 
 Public Class Worksheet
@@ -180,7 +185,20 @@ Public Class Worksheet
     Friend ReadOnly Merged As New List(Of Range)
     Friend Selected As Range
     Friend Password As String
+    Private SheetName As String
+
+    ' Like Excel: a name that another sheet of the workbook holds, in any case, is refused.
     Public Property Name As String
+        Get
+            Return SheetName
+        End Get
+        Set(value As String)
+            If Book.Worksheets.List.Any(Function(s) s IsNot Me AndAlso String.Equals(s.Name, value, StringComparison.OrdinalIgnoreCase)) Then
+                Throw New System.Runtime.InteropServices.COMException("That name is already taken. Try a different one.")
+            End If
+            SheetName = value
+        End Set
+    End Property
     Public Property EnableSelection As Object
     Public ReadOnly Property PageSetup As New PageSetup
 
