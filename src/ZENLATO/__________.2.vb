@@ -58,6 +58,8 @@ Partial Public Class 營運成本收支_決算表
             If 彙總_dgv_1.Rows(i).Cells("層級").Value.ToString <> "2" Then 彙總_dgv_1.Rows(i).Cells("子項彙總").Value = 0
             If 彙總_dgv_1.Rows(i).Cells("層級").Value.ToString <> "1" Then 彙總_dgv_1.Rows(i).Cells("主項金額").Value = 0
             If 彙總_dgv_1.Rows(i).Cells("層級").Value.ToString <> "2" Then 彙總_dgv_1.Rows(i).Cells("子項金額").Value = 0
+            If 彙總_dgv_1.Rows(i).Cells("層級").Value.ToString <> "3" Then 彙總_dgv_1.Rows(i).Cells("細項彙總").Value = 0
+            If 彙總_dgv_1.Rows(i).Cells("層級").Value.ToString <> "3" Then 彙總_dgv_1.Rows(i).Cells("細項金額").Value = 0
             If 彙總_dgv_1.Rows(i).Cells("層級").Value.ToString <> "2" Then 彙總_dgv_1.Rows(i).Cells("子項").Value = ""
             If 彙總_dgv_1.Rows(i).Cells("層級").Value.ToString <> "3" Then 彙總_dgv_1.Rows(i).Cells("子細項").Value = ""
 
