@@ -322,8 +322,7 @@ Partial Public Class 營運成本收支_決算表
     Private Sub DataGridView2_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_1.RowPostPaint
 
 
-        Dim PenBlack As New Pen(Color.Blue, 2.0F)
-        Dim PenRed As New Pen(Color.Red, 2.0F)
+        Using PenBlack As New Pen(Color.Blue, 2.0F), PenRed As New Pen(Color.Red, 2.0F)
         ' The last row has no next row to compare with, so it gets no line.
         If e.RowIndex = 彙總_dgv_1.Rows.Count - 1 Then Return
 
@@ -364,6 +363,7 @@ Partial Public Class 營運成本收支_決算表
             Next
         End If
 
+        End Using
     End Sub
 #End Region
 
@@ -373,8 +373,7 @@ Partial Public Class 營運成本收支_決算表
     ''' </summary>
     Private Sub DataGridView1_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_2.RowPostPaint
 
-        Dim PenBlack As New Pen(Color.Blue, 2.0F)
-        Dim PenRed As New Pen(Color.Red, 2.0F)
+        Using PenBlack As New Pen(Color.Blue, 2.0F), PenRed As New Pen(Color.Red, 2.0F)
         If e.RowIndex = 彙總_dgv_2.Rows.Count - 1 Then Return
 
         If 彙總_dgv_2.Item(1, e.RowIndex).Value.ToString <> 彙總_dgv_2.Item(1, e.RowIndex + 1).Value.ToString Then
@@ -407,6 +406,7 @@ Partial Public Class 營運成本收支_決算表
                 End If
             Next
         End If
+        End Using
     End Sub
 
 #End Region
@@ -418,8 +418,7 @@ Partial Public Class 營運成本收支_決算表
     Private Sub DataGridView3_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_3.RowPostPaint
 
 
-        Dim PenBlack As New Pen(Color.Blue, 2.0F)
-        Dim PenRed As New Pen(Color.Red, 2.0F)
+        Using PenBlack As New Pen(Color.Blue, 2.0F), PenRed As New Pen(Color.Red, 2.0F)
         If e.RowIndex = 彙總_dgv_3.Rows.Count - 1 Then Return
 
         If 彙總_dgv_3.Item(1, e.RowIndex).Value.ToString <> 彙總_dgv_3.Item(1, e.RowIndex + 1).Value.ToString Then
@@ -452,6 +451,7 @@ Partial Public Class 營運成本收支_決算表
                 End If
             Next
         End If
+        End Using
     End Sub
 
 
@@ -464,8 +464,7 @@ Partial Public Class 營運成本收支_決算表
     ''' </summary>
     Private Sub DataGridView4_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_4.RowPostPaint
 
-        Dim PenBlack As New Pen(Color.Blue, 2.0F)
-        Dim PenRed As New Pen(Color.Red, 2.0F)
+        Using PenBlack As New Pen(Color.Blue, 2.0F), PenRed As New Pen(Color.Red, 2.0F)
         If e.RowIndex = 彙總_dgv_4.Rows.Count - 1 Then Return
 
         If 彙總_dgv_4.Item(1, e.RowIndex).Value.ToString <> 彙總_dgv_4.Item(1, e.RowIndex + 1).Value.ToString Then
@@ -498,6 +497,7 @@ Partial Public Class 營運成本收支_決算表
                 End If
             Next
         End If
+        End Using
     End Sub
 
 #End Region
@@ -507,8 +507,7 @@ Partial Public Class 營運成本收支_決算表
     ''' Same boundary lines and row colours as the 彙總_dgv_1 handler, for 彙總_dgv_5.
     ''' </summary>
     Private Sub DataGridView5_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_5.RowPostPaint
-        Dim PenBlack As New Pen(Color.Blue, 2.0F)
-        Dim PenRed As New Pen(Color.Red, 2.0F)
+        Using PenBlack As New Pen(Color.Blue, 2.0F), PenRed As New Pen(Color.Red, 2.0F)
         If e.RowIndex = 彙總_dgv_5.Rows.Count - 1 Then Return
 
         If 彙總_dgv_5.Item(1, e.RowIndex).Value.ToString <> 彙總_dgv_5.Item(1, e.RowIndex + 1).Value.ToString Then
@@ -541,6 +540,7 @@ Partial Public Class 營運成本收支_決算表
                 End If
             Next
         End If
+        End Using
     End Sub
 #End Region
 End Class
