@@ -12,8 +12,7 @@ Partial Public Class 營運成本收支_決算表
     ''' groups get lines.
     ''' </summary>
     Private Sub DataGridView6_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_6.RowPostPaint
-        Dim pen As New Pen(Color.Blue, 2)
-        Dim pen2 As New Pen(Color.Red, 2)
+        Using pen As New Pen(Color.Blue, 2), pen2 As New Pen(Color.Red, 2)
         ' The last row has no next row to compare with. Returning here keeps RowIndex + 1 in range
         ' and leaves no divider under it.
         If e.RowIndex = 彙總_dgv_6.Rows.Count - 1 Then Return
@@ -54,6 +53,7 @@ Partial Public Class 營運成本收支_決算表
                 End If
             Next
         End If
+        End Using
 
     End Sub
 
@@ -61,8 +61,7 @@ Partial Public Class 營運成本收支_決算表
     ''' Same divider and colouring rules as the 彙總_dgv_6 handler, applied to 彙總_dgv_7.
     ''' </summary>
     Private Sub DataGridView7_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_7.RowPostPaint
-        Dim pen As New Pen(Color.Blue, 2)
-        Dim pen2 As New Pen(Color.Red, 2)
+        Using pen As New Pen(Color.Blue, 2), pen2 As New Pen(Color.Red, 2)
         If e.RowIndex = 彙總_dgv_7.Rows.Count - 1 Then Return
 
         If 彙總_dgv_7(1, e.RowIndex).Value.ToString <> 彙總_dgv_7(1, e.RowIndex + 1).Value.ToString Then
@@ -89,14 +88,14 @@ Partial Public Class 營運成本收支_決算表
                 End If
             Next
         End If
+        End Using
 
     End Sub
     ''' <summary>
     ''' Same divider and colouring rules as the 彙總_dgv_6 handler, applied to 彙總_dgv_8.
     ''' </summary>
     Private Sub DataGridView8_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_8.RowPostPaint
-        Dim pen As New Pen(Color.Blue, 2)
-        Dim pen2 As New Pen(Color.Red, 2)
+        Using pen As New Pen(Color.Blue, 2), pen2 As New Pen(Color.Red, 2)
         If e.RowIndex = 彙總_dgv_8.Rows.Count - 1 Then Return
 
         If 彙總_dgv_8(1, e.RowIndex).Value.ToString <> 彙總_dgv_8(1, e.RowIndex + 1).Value.ToString Then
@@ -123,6 +122,7 @@ Partial Public Class 營運成本收支_決算表
                 End If
             Next
         End If
+        End Using
 
     End Sub
 
@@ -130,8 +130,7 @@ Partial Public Class 營運成本收支_決算表
     ''' Same divider and colouring rules as the 彙總_dgv_6 handler, applied to 彙總_dgv_9.
     ''' </summary>
     Private Sub DataGridView9_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_9.RowPostPaint
-        Dim pen As New Pen(Color.Blue, 2)
-        Dim pen2 As New Pen(Color.Red, 2)
+        Using pen As New Pen(Color.Blue, 2), pen2 As New Pen(Color.Red, 2)
         If e.RowIndex = 彙總_dgv_9.Rows.Count - 1 Then Return
 
         If 彙總_dgv_9(1, e.RowIndex).Value.ToString <> 彙總_dgv_9(1, e.RowIndex + 1).Value.ToString Then
@@ -158,6 +157,7 @@ Partial Public Class 營運成本收支_決算表
                 End If
             Next
         End If
+        End Using
 
     End Sub
 
@@ -165,8 +165,7 @@ Partial Public Class 營運成本收支_決算表
     ''' Same divider and colouring rules as the 彙總_dgv_6 handler, applied to 彙總_dgv_10.
     ''' </summary>
     Private Sub DataGridView10_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_10.RowPostPaint
-        Dim pen As New Pen(Color.Blue, 2)
-        Dim pen2 As New Pen(Color.Red, 2)
+        Using pen As New Pen(Color.Blue, 2), pen2 As New Pen(Color.Red, 2)
         If e.RowIndex = 彙總_dgv_10.Rows.Count - 1 Then Return
 
         If 彙總_dgv_10(1, e.RowIndex).Value.ToString <> 彙總_dgv_10(1, e.RowIndex + 1).Value.ToString Then
@@ -193,6 +192,7 @@ Partial Public Class 營運成本收支_決算表
                 End If
             Next
         End If
+        End Using
 
     End Sub
 
@@ -200,8 +200,7 @@ Partial Public Class 營運成本收支_決算表
     ''' Same divider and colouring rules as the 彙總_dgv_6 handler, applied to 彙總_dgv_11.
     ''' </summary>
     Private Sub DataGridView11_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_11.RowPostPaint
-        Dim pen As New Pen(Color.Blue, 2)
-        Dim pen2 As New Pen(Color.Red, 2)
+        Using pen As New Pen(Color.Blue, 2), pen2 As New Pen(Color.Red, 2)
         If e.RowIndex = 彙總_dgv_11.Rows.Count - 1 Then Return
 
         If 彙總_dgv_11(1, e.RowIndex).Value.ToString <> 彙總_dgv_11(1, e.RowIndex + 1).Value.ToString Then
@@ -228,6 +227,7 @@ Partial Public Class 營運成本收支_決算表
                 End If
             Next
         End If
+        End Using
 
     End Sub
 
@@ -235,8 +235,7 @@ Partial Public Class 營運成本收支_決算表
     ''' Same divider and colouring rules as the 彙總_dgv_6 handler, applied to 彙總_dgv_12.
     ''' </summary>
     Private Sub DataGridView12_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_12.RowPostPaint
-        Dim pen As New Pen(Color.Blue, 2)
-        Dim pen2 As New Pen(Color.Red, 2)
+        Using pen As New Pen(Color.Blue, 2), pen2 As New Pen(Color.Red, 2)
         If e.RowIndex = 彙總_dgv_12.Rows.Count - 1 Then Return
 
         If 彙總_dgv_12(1, e.RowIndex).Value.ToString <> 彙總_dgv_12(1, e.RowIndex + 1).Value.ToString Then
@@ -263,6 +262,7 @@ Partial Public Class 營運成本收支_決算表
                 End If
             Next
         End If
+        End Using
 
     End Sub
 
@@ -270,8 +270,7 @@ Partial Public Class 營運成本收支_決算表
     ''' Same divider and colouring rules as the 彙總_dgv_6 handler, applied to 彙總_dgv_13.
     ''' </summary>
     Private Sub DataGridView13_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_13.RowPostPaint
-        Dim pen As New Pen(Color.Blue, 2)
-        Dim pen2 As New Pen(Color.Red, 2)
+        Using pen As New Pen(Color.Blue, 2), pen2 As New Pen(Color.Red, 2)
         If e.RowIndex = 彙總_dgv_13.Rows.Count - 1 Then Return
 
         If 彙總_dgv_13(1, e.RowIndex).Value.ToString <> 彙總_dgv_13(1, e.RowIndex + 1).Value.ToString Then
@@ -298,6 +297,7 @@ Partial Public Class 營運成本收支_決算表
                 End If
             Next
         End If
+        End Using
 
     End Sub
 
