@@ -374,16 +374,16 @@ Partial Public Class 採購單申請
 
         SQL_採購系統管理.SQL_採購單申請_供應商資料表讀取()
         If dr.Read Then
-            供應商_tb.Text = dr.Item("名稱") '採購單單頭賦值
-            公司電話1_tb.Text = dr.Item("公司電話1") '採購單單頭賦值
-            公司電話2_tb.Text = dr.Item("公司電話2") '採購單單頭賦值
-            傳真1_tb.Text = dr.Item("傳真1") '採購單單頭賦值
-            郵號1_tb.Text = dr.Item("郵遞區號1") '採購單單頭賦值
-            地址1_tb.Text = dr.Item("地址1") '採購單單頭賦值
-            郵號2_tb.Text = dr.Item("郵遞區號2") '採購單單頭賦值
-            地址2_tb.Text = dr.Item("地址2") '採購單單頭賦值
-            統編_tb.Text = dr.Item("統一編號") '採購單單頭賦值
-            付款方式_tb.Text = dr.Item("付款方式") '採購單單頭賦值
+            供應商_tb.Text = dr.Item("名稱").ToString '採購單單頭賦值
+            公司電話1_tb.Text = dr.Item("公司電話1").ToString '採購單單頭賦值
+            公司電話2_tb.Text = dr.Item("公司電話2").ToString '採購單單頭賦值
+            傳真1_tb.Text = dr.Item("傳真1").ToString '採購單單頭賦值
+            郵號1_tb.Text = dr.Item("郵遞區號1").ToString '採購單單頭賦值
+            地址1_tb.Text = dr.Item("地址1").ToString '採購單單頭賦值
+            郵號2_tb.Text = dr.Item("郵遞區號2").ToString '採購單單頭賦值
+            地址2_tb.Text = dr.Item("地址2").ToString '採購單單頭賦值
+            統編_tb.Text = dr.Item("統一編號").ToString '採購單單頭賦值
+            付款方式_tb.Text = dr.Item("付款方式").ToString '採購單單頭賦值
         End If
         conn.Close()
         ' With 指定廠商 ticked, the material list follows the chosen supplier.
