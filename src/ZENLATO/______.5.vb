@@ -54,12 +54,12 @@ Public Class 列印_出貨單
             出貨明細_dgv.Columns(N).ReadOnly = True
         Next
 
-        ' Numbers the rows from 1, sets the unit to "只" and adds column G into the total, which
-        ' starts from "0".
+        ' Numbers the rows from 1, sets the unit to "只" and adds each line's amount, E × G, into the
+        ' total, which starts from "0".
         For N = 0 To 出貨明細_dgv.Rows.Count - 1
             出貨明細_dgv.Rows(N).Cells("A").Value = N + 1
             出貨明細_dgv.Rows(N).Cells("F").Value = "只"
-            合計_tb.Text = Val(合計_tb.Text) + 出貨明細_dgv.Rows(N).Cells("G").Value
+            合計_tb.Text = Val(合計_tb.Text) + 出貨明細_dgv.Rows(N).Cells("E").Value * 出貨明細_dgv.Rows(N).Cells("G").Value
         Next
     End Sub
 
