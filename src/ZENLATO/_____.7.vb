@@ -368,6 +368,8 @@ Partial Public Class 採購單申請
         xlSheet.Cells(8, 9) = "公司電話2 : "
 
         Dim NN As Integer = 明細_dgv.Rows.Count - 1
+        ' With no items, row 12 is left blank and the totals go on row 13.
+        N1 = 12
         For i As Integer = 0 To NN
             xlSheet.Cells(i + 12, 1) = 明細_dgv.Rows(i).Cells.Item("項次").Value
             xlSheet.Cells(i + 12, 2) = 明細_dgv.Rows(i).Cells.Item("料號").Value
