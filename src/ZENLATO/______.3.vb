@@ -52,6 +52,8 @@ Partial Public Class 採購退賀清單
         xlSheet.Cells(11, 9) = "採購金額"
         xlSheet.Cells(11, 10) = "備註"
         '------------表身------------
+        ' With no grid rows N1 stays at the header row 11, so the totals go on row 12.
+        N1 = 11
         For i = 0 To 明細_dgv.Rows.Count - 1
             xlSheet.Cells(i + 12, 1) = 明細_dgv.Rows(i).Cells("項次").Value
             xlSheet.Cells(i + 12, 2) = 明細_dgv.Rows(i).Cells("料號").Value
