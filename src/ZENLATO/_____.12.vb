@@ -325,16 +325,18 @@ Partial Public Class 票務控制表
     ''' re-enter. The two boxes are forced to be mutually exclusive.
     ''' </summary>
     Private Sub 會計月_CheckedChanged(sender As Object, e As EventArgs) Handles 會計月_ch.Click
+        Dim 已是會計月 As Boolean = Not 一般月_ch.Checked
         會計月_ch.Checked = True
         一般月_ch.Checked = False
-        Call 日期格式()
+        If Not 已是會計月 Then Call 日期格式()
         Call Set_票務清單()
     End Sub
 
     Private Sub 一般月_CheckedChanged(sender As Object, e As EventArgs) Handles 一般月_ch.Click
+        Dim 已是一般月 As Boolean = Not 會計月_ch.Checked
         會計月_ch.Checked = False
         一般月_ch.Checked = True
-        Call 日期格式()
+        If Not 已是一般月 Then Call 日期格式()
         Call Set_票務清單()
     End Sub
 
