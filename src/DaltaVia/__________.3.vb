@@ -81,6 +81,12 @@ Partial Public Class 營運成本收支_決算表
             If 彙總_dgv_1.Rows(DGV_31).Cells("層級").Value.ToString <> "2" Then
                 彙總_dgv_1.Rows(DGV_31).Cells("子項金額").Value = 0
             End If
+            If 彙總_dgv_1.Rows(DGV_31).Cells("層級").Value.ToString <> "3" Then
+                彙總_dgv_1.Rows(DGV_31).Cells("細項彙總").Value = 0
+            End If
+            If 彙總_dgv_1.Rows(DGV_31).Cells("層級").Value.ToString <> "3" Then
+                彙總_dgv_1.Rows(DGV_31).Cells("細項金額").Value = 0
+            End If
 
             If 彙總_dgv_1.Rows(DGV_31).Cells("層級").Value.ToString <> "2" Then
                 彙總_dgv_1.Rows(DGV_31).Cells("子項").Value = ""
