@@ -89,6 +89,9 @@ Public Class ChequeTests
             Click(f.一般月_ch)
             Assert.Equal("CK1-A,CK1-B", Listed())
             Assert.Equal(M.AddMonths(1).AddDays(-1), Run(Function() f.結束日期_dtp.Value.Date))
+            ' Clicking the box that is already checked keeps the month.
+            Click(f.一般月_ch)
+            Assert.Equal("CK1-A,CK1-B", Listed())
             Run(Sub() f.日期選項_cb.SelectedItem = "開收票日")
             Assert.Equal("CK1-B", Listed())
         Finally

@@ -153,6 +153,11 @@ Public Class MaterialTests
             End Sub)
         Assert.Equal("資料存檔完畢 。", LastMessage())
         Assert.Equal("新增料改", Stored("品名", expected))
+        Run(Sub()
+                f.品名_tb.Text = "O'ring 墊片"
+                f.單筆存檔_bt.PerformClick()
+            End Sub)
+        Assert.Equal("O'ring 墊片", Stored("品名", expected))
     End Sub
 
     <Fact>

@@ -100,6 +100,19 @@ Public Class PurchaseOrderTests
     End Sub
 
     <Fact>
+    Public Sub SupplierWithoutPhonesOrAddressesLoads()
+        Server.Exec("INSERT INTO 供應商資料表 (編號, 名稱, 簡稱, 付款方式, 停用) VALUES (N'FPO0000003', N'採購丙有限公司', N'丙商無電話', N'PO1', 0)")
+        Dim f = OpenScreen()
+        Run(Sub()
+                f.供應商關鍵字_tb.Text = "丙商無電話"
+                f.供應商_cb.SelectedIndex = 0
+                Assert.Equal("採購丙有限公司", f.供應商_tb.Text)
+                Assert.Equal("", f.傳真1_tb.Text)
+            End Sub)
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
     Public Sub ChoosesSupplierThroughKeywordPicker()
         Dim f = OpenScreen()
         Dim listed As String() = Nothing

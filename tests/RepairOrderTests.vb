@@ -128,6 +128,19 @@ Public Class RepairOrderTests
         Done(f)
     End Sub
     <Fact>
+    Public Sub CustomerWithoutContactOrTaxIdLoads()
+        Rows("N1")
+        Server.Exec("UPDATE 客戶資料表 SET 聯絡人 = NULL, 統編 = NULL WHERE 編號 = N'CU-N1'")
+        Dim f = Screen()
+        Run(Sub()
+                f.客戶_cb.SelectedIndex = f.客戶_cb.Items.IndexOf("客N1")
+                Assert.Equal("店N1", f.客戶公司_tb.Text)
+                Assert.Equal("", f.聯絡人_tb.Text)
+            End Sub)
+        Done(f)
+    End Sub
+
+    <Fact>
     Public Sub WalkInOrderGetsRetailRecord()
         Rows("W1")
         Dim f = Screen()
@@ -319,6 +332,15 @@ Public Class RepairOrderTests
             Dim s = b.Worksheets.Single()
             Assert.Equal({"M-L1", "品L1", ""}, {"B4", "B6", "B11"}.Select(Function(a) s.Cell(a).GetString()).ToArray())
             Assert.True(s.Cell("A1").IsMerged() AndAlso s.Cell("A2").IsMerged() AndAlso Not s.Cell("A17").IsMerged())
+        End Using
+        ' A second line of the same item: its sheet keeps Excel's default name, as two sheets can't share one.
+        AddLine(f, "L1", "客L1", 1)
+        WhenShown(Of 列印_產品標籤介面)(Sub(d) d.Button11.PerformClick())
+        Run(Sub() f.列印產品標籤_bt.PerformClick())
+        Assert.Equal("列印完成。", LastMessage())
+        Using b = LastBook()
+            Assert.Equal(2, b.Worksheets.Count)
+            Assert.Contains(b.Worksheets, Function(s) s.Name = "M-L1")
         End Using
         ' Mono's finalizer of an undisposed dialog crashes the test run at its end, so it is disposed here.
         Run(Sub() My.MyProject.Forms.列印_產品標籤介面.Dispose())

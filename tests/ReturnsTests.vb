@@ -205,6 +205,7 @@ Public Class ReturnsTests
         Assert.Equal("1", s.Cell(12, 1).GetString())
         Assert.Equal("法蘭", s.Cell(12, 3).GetString())
         Assert.Equal("E12 * G12", s.Cell(12, 9).FormulaA1)
+        Assert.Equal("960", s.Cell(23, 9).GetString())
         Assert.Equal("（以下空白）", s.Cell(14, 2).GetString())
         Assert.True(Run(Function() f.IsDisposed))
         Assert.Empty(Errors)

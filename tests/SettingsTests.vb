@@ -180,6 +180,14 @@ Public Class SettingsTests
                 Assert.Equal("9", c.計算前_tb.Text)
                 c.清空_bt.PerformClick()
                 Assert.Equal("", c.答案_tb.Text)
+                ' Deleting the last digit of a one-digit negative result leaves nothing, not a lone minus.
+                c.三_bt.PerformClick() : c.減_bt.PerformClick() : c.五_bt.PerformClick() : c.等於_bt.PerformClick()
+                Assert.Equal("-2", c.答案_tb.Text)
+                c.消除_bt.PerformClick()
+                Assert.Equal("", c.答案_tb.Text)
+                c.一_bt.PerformClick() : c.除_bt.PerformClick() : c.零_bt.PerformClick() : c.等於_bt.PerformClick()
+                Assert.Equal(Double.PositiveInfinity.ToString(), c.答案_tb.Text)
+                c.清空_bt.PerformClick()
                 c.答案_tb.Focus()
                 For Each k In {Keys.D7, Keys.D2, Keys.Delete, Keys.OemQuestion, Keys.NumPad4, Keys.Enter}
                     Key(c.答案_tb, k)
