@@ -281,7 +281,7 @@ Module SQL_跨介面共用
         Call SQL_Module.ConnOpen()
 
         'SQLCmd()↓下SQL指令
-        SQL1 = "SELECT 編號, 簡稱 FROM 供應商資料表 WHERE (簡稱 LIKE N'%" & SqlText(PA) & "%') AND (停用 = 0 OR 停用 IS NULL) AND (編號 NOT LIKE N'FI00000000') ORDER BY 名稱"
+        SQL1 = "SELECT 編號, 簡稱 FROM 供應商資料表 WHERE (簡稱 LIKE N'%" & SQL字串(PA) & "%') AND (停用 = 0 OR 停用 IS NULL) AND (編號 NOT LIKE N'FI00000000') ORDER BY 名稱"
 
         'CmdSet_For_dr()↓
         Call CmdSet_For_dr()
@@ -321,7 +321,7 @@ Module SQL_跨介面共用
         Call SQL_Module.ConnOpen()
 
         'SQLCmd()↓下SQL指令
-        SQL1 = "SELECT 編號, 簡稱 FROM 客戶資料表 WHERE (簡稱 LIKE N'%" & SqlText(PA) & "%') AND (編號 NOT LIKE N'CI00000000') ORDER BY 簡稱"
+        SQL1 = "SELECT 編號, 簡稱 FROM 客戶資料表 WHERE (簡稱 LIKE N'%" & SQL字串(PA) & "%') AND (編號 NOT LIKE N'CI00000000') ORDER BY 簡稱"
 
         'CmdSet_For_dr()↓
         Call CmdSet_For_dr()
@@ -404,7 +404,7 @@ Module SQL_跨介面共用
         Call SQL_Module.ConnOpen()
         'SQLCmd()↓新增支付單號
         SQL1 = "INSERT INTO 營運成本明細表 (流水號, 項次, 會計科目, 用途, 金額, 備註, 收款, 零用金, 支票數, 會計, 出納, 現金, 備用金, 公帳, 支票, 作帳日期, 出納日期, 公司編號, 狀態, 登錄人) 
-                VALUES (N'" & PA1 & "', N'" & PA2 & "', N'" & PA3 & "', N'" & SqlText(PA4) & "', N'" & NU1 & "', N'" & SqlText(PA5) & "', N'" & NU2 & "', N'" & NU3 & "', N'" & NU4 & "', N'1', N'0', N'0', N'0', N'0', N'0', N'" & DTP & "', N'', N'" & 公司編號 & "', N'" & PA6 & "', N'" & PA7 & "')"
+                VALUES (N'" & PA1 & "', N'" & PA2 & "', N'" & PA3 & "', N'" & SQL字串(PA4) & "', N'" & NU1 & "', N'" & SQL字串(PA5) & "', N'" & NU2 & "', N'" & NU3 & "', N'" & NU4 & "', N'1', N'0', N'0', N'0', N'0', N'0', N'" & DTP & "', N'', N'" & 公司編號 & "', N'" & PA6 & "', N'" & PA7 & "')"
         'CmdSet_For_dr()↓
         Call CmdSet_For_dr()
 
@@ -487,7 +487,7 @@ Module SQL_跨介面共用
         'ConnOpen()↓開啟資料庫連線
         Call SQL_Module.ConnOpen()
         'SQLCmd()↓下關鍵字清單
-        SQL1 = "SELECT 會計科目, 編號 FROM 會計科目 WHERE (會計科目 LIKE N'%" & SqlText(PA) & "%') AND (停用 = 0) AND (統制科目 = 0) AND (第一階 NOT LIKE N'流動%') ORDER BY 編號"
+        SQL1 = "SELECT 會計科目, 編號 FROM 會計科目 WHERE (會計科目 LIKE N'%" & SQL字串(PA) & "%') AND (停用 = 0) AND (統制科目 = 0) AND (第一階 NOT LIKE N'流動%') ORDER BY 編號"
         'CmdSet_For_dr()↓
         Call CmdSet_For_dr()
 
@@ -529,7 +529,7 @@ Module SQL_跨介面共用
         'ConnOpen()↓開啟資料庫連線
         Call SQL_Module.ConnOpen()
         'SQLCmd()↓下關鍵字清單
-        SQL1 = "SELECT 會計科目, 編號 FROM 會計科目 WHERE (會計科目 LIKE N'%" & SqlText(PA) & "%') AND (停用 = 0) AND (統制科目 = 0) AND (第一階 LIKE N'流動%') ORDER BY 編號"
+        SQL1 = "SELECT 會計科目, 編號 FROM 會計科目 WHERE (會計科目 LIKE N'%" & SQL字串(PA) & "%') AND (停用 = 0) AND (統制科目 = 0) AND (第一階 LIKE N'流動%') ORDER BY 編號"
         'CmdSet_For_dr()↓
         Call CmdSet_For_dr()
 
@@ -555,7 +555,7 @@ Module SQL_跨介面共用
         Call SQL_Module.ConnOpen()
 
         'SQLCmd()↓下SQL指令
-        SQL1 = "UPDATE 倉儲明細表 SET  金額  = N'" & NU1 & "', 入庫 = N'" & NU2 & "' , 備註 = N'" & SqlText(PA1) & "', 交期 = N'" & PA2 & "', 採購下單 = N'" & 採購下單 & "' 
+        SQL1 = "UPDATE 倉儲明細表 SET  金額  = N'" & NU1 & "', 入庫 = N'" & NU2 & "' , 備註 = N'" & SQL字串(PA1) & "', 交期 = N'" & PA2 & "', 採購下單 = N'" & 採購下單 & "' 
                 WHERE (資料流水號 LIKE N'" & PA3 & "')"
 
         'CmdSet_For_dr()↓
@@ -569,7 +569,7 @@ Module SQL_跨介面共用
         Call SQL_Module.ConnOpen()
 
         'SQLCmd()↓下SQL指令
-        SQL1 = "DELETE FROM 零售客戶記錄表 WHERE (出貨單號 LIKE N'" & SqlText(出貨單申請.單據編號_tb.Text) & "')"
+        SQL1 = "DELETE FROM 零售客戶記錄表 WHERE (出貨單號 LIKE N'" & SQL字串(出貨單申請.單據編號_tb.Text) & "')"
 
         'CmdSet_For_dr()↓
         Call CmdSet_For_dr()
@@ -582,7 +582,7 @@ Module SQL_跨介面共用
         Call SQL_Module.ConnOpen()
 
         'SQLCmd()↓下SQL指令
-        SQL1 = "UPDATE 倉儲明細表 SET  金額  = N'" & NU1 & "', 出庫 = N'" & NU2 & "', 備註 = N'" & SqlText(PA1) & "', 交期 = N'" & PA2 & "' WHERE (資料流水號 LIKE N'" & PA3 & "')"
+        SQL1 = "UPDATE 倉儲明細表 SET  金額  = N'" & NU1 & "', 出庫 = N'" & NU2 & "', 備註 = N'" & SQL字串(PA1) & "', 交期 = N'" & PA2 & "' WHERE (資料流水號 LIKE N'" & PA3 & "')"
 
         'CmdSet_For_dr()↓
         Call CmdSet_For_dr()
@@ -681,7 +681,7 @@ Module SQL_跨介面共用
         Call SQL_Module.ConnOpen()
 
         'SQLCmd()↓下SQL指令
-        SQL1 = "UPDATE 營運成本明細表 SET  用途 = N'" & SqlText(PA1) & "', 金額 = N'" & NU1 & "', 備註 = N'" & SqlText(PA2) & "' , 會計科目 = N'" & PA3 & "', 收款 = N'" & NU2 & "', 零用金 = N'" & NU3 & "', 支票數 = N'" & NU4 & "', 狀態 = N'" & PA6 & "', 登錄人 = N'" & PA7 & "', 發票人帳號 = N'" & PA8 & "', 兌現科目 = N'" & PA9 & "', 付款銀行 = N'" & SqlText(PA10) & "', 倉儲單號 = N'" & PA11 & "', 支票號碼 = N'" & PA12 & "', 開票人 = N'" & SqlText(PA13) & "', 到期日 = N'" & PA14 & "', 預定兌現日 = N'" & PA15 & "', 開收票日 = N'" & PA16 & "'
+        SQL1 = "UPDATE 營運成本明細表 SET  用途 = N'" & SQL字串(PA1) & "', 金額 = N'" & NU1 & "', 備註 = N'" & SQL字串(PA2) & "' , 會計科目 = N'" & PA3 & "', 收款 = N'" & NU2 & "', 零用金 = N'" & NU3 & "', 支票數 = N'" & NU4 & "', 狀態 = N'" & PA6 & "', 登錄人 = N'" & PA7 & "', 發票人帳號 = N'" & PA8 & "', 兌現科目 = N'" & PA9 & "', 付款銀行 = N'" & SQL字串(PA10) & "', 倉儲單號 = N'" & PA11 & "', 支票號碼 = N'" & PA12 & "', 開票人 = N'" & SQL字串(PA13) & "', 到期日 = N'" & PA14 & "', 預定兌現日 = N'" & PA15 & "', 開收票日 = N'" & PA16 & "'
                 WHERE (流水號 LIKE N'" & PA4 & "' AND 項次 LIKE N'" & PA5 & "')"
 
         'CmdSet_For_dr()↓
@@ -770,7 +770,7 @@ Module SQL_跨介面共用
 
     End Sub
 
-    Private Function SqlText(v As Object) As String
+    Private Function SQL字串(v As Object) As String
         Return Convert.ToString(v).Replace("'", "''")
     End Function
 
