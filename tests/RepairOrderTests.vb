@@ -375,6 +375,15 @@ Public Class RepairOrderTests
                 Assert.Equal("可申請數只剩下 10 ，不可大於可申請數。", LastMessage())
                 Assert.Equal(0D, f.申請數_nud.Value)
             End Sub)
+        ' A stock shown with a thousands separator caps at its whole figure.
+        Server.Exec("UPDATE 倉儲明細表 SET 入庫 = 1200 WHERE 料號 = N'M-C1'")
+        Run(Sub()
+                f.重新整理_bt.PerformClick()
+                ClickCell(f.庫存_dgv, "料號", "M-C1")
+                Assert.Equal("1,200", f.可出庫_tb.Text)
+                f.申請數_nud.Value = 50
+                Assert.Equal(50D, f.申請數_nud.Value)
+            End Sub)
         Assert.Equal(0, Count("倉儲明細表 WHERE 料號 = N'M-C1' AND 狀態 = N'維修出庫'"))
         Done(f)
     End Sub
