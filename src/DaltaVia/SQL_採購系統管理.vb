@@ -286,7 +286,7 @@ Module SQL_採購系統管理
         End If
 
         ' These four branches cover every combination of keyword and page. When both are given
-        ' they are joined with OR, so a row matching either one is listed. 品名 matches the keyword
+        ' a row must match both. 品名 matches the keyword
         ' anywhere, while 頁碼 must start with the page text.
         If 採購退貨申請.物料關鍵字_tb.Text = "" And 採購退貨申請.頁碼_cb.Text = "" Then
             KKKJJ2 = ""
@@ -295,7 +295,7 @@ Module SQL_採購系統管理
         ElseIf 採購退貨申請.物料關鍵字_tb.Text = "" And 採購退貨申請.頁碼_cb.Text <> "" Then
             KKKJJ2 = " AND (物料資料庫.頁碼 LIKE '" & SqlStr(採購退貨申請.頁碼_cb.Text) & "%') "
         ElseIf 採購退貨申請.物料關鍵字_tb.Text <> "" And 採購退貨申請.頁碼_cb.Text <> "" Then
-            KKKJJ2 = " AND (物料資料庫.品名 LIKE '%" & SqlStr(採購退貨申請.物料關鍵字_tb.Text) & "%' OR 物料資料庫.頁碼 LIKE '" & SqlStr(採購退貨申請.頁碼_cb.Text) & "%') "
+            KKKJJ2 = " AND (物料資料庫.品名 LIKE '%" & SqlStr(採購退貨申請.物料關鍵字_tb.Text) & "%' AND 物料資料庫.頁碼 LIKE '" & SqlStr(採購退貨申請.頁碼_cb.Text) & "%') "
         End If
 
         ' Weighted cost is SUM(金額 × 匯率 × 入庫) / SUM(入庫) for each supplier and item. For example, 10

@@ -24,7 +24,7 @@ Module SQL_業務系統管理
         ElseIf (出貨單申請.物料關鍵字_tb.Text = "" And 出貨單申請.頁碼_cb.Text <> "") Then
             KKKJJ2 = " AND (物料資料庫.頁碼 LIKE '" + SQL字串(出貨單申請.頁碼_cb.Text) + "%') "
         ElseIf (出貨單申請.物料關鍵字_tb.Text <> "" And 出貨單申請.頁碼_cb.Text <> "") Then
-            KKKJJ2 = " AND (物料資料庫.品名 LIKE '%" + SQL字串(出貨單申請.物料關鍵字_tb.Text) + "%' OR 物料資料庫.頁碼 LIKE '" + SQL字串(出貨單申請.頁碼_cb.Text) + "%') "
+            KKKJJ2 = " AND (物料資料庫.品名 LIKE '%" + SQL字串(出貨單申請.物料關鍵字_tb.Text) + "%' AND 物料資料庫.頁碼 LIKE '" + SQL字串(出貨單申請.頁碼_cb.Text) + "%') "
         End If
 
         SQL1 = "SELECT      供應商資料表.簡稱 AS 供應商, 倉儲明細表.供應商編號, 倉儲明細表.料號, 物料資料庫.品名, 物料資料庫.尺寸, 物料資料庫.材質, 
@@ -339,7 +339,7 @@ Module SQL_業務系統管理
         ElseIf (訂單管理控制表.物料關鍵字_tb.Text = "" And 訂單管理控制表.頁碼_cb.Text <> "") Then
             KKKJJ = " AND (物料資料庫.頁碼 LIKE '" + 訂單管理控制表.頁碼_cb.Text + "%') "
         ElseIf (訂單管理控制表.物料關鍵字_tb.Text <> "" And 訂單管理控制表.頁碼_cb.Text <> "") Then
-            KKKJJ = " AND (物料資料庫.品名 LIKE '%" + 訂單管理控制表.物料關鍵字_tb.Text + "%' OR 物料資料庫.頁碼 LIKE '" + 訂單管理控制表.頁碼_cb.Text + "%') "
+            KKKJJ = " AND (物料資料庫.品名 LIKE '%" + 訂單管理控制表.物料關鍵字_tb.Text + "%' AND 物料資料庫.頁碼 LIKE '" + 訂單管理控制表.頁碼_cb.Text + "%') "
         End If
 
         SQL1 = "SELECT      QQWW.供應商, QQWW.供應商編號, 物料資料庫.料號, 物料資料庫.品名, 物料資料庫.尺寸, 物料資料庫.材質,
@@ -564,7 +564,7 @@ Module SQL_業務系統管理
         ElseIf (維修單申請.物料關鍵字_tb.Text = "" And 維修單申請.頁碼_cb.Text <> "") Then
             KKKJJ2 = " AND (物料資料庫.頁碼 LIKE '" + 維修單申請.頁碼_cb.Text + "%') "
         ElseIf (維修單申請.物料關鍵字_tb.Text <> "" And 維修單申請.頁碼_cb.Text <> "") Then
-            KKKJJ2 = " AND (物料資料庫.品名 LIKE '%" + 維修單申請.物料關鍵字_tb.Text + "%' OR 物料資料庫.頁碼 LIKE '" + 維修單申請.頁碼_cb.Text + "%') "
+            KKKJJ2 = " AND (物料資料庫.品名 LIKE '%" + 維修單申請.物料關鍵字_tb.Text + "%' AND 物料資料庫.頁碼 LIKE '" + 維修單申請.頁碼_cb.Text + "%') "
         End If
 
         SQL1 = "SELECT      供應商資料表.簡稱 AS 供應商, 倉儲明細表.供應商編號, 倉儲明細表.料號, 物料資料庫.品名, 物料資料庫.尺寸, 物料資料庫.材質, 
