@@ -353,7 +353,7 @@ Partial Public Class 維修單申請
 
         ' A new Pen is created for every row paint. Rows are split into groups by a blue line
         ' under the last row of each group.
-        Using Brush As New System.Drawing.Pen(System.Drawing.Color.Blue, 2.0!)
+        Using drawPen As New System.Drawing.Pen(System.Drawing.Color.Blue, 2.0!)
         Dim 目前的索引 As Integer = 庫存_dgv.Rows.Count - 1
 
         ' The last row has no next row to compare with, so comparing it would read past the end of
@@ -376,7 +376,7 @@ Partial Public Class 維修單申請
                     ' scroll offset, so it stays under the cells while scrolling.
                     Dim 結束X座標 As Integer = 開始X座標 + 庫存_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 庫存_dgv.HorizontalScrollingOffset
                     Dim 結束Y座標 As Integer = 開始Y座標
-                    e.Graphics.DrawLine(Brush, 開始X座標, 開始Y座標, 結束X座標, 結束Y座標)
+                    e.Graphics.DrawLine(drawPen, 開始X座標, 開始Y座標, 結束X座標, 結束Y座標)
                     ' Leaving here skips the pink recolouring below. That loop runs only for
                     ' painted rows that are neither the last row nor the end of a group.
                     Exit Sub
@@ -394,7 +394,7 @@ Partial Public Class 維修單申請
                     Dim 結束X座標2 As Integer = 開始X座標2 + 庫存_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 庫存_dgv.HorizontalScrollingOffset
                     Dim 結束Y座標2 As Integer = 開始Y座標2
 
-                    e.Graphics.DrawLine(Brush, 開始X座標2, 開始Y座標2, 結束X座標2, 結束Y座標2)
+                    e.Graphics.DrawLine(drawPen, 開始X座標2, 開始Y座標2, 結束X座標2, 結束Y座標2)
                     Exit Sub
 
                 End If

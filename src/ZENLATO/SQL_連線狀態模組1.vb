@@ -65,17 +65,17 @@ Module SQL_連線狀態模組1
 
     Private Function ConnectMSSQLServer() As Boolean
         'Declare a SqlConnection
-        Dim conODSOracle As New SqlConnection
+        Dim conMSSQL As New SqlConnection
         ' Connection Timeout=0 lets Open wait without limit, so only the polling loop bounds how
         ' long the caller waits.
-        conODSOracle.ConnectionString = ("Data Source=" & ServerIP &
+        conMSSQL.ConnectionString = ("Data Source=" & ServerIP &
             ";Initial Catalog=ALSARO-ORANGE-ERP-SYS;Persist Security Info=True;User ID=<db_user>;Password=<db_password>;Max pool size = 200;Connection Timeout=0")
         Try
 
-            conODSOracle.Open()         '建立資料庫連線
+            conMSSQL.Open()         '建立資料庫連線
             '資料庫連線成功
             '資料庫連線關閉
-            conODSOracle.Close()
+            conMSSQL.Close()
             ' This is set only after Open succeeds, so True from ConnectTest1 means the server
             ' accepted the login within the timeout.
             bConnect = True

@@ -70,16 +70,16 @@ Module SQL_連線狀態模組2
 
     Private Function ConnectMSSQLServer() As Boolean
         'Declare a SqlConnection
-        Dim conODSOracle As New SqlConnection
-        conODSOracle.ConnectionString = ("Data Source=" & ServerIP &
+        Dim conMSSQL As New SqlConnection
+        conMSSQL.ConnectionString = ("Data Source=" & ServerIP &
             ";Initial Catalog=ALSARO-ORANGE-ERP-SYS;Persist Security Info=True;User ID=<db_user>;Password=<db_password>;Max pool size = 200;Connection Timeout=0")
         Try
 
-            conODSOracle.Open()         '建立資料庫連線
+            conMSSQL.Open()         '建立資料庫連線
             '資料庫連線成功
             bConnect = True
             '資料庫連線關閉
-            conODSOracle.Close()
+            conMSSQL.Close()
 
         Catch ex As Exception
         Finally

@@ -317,12 +317,12 @@ Partial Public Class 營運成本收支_決算表
 #Region "畫框線 (第一層)"
     ''' <summary>
     ''' Draws a 2px blue line under a row when column 1 differs from the next row's column 1. If
-    ''' only column 2 differs, the line is red. The pen is named PenBlack but draws blue.
+    ''' only column 2 differs, the line is red.
     ''' </summary>
     Private Sub DataGridView2_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_1.RowPostPaint
 
 
-        Using PenBlack As New Pen(Color.Blue, 2.0F), PenRed As New Pen(Color.Red, 2.0F)
+        Using PenBlue As New Pen(Color.Blue, 2.0F), PenRed As New Pen(Color.Red, 2.0F)
         ' The last row has no next row to compare with, so it gets no line.
         If e.RowIndex = 彙總_dgv_1.Rows.Count - 1 Then Return
 
@@ -335,7 +335,7 @@ Partial Public Class 營運成本收支_決算表
             ' The line ends at the right edge of the visible columns, shifted by the scroll. For
             ' example, headers 41 wide, columns 600 wide and scrolled by 100 give x = 541.
             Dim x As Integer = rowheaderwidth + 彙總_dgv_1.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 彙總_dgv_1.HorizontalScrollingOffset
-            e.Graphics.DrawLine(PenBlack, rowheaderwidth, y, x, y)
+            e.Graphics.DrawLine(PenBlue, rowheaderwidth, y, x, y)
 
         ElseIf 彙總_dgv_1.Item(2, e.RowIndex).Value.ToString <> 彙總_dgv_1.Item(2, e.RowIndex + 1).Value.ToString Then
 
@@ -373,7 +373,7 @@ Partial Public Class 營運成本收支_決算表
     ''' </summary>
     Private Sub DataGridView1_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_2.RowPostPaint
 
-        Using PenBlack As New Pen(Color.Blue, 2.0F), PenRed As New Pen(Color.Red, 2.0F)
+        Using PenBlue As New Pen(Color.Blue, 2.0F), PenRed As New Pen(Color.Red, 2.0F)
         If e.RowIndex = 彙總_dgv_2.Rows.Count - 1 Then Return
 
         If 彙總_dgv_2.Item(1, e.RowIndex).Value.ToString <> 彙總_dgv_2.Item(1, e.RowIndex + 1).Value.ToString Then
@@ -381,7 +381,7 @@ Partial Public Class 營運成本收支_決算表
             Dim rowheaderwidth As Integer = IIf(彙總_dgv_2.RowHeadersVisible(), 彙總_dgv_2.RowHeadersWidth, 0)
             Dim y As Integer = (e.RowBounds.Top + e.RowBounds.Height - 1)
             Dim x As Integer = rowheaderwidth + 彙總_dgv_2.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 彙總_dgv_2.HorizontalScrollingOffset
-            e.Graphics.DrawLine(PenBlack, rowheaderwidth, y, x, y)
+            e.Graphics.DrawLine(PenBlue, rowheaderwidth, y, x, y)
 
         ElseIf 彙總_dgv_2.Item(2, e.RowIndex).Value.ToString <> 彙總_dgv_2.Item(2, e.RowIndex + 1).Value.ToString Then
 
@@ -418,7 +418,7 @@ Partial Public Class 營運成本收支_決算表
     Private Sub DataGridView3_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_3.RowPostPaint
 
 
-        Using PenBlack As New Pen(Color.Blue, 2.0F), PenRed As New Pen(Color.Red, 2.0F)
+        Using PenBlue As New Pen(Color.Blue, 2.0F), PenRed As New Pen(Color.Red, 2.0F)
         If e.RowIndex = 彙總_dgv_3.Rows.Count - 1 Then Return
 
         If 彙總_dgv_3.Item(1, e.RowIndex).Value.ToString <> 彙總_dgv_3.Item(1, e.RowIndex + 1).Value.ToString Then
@@ -426,7 +426,7 @@ Partial Public Class 營運成本收支_決算表
             Dim rowheaderwidth As Integer = IIf(彙總_dgv_3.RowHeadersVisible(), 彙總_dgv_3.RowHeadersWidth, 0)
             Dim y As Integer = (e.RowBounds.Top + e.RowBounds.Height - 1)
             Dim x As Integer = rowheaderwidth + 彙總_dgv_3.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 彙總_dgv_3.HorizontalScrollingOffset
-            e.Graphics.DrawLine(PenBlack, rowheaderwidth, y, x, y)
+            e.Graphics.DrawLine(PenBlue, rowheaderwidth, y, x, y)
 
         ElseIf 彙總_dgv_3.Item(2, e.RowIndex).Value.ToString <> 彙總_dgv_3.Item(2, e.RowIndex + 1).Value.ToString Then
 
@@ -464,7 +464,7 @@ Partial Public Class 營運成本收支_決算表
     ''' </summary>
     Private Sub DataGridView4_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_4.RowPostPaint
 
-        Using PenBlack As New Pen(Color.Blue, 2.0F), PenRed As New Pen(Color.Red, 2.0F)
+        Using PenBlue As New Pen(Color.Blue, 2.0F), PenRed As New Pen(Color.Red, 2.0F)
         If e.RowIndex = 彙總_dgv_4.Rows.Count - 1 Then Return
 
         If 彙總_dgv_4.Item(1, e.RowIndex).Value.ToString <> 彙總_dgv_4.Item(1, e.RowIndex + 1).Value.ToString Then
@@ -472,7 +472,7 @@ Partial Public Class 營運成本收支_決算表
             Dim rowheaderwidth As Integer = IIf(彙總_dgv_4.RowHeadersVisible(), 彙總_dgv_4.RowHeadersWidth, 0)
             Dim y As Integer = (e.RowBounds.Top + e.RowBounds.Height - 1)
             Dim x As Integer = rowheaderwidth + 彙總_dgv_4.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 彙總_dgv_4.HorizontalScrollingOffset
-            e.Graphics.DrawLine(PenBlack, rowheaderwidth, y, x, y)
+            e.Graphics.DrawLine(PenBlue, rowheaderwidth, y, x, y)
 
         ElseIf 彙總_dgv_4.Item(2, e.RowIndex).Value.ToString <> 彙總_dgv_4.Item(2, e.RowIndex + 1).Value.ToString Then
 
@@ -507,7 +507,7 @@ Partial Public Class 營運成本收支_決算表
     ''' Same boundary lines and row colours as the 彙總_dgv_1 handler, for 彙總_dgv_5.
     ''' </summary>
     Private Sub DataGridView5_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 彙總_dgv_5.RowPostPaint
-        Using PenBlack As New Pen(Color.Blue, 2.0F), PenRed As New Pen(Color.Red, 2.0F)
+        Using PenBlue As New Pen(Color.Blue, 2.0F), PenRed As New Pen(Color.Red, 2.0F)
         If e.RowIndex = 彙總_dgv_5.Rows.Count - 1 Then Return
 
         If 彙總_dgv_5.Item(1, e.RowIndex).Value.ToString <> 彙總_dgv_5.Item(1, e.RowIndex + 1).Value.ToString Then
@@ -515,7 +515,7 @@ Partial Public Class 營運成本收支_決算表
             Dim rowheaderwidth As Integer = IIf(彙總_dgv_5.RowHeadersVisible(), 彙總_dgv_5.RowHeadersWidth, 0)
             Dim y As Integer = (e.RowBounds.Top + e.RowBounds.Height - 1)
             Dim x As Integer = rowheaderwidth + 彙總_dgv_5.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 彙總_dgv_5.HorizontalScrollingOffset
-            e.Graphics.DrawLine(PenBlack, rowheaderwidth, y, x, y)
+            e.Graphics.DrawLine(PenBlue, rowheaderwidth, y, x, y)
 
         ElseIf 彙總_dgv_5.Item(2, e.RowIndex).Value.ToString <> 彙總_dgv_5.Item(2, e.RowIndex + 1).Value.ToString Then
 

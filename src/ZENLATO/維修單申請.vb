@@ -308,8 +308,8 @@ Partial Public Class 維修單申請
     End Sub
     '分組分隔線-------------------
     Private Sub DataGridView1_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 庫存_dgv.RowPostPaint
-        Dim drawBrush As Pen
-        drawBrush = New Pen(Color.Blue, 2)
+        Dim drawPen As Pen
+        drawPen = New Pen(Color.Blue, 2)
         Try
         ' The last row has no next row to compare with, and reading e.RowIndex + 1 there would
         ' fail.
@@ -326,7 +326,7 @@ Partial Public Class 維修單申請
                 ' The scroll offset is subtracted so the line ends at the visible right edge of
                 ' the columns while scrolled sideways.
                 Dim rfColW As Integer = rfY1 + 庫存_DGV.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 庫存_DGV.HorizontalScrollingOffset
-                e.Graphics.DrawLine(drawBrush, rfY1, rfX1, rfColW, rfX1)
+                e.Graphics.DrawLine(drawPen, rfY1, rfX1, rfColW, rfX1)
                 Return
             End If
         Else
@@ -334,7 +334,7 @@ Partial Public Class 維修單申請
                 Dim rfY1 As Integer = IIf(庫存_DGV.RowHeadersVisible, 庫存_DGV.RowHeadersWidth, 0)
                 Dim rfX1 As Integer = e.RowBounds.Top + e.RowBounds.Height - 1
                 Dim rfColW As Integer = rfY1 + 庫存_DGV.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 庫存_DGV.HorizontalScrollingOffset
-                e.Graphics.DrawLine(drawBrush, rfY1, rfX1, rfColW, rfX1)
+                e.Graphics.DrawLine(drawPen, rfY1, rfX1, rfColW, rfX1)
                 Return
             End If
         End If
@@ -346,7 +346,7 @@ Partial Public Class 維修單申請
             End If
         Next
         Finally
-            drawBrush.Dispose()
+            drawPen.Dispose()
         End Try
     End Sub
 
