@@ -116,8 +116,8 @@ Public Class LoginTests
         End Try
     End Sub
 
-    ' Answers the login window's SaveFileDialog (under Mono a form the dialog runs): types the path and clicks its save button.
-    Private Shared Sub SaveAs(f As LoginForm1, file As String)
+    ' Answers the login window's SaveFileDialog (under Mono a form the dialog runs): types the path and clicks its save button, or its cancel button.
+    Private Shared Sub SaveAs(f As LoginForm1, file As String, Optional cancel As Boolean = False)
         Dim t As New Timer With {.Interval = 100}
         Dim field = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.SaveFileDialog1)
         AddHandler t.Tick, Sub()
@@ -125,7 +125,7 @@ Public Class LoginTests
                                If dialog Is Nothing OrElse Not dialog.Visible Then Return
                                t.Stop()
                                CType(field("fileNameComboBox"), ComboBox).Text = file
-                               CType(field("openSaveButton"), Button).PerformClick()
+                               CType(field(If(cancel, "cancelButton", "openSaveButton")), Button).PerformClick()
                            End Sub
         t.Start()
     End Sub
@@ -141,6 +141,16 @@ Public Class LoginTests
                            ' Load goes on after 自動更新2 closed the window: its ActiveControl line throws (the program ends there anyway).
                            Assert.IsType(Of ArgumentException)(Errors.Single())
                            Errors.Clear()
+                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateCancelledInSaveDialogDownloadsNothing()
+        WithNewVersion(Sub(dir)
+                           Answers.Enqueue(DialogResult.OK)
+                           Dim f = ShowLogin(Sub(x) SaveAs(x, Path.Combine(dir, Offered), cancel:=True))
+                           Assert.False(File.Exists(Offered))
+                           Assert.False(Run(Function() f.IsDisposed))
                        End Sub)
     End Sub
 
