@@ -79,6 +79,21 @@ Public Class LoginTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub MainServerDownLeadsToDesignServer()
+        Dim main = My.MySettings.Default.正式伺服器IP
+        My.MySettings.Default("正式伺服器IP") = "127.0.0.1,1"
+        Try
+            Dim f = ShowLogin()
+            Assert.Equal("設計", Run(Function() f.伺服器區域_ch.Text))
+            Assert.Contains("admin", Run(Function() f.使用者帳號_cb.Items.Cast(Of Object).Select(Function(x) x.ToString()).ToList()))
+            Assert.Empty(Errors)
+        Finally
+            My.MySettings.Default("正式伺服器IP") = main
+            Run(Sub() My.MyProject.Forms.LoginForm1.Dispose())
+        End Try
+    End Sub
+
     ' ---- update offered when the database's version differs (LoginForm1.自動更新1/2) ----
     Private Const NewVersion = "2099010101"
     Private Const Offered = "BELMETO-ERP-SYS - " & NewVersion & ".exe"
