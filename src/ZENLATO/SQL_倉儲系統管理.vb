@@ -10,10 +10,10 @@ Module SQL_倉儲系統管理
                            THEN CAST(SUBSTRING(頁碼, CHARINDEX('-', 頁碼) + 1, LEN(頁碼)) AS INT)
                            ELSE 0
                       END"
-        PA2 = " WHERE  (料號 LIKE N'%" & Replace(PA, "'", "''") & "%' OR 頁碼 LIKE N'%" & Replace(PA, "'", "''") & "%' OR 品名 LIKE N'%" & Replace(PA, "'", "''") & "%' OR 
-                           成本 LIKE N'%" & Replace(PA, "'", "''") & "%' OR 售價 LIKE N'%" & Replace(PA, "'", "''") & "%' OR 件數 LIKE N'%" & Replace(PA, "'", "''") & "%' OR 
-                           尺寸 LIKE N'%" & Replace(PA, "'", "''") & "%' OR 材質 LIKE N'%" & Replace(PA, "'", "''") & "%' OR 備註 LIKE N'%" & Replace(PA, "'", "''") & "%')"
-        PA3 = " WHERE  頁碼 LIKE N'%" & Replace(PA, "'", "''") & "%'"
+        PA2 = " WHERE  (料號 LIKE N'%" & SQL字串(PA) & "%' OR 頁碼 LIKE N'%" & SQL字串(PA) & "%' OR 品名 LIKE N'%" & SQL字串(PA) & "%' OR 
+                           成本 LIKE N'%" & SQL字串(PA) & "%' OR 售價 LIKE N'%" & SQL字串(PA) & "%' OR 件數 LIKE N'%" & SQL字串(PA) & "%' OR 
+                           尺寸 LIKE N'%" & SQL字串(PA) & "%' OR 材質 LIKE N'%" & SQL字串(PA) & "%' OR 備註 LIKE N'%" & SQL字串(PA) & "%')"
+        PA3 = " WHERE  頁碼 LIKE N'%" & SQL字串(PA) & "%'"
         ConnOpen()
         If PA = "" And NU1 = -1 And NU2 = 0 Then
             SQL1 = SQL1 & " WHERE 料號 NOT LIKE N'' " & SQL2 & PA1
@@ -71,7 +71,7 @@ Module SQL_倉儲系統管理
     End Sub
     Friend Sub SQL_物料圖庫_圖片下載()
         ConnOpen()
-        SQL1 = "SELECT 圖片 FROM 物料圖庫 WHERE 圖片編碼 LIKE N'" & Replace(物料資料庫.圖片編碼_tb.Text, "'", "''") & "'"
+        SQL1 = "SELECT 圖片 FROM 物料圖庫 WHERE 圖片編碼 LIKE N'" & SQL字串(物料資料庫.圖片編碼_tb.Text) & "'"
         CmdSet_For_DGV()
     End Sub
     Friend Sub SQL_物料圖庫_圖片刪除()
@@ -81,23 +81,23 @@ Module SQL_倉儲系統管理
     End Sub
     Friend Sub SQL_物料圖庫_圖片刪除後圖片編號取消()
         ConnOpen()
-        SQL1 = "UPDATE 物料資料庫 SET  圖片編碼 = N'' WHERE (料號 = N'" & Replace(物料資料庫.圖片編碼_tb.Text, "'", "''") & "')"
+        SQL1 = "UPDATE 物料資料庫 SET  圖片編碼 = N'' WHERE (料號 = N'" & SQL字串(物料資料庫.圖片編碼_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料圖庫_圖片新增時圖片編號註冊()
         ConnOpen()
-        SQL1 = "UPDATE 物料資料庫 SET  圖片編碼 = N'" & Replace(物料資料庫.圖片用料號_tb.Text, "'", "''") & "' WHERE (料號 = N'" & Replace(物料資料庫.圖片用料號_tb.Text, "'", "''") & "')"
+        SQL1 = "UPDATE 物料資料庫 SET  圖片編碼 = N'" & SQL字串(物料資料庫.圖片用料號_tb.Text) & "' WHERE (料號 = N'" & SQL字串(物料資料庫.圖片用料號_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料圖庫_圖片新增()
         ConnOpen()
-        SQL1 = "INSERT INTO 物料圖庫 (圖片編碼, 圖片) SELECT '" & Replace(物料資料庫.圖片用料號_tb.Text, "'", "''") & "', BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(1) & "\" & Replace(System.IO.Path.GetFileName(物料資料庫.檔案名稱_tb.Text), "'", "''") & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+        SQL1 = "INSERT INTO 物料圖庫 (圖片編碼, 圖片) SELECT '" & SQL字串(物料資料庫.圖片用料號_tb.Text) & "', BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(1) & "\" & SQL字串(System.IO.Path.GetFileName(物料資料庫.檔案名稱_tb.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料圖庫_圖片修改()
         ConnOpen()
-        SQL1 = "UPDATE 物料圖庫 SET 圖片 = BULKCOLUMN FROM OPENROWSET (BULK '" & FTP物理位置 & AA(1) & "\" & Replace(System.IO.Path.GetFileName(物料資料庫.檔案名稱_tb.Text), "'", "''") & "', SINGLE_BLOB) AS EMPLOYEEPICTURE 
-                WHERE (圖片編碼 = N'" & Replace(物料資料庫.圖片編碼_tb.Text, "'", "''") & "')"
+        SQL1 = "UPDATE 物料圖庫 SET 圖片 = BULKCOLUMN FROM OPENROWSET (BULK '" & FTP物理位置 & AA(1) & "\" & SQL字串(System.IO.Path.GetFileName(物料資料庫.檔案名稱_tb.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE 
+                WHERE (圖片編碼 = N'" & SQL字串(物料資料庫.圖片編碼_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料圖庫流水號最後一筆()
@@ -113,13 +113,13 @@ Module SQL_倉儲系統管理
     Friend Sub SQL_物料資料庫新增()
         ConnOpen()
         SQL1 = "INSERT INTO 物料資料庫 (料號, 頁碼, 品名, 成本, 售價, 件數, 尺寸, 材質, 圖片編碼, 備註, 停用) 
-                VALUES (N'" & Replace(物料資料庫.料號_tb.Text, "'", "''") & "',N'" & Replace(物料資料庫.頁碼_tb.Text, "'", "''") & "',N'" & Replace(物料資料庫.品名_tb.Text, "'", "''") & "',N'" & 物料資料庫.成本_nud.Value & "',N'" & 物料資料庫.售價_nud.Value & "',N'" & 物料資料庫.件數_nud.Value & "',N'" & Replace(物料資料庫.尺寸_tb.Text, "'", "''") & "',N'" & Replace(物料資料庫.材質_tb.Text, "'", "''") & "',N'" & Replace(物料資料庫.圖片編碼_tb.Text, "'", "''") & "',N'" & Replace(物料資料庫.備註_tb.Text, "'", "''") & "',N'" & 物料資料庫.停用料號_ch.Checked & "')"
+                VALUES (N'" & SQL字串(物料資料庫.料號_tb.Text) & "',N'" & SQL字串(物料資料庫.頁碼_tb.Text) & "',N'" & SQL字串(物料資料庫.品名_tb.Text) & "',N'" & 物料資料庫.成本_nud.Value & "',N'" & 物料資料庫.售價_nud.Value & "',N'" & 物料資料庫.件數_nud.Value & "',N'" & SQL字串(物料資料庫.尺寸_tb.Text) & "',N'" & SQL字串(物料資料庫.材質_tb.Text) & "',N'" & SQL字串(物料資料庫.圖片編碼_tb.Text) & "',N'" & SQL字串(物料資料庫.備註_tb.Text) & "',N'" & 物料資料庫.停用料號_ch.Checked & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料資料庫修改()
         ConnOpen()
-        SQL1 = "UPDATE 物料資料庫 SET  頁碼 = N'" & Replace(PA1, "'", "''") & "',品名 = N'" & Replace(PA2, "'", "''") & "',成本 = N'" & NU1 & "',售價 = N'" & NU2 & "',件數 = N'" & NU3 & "',尺寸 = N'" & Replace(PA3, "'", "''") & "',材質 = N'" & Replace(PA4, "'", "''") & "',圖片編碼 = N'" & Replace(PA5, "'", "''") & "',備註 = N'" & Replace(PA6, "'", "''") & "',停用 = N'" & 布林1 & "' , 最低庫存量 = N'" & NU4 & "'
-                WHERE (料號 = N'" & Replace(PA7, "'", "''") & "')"
+        SQL1 = "UPDATE 物料資料庫 SET  頁碼 = N'" & SQL字串(PA1) & "',品名 = N'" & SQL字串(PA2) & "',成本 = N'" & NU1 & "',售價 = N'" & NU2 & "',件數 = N'" & NU3 & "',尺寸 = N'" & SQL字串(PA3) & "',材質 = N'" & SQL字串(PA4) & "',圖片編碼 = N'" & SQL字串(PA5) & "',備註 = N'" & SQL字串(PA6) & "',停用 = N'" & 布林1 & "' , 最低庫存量 = N'" & NU4 & "'
+                WHERE (料號 = N'" & SQL字串(PA7) & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料資料庫刪除()
@@ -150,13 +150,13 @@ Module SQL_倉儲系統管理
     Friend Sub SQL_倉儲分區控制表_倉名編號_資料重複驗證()
         ConnOpen()
         SQL1 = "SELECT 倉名編號 FROM 倉儲分區控制表 
-                WHERE 倉級 = N'" & Replace(倉儲分區控制表.倉級_cb.Text, "'", "''") & "' AND 倉名編號 = N'" & Replace(倉儲分區控制表.倉明編號_tb.Text, "'", "''") & "' AND 倉名 = N'" & Replace(倉儲分區控制表.倉名_tb.Text, "'", "''") & "'"
+                WHERE 倉級 = N'" & SQL字串(倉儲分區控制表.倉級_cb.Text) & "' AND 倉名編號 = N'" & SQL字串(倉儲分區控制表.倉明編號_tb.Text) & "' AND 倉名 = N'" & SQL字串(倉儲分區控制表.倉名_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_倉儲分區控制表新增()
         ConnOpen()
         SQL1 = "INSERT INTO 倉儲分區控制表 (倉級, 倉名編號, 倉名) 
-                VALUES (N'" & Replace(倉儲分區控制表.倉級_cb.Text, "'", "''") & "',N'" & Replace(倉儲分區控制表.倉明編號_tb.Text, "'", "''") & "',N'" & Replace(倉儲分區控制表.倉名_tb.Text, "'", "''") & "')"
+                VALUES (N'" & SQL字串(倉儲分區控制表.倉級_cb.Text) & "',N'" & SQL字串(倉儲分區控制表.倉明編號_tb.Text) & "',N'" & SQL字串(倉儲分區控制表.倉名_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_倉儲分區控制表修改()
@@ -168,7 +168,7 @@ Module SQL_倉儲系統管理
     Friend Sub SQL_倉儲分區控制表刪除()
         ConnOpen()
         SQL1 = "DELETE FROM 倉儲分區控制表 
-                WHERE 倉級 = N'" & Replace(倉儲分區控制表.倉級_cb.Text, "'", "''") & "' AND 倉名編號 = N'" & Replace(倉儲分區控制表.倉明編號_tb.Text, "'", "''") & "' AND 倉名 = N'" & Replace(倉儲分區控制表.倉名_tb.Text, "'", "''") & "'"
+                WHERE 倉級 = N'" & SQL字串(倉儲分區控制表.倉級_cb.Text) & "' AND 倉名編號 = N'" & SQL字串(倉儲分區控制表.倉明編號_tb.Text) & "' AND 倉名 = N'" & SQL字串(倉儲分區控制表.倉名_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_倉儲庫存清單一()
@@ -189,7 +189,7 @@ Module SQL_倉儲系統管理
                                   WHERE    (倉儲作業 LIKE N'') AND (狀態 LIKE N'%入庫') AND (公司編號 LIKE N'%" & 公司編號 & "%')
                                   GROUP BY  供應商編號, 料號) AS WW ON 倉儲明細表.供應商編號 = WW.供應商編號 AND 
                             倉儲明細表.料號 = WW.料號
-                 WHERE     (倉儲明細表.倉儲作業 NOT LIKE N'') AND (倉儲明細表.公司編號 LIKE N'%" & 公司編號 & "%') AND (倉儲明細表.倉名編號 LIKE N'%" & Replace(倉儲庫存清單.倉庫編號_tb.Text, "'", "''") & "%')
+                 WHERE     (倉儲明細表.倉儲作業 NOT LIKE N'') AND (倉儲明細表.公司編號 LIKE N'%" & 公司編號 & "%') AND (倉儲明細表.倉名編號 LIKE N'%" & SQL字串(倉儲庫存清單.倉庫編號_tb.Text) & "%')
                  GROUP BY   供應商資料表.簡稱, 倉儲明細表.供應商編號, 倉儲明細表.料號, 物料資料庫.品名, 物料資料庫.尺寸, 物料資料庫.材質, WW.未入庫, QQ.未出庫 
                  HAVING    (SUM(倉儲明細表.入庫) - SUM(倉儲明細表.出庫) > 0)
                  ORDER BY   供應商資料表.簡稱, 倉儲明細表.料號"
@@ -267,7 +267,7 @@ Module SQL_倉儲系統管理
         ConnOpen()
         SQL1 = "SELECT    資料流水號, 單據編號, 入庫, 出庫, 狀態, 採購下單, 入庫日期, 出庫日期, 備註, 倉儲作業
                 FROM      倉儲明細表
-                WHERE    (供應商編號 LIKE N'" & Replace(倉儲控制表.TextBox10.Text, "'", "''") & "') AND (料號 LIKE N'" & Replace(倉儲控制表.TextBox11.Text, "'", "''") & "') AND (公司編號 LIKE N'%" & 公司編號 & "%')
+                WHERE    (供應商編號 LIKE N'" & SQL字串(倉儲控制表.TextBox10.Text) & "') AND (料號 LIKE N'" & SQL字串(倉儲控制表.TextBox11.Text) & "') AND (公司編號 LIKE N'%" & 公司編號 & "%')
                 ORDER BY  資料流水號 DESC"
         CmdSet_For_DGV()
     End Sub

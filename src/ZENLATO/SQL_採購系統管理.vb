@@ -2,7 +2,7 @@ Namespace ZENLATO
 Module SQL_採購系統管理
 
     ' 單引號加倍，避免字串值破壞 SQL 語句
-    Private Function SQL字串(ByVal 值 As String) As String
+    Friend Function SQL字串(ByVal 值 As String) As String
         Return Replace(值, "'", "''")
     End Function
 

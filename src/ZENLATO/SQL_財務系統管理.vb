@@ -1,9 +1,6 @@
 Namespace ZENLATO
 Module SQL_財務系統管理
 
-    Private Function SQL字串(ByVal s As String) As String
-        Return Replace(s, "'", "''")
-    End Function
     Private Function SQL字串_LIKE(ByVal s As String) As String
         Return Replace(Replace(Replace(SQL字串(s), "[", "[[]"), "%", "[%]"), "_", "[_]")
     End Function

@@ -770,9 +770,5 @@ Module SQL_跨介面共用
 
     End Sub
 
-    Private Function SQL字串(v As Object) As String
-        Return Convert.ToString(v).Replace("'", "''")
-    End Function
-
 End Module
 End Namespace
