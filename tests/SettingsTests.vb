@@ -87,12 +87,12 @@ Public Class SettingsTests
         Run(Sub()
                 Assert.Contains(f.關鍵字清單_dgv.Rows.Cast(Of DataGridViewRow)(), Function(r) CStr(r.Cells(0).Value) = "DV041")
                 f.運用介面_tb.Text = "採購單申請"
-                f.關鍵字說明_tb.Text = "稅率"
+                f.關鍵字說明_tb.Text = "Tom's 稅率"
                 f.關鍵字預設值.Text = "0.05"
                 f.關鍵字_新增_bt.PerformClick()
             End Sub)
         Assert.Equal("新增完成", LastMessage())
-        Assert.Equal("稅率", Server.Scalar("SELECT 說明 FROM 通用預設值管理表一 WHERE 流水號 = 'DV042'"))
+        Assert.Equal("Tom's 稅率", Server.Scalar("SELECT 說明 FROM 通用預設值管理表一 WHERE 流水號 = 'DV042'"))
         Run(Sub()
                 ClickRow(f.關鍵字清單_dgv, 0, Function(r) CStr(r.Cells(0).Value) = "DV042")
                 Assert.Equal("0.05", f.關鍵字預設值.Text)
@@ -213,15 +213,15 @@ Public Class SettingsTests
                 Assert.Contains(f.資料夾清單_dgv.Rows.Cast(Of DataGridViewRow)(), Function(r) CStr(r.Cells(0).Value) = "exe")
                 f.資料夾名稱_tb.Text = "tmpdir"
                 f.指定頁面_tb.Text = "票務控制表"
-                f.備註_tb.Text = "暫存"
+                f.備註_tb.Text = "Amy's 暫存"
                 f.指定_tb.Text = "AA09"
                 f.新增_bt.PerformClick()
                 ClickRow(f.資料夾清單_dgv, 0, Function(r) CStr(r.Cells(0).Value) = "tmpdir")
                 Assert.Equal("AA09", f.指定_tb.Text)
-                f.備註_tb.Text = "暫存區"
+                f.備註_tb.Text = "Amy's 暫存區"
                 f.修改_bt.PerformClick()
             End Sub)
-        Assert.Equal("暫存區", Server.Scalar("SELECT 備註 FROM FTP資料夾管理 WHERE 資料夾名稱 = 'tmpdir'"))
+        Assert.Equal("Amy's 暫存區", Server.Scalar("SELECT 備註 FROM FTP資料夾管理 WHERE 資料夾名稱 = 'tmpdir'"))
         Run(Sub() f.刪除_bt.PerformClick())
         Assert.Equal("確定要刪除該筆資料?", LastMessage())
         Assert.Null(Server.Scalar("SELECT 備註 FROM FTP資料夾管理 WHERE 資料夾名稱 = 'tmpdir'"))

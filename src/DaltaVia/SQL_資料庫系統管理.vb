@@ -24,12 +24,17 @@ Module SQL_資料庫系統管理
 
         ConnOpen()
 
+        ' BULK takes no parameter: the file name keeps only its name (GetFileName) and its quotes doubled.
         SQL1 = "INSERT INTO MJ主管簽名檔管理 (圖片流水號, 簽名檔人名, 簽名檔圖片) " &
-                "SELECT '" & 簽名檔管理.圖檔編號_tb.Text & "', '" & 簽名檔管理.簽名檔持有人_cb.Text & "', " &
+                "SELECT @圖片流水號, @簽名檔人名, " &
             "BULKCOLUMN FROM OPENROWSET " &
-            "( BULK '" & FTP物理位置 & AA(1) & "\" & 簽名檔管理.檔案名稱_tb.Text & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+            "( BULK '" & FTP物理位置 & AA(1) & "\" & Replace(IO.Path.GetFileName(簽名檔管理.檔案名稱_tb.Text), "'", "''") & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@圖片流水號", 簽名檔管理.圖檔編號_tb.Text)
+        cmd.Parameters.AddWithValue("@簽名檔人名", 簽名檔管理.簽名檔持有人_cb.Text)
 
         CmdSet_For_dr()
+        cmd.Parameters.Clear()
 
     End Sub
 
@@ -38,9 +43,12 @@ Module SQL_資料庫系統管理
         ConnOpen()
 
         SQL1 = "DELETE FROM MJ主管簽名檔管理 " &
-               "WHERE (圖片流水號 = N'" & 簽名檔管理.圖檔編號_tb.Text & "')"
+               "WHERE (圖片流水號 = @圖片流水號)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@圖片流水號", 簽名檔管理.圖檔編號_tb.Text)
 
         CmdSet_For_dr()
+        cmd.Parameters.Clear()
 
     End Sub
 
@@ -146,32 +154,47 @@ Module SQL_資料庫系統管理
 
         ConnOpen()
 
-        SQL1 = "SELECT 地區 FROM FTP資料庫管理 WHERE 地區 LIKE '" & 系統編碼規則_1.地區_tb.Text & "'"
+        SQL1 = "SELECT 地區 FROM FTP資料庫管理 WHERE 地區 LIKE @地區"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@地區", 系統編碼規則_1.地區_tb.Text)
 
         CmdSet_For_dr()
+        cmd.Parameters.Clear()
 
     End Sub
 
     Friend Sub SQL_FTP資料庫管理新增()
 
         SQL1 = "INSERT INTO FTP資料庫管理 (FTP地址, FTP帳號, FTP密碼, 地區) 
-                VALUES (N'" & 系統編碼規則_1.FTP地址_tb.Text & "', N'" & 系統編碼規則_1.帳號_tb.Text & "', N'" & 系統編碼規則_1.密碼_tb.Text & "', N'" & 系統編碼規則_1.地區_tb.Text & "')"
+                VALUES (@FTP地址, @FTP帳號, @FTP密碼, @地區)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@FTP地址", 系統編碼規則_1.FTP地址_tb.Text)
+        cmd.Parameters.AddWithValue("@FTP帳號", 系統編碼規則_1.帳號_tb.Text)
+        cmd.Parameters.AddWithValue("@FTP密碼", 系統編碼規則_1.密碼_tb.Text)
+        cmd.Parameters.AddWithValue("@地區", 系統編碼規則_1.地區_tb.Text)
 
     End Sub
 
     Friend Sub SQL_FTP資料庫管理修改()
 
         SQL1 = "UPDATE FTP資料庫管理 " &
-               "SET FTP地址 = N'" & PA & "', " &
-               "FTP帳號 = N'" & PA1 & "', " &
-               "FTP密碼 = N'" & PA2 & "' " &
-               "WHERE 地區 LIKE N'" & 系統編碼規則_1.地區_tb.Text & "'"
+               "SET FTP地址 = @FTP地址, " &
+               "FTP帳號 = @FTP帳號, " &
+               "FTP密碼 = @FTP密碼 " &
+               "WHERE 地區 = @地區"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@FTP地址", PA)
+        cmd.Parameters.AddWithValue("@FTP帳號", PA1)
+        cmd.Parameters.AddWithValue("@FTP密碼", PA2)
+        cmd.Parameters.AddWithValue("@地區", 系統編碼規則_1.地區_tb.Text)
 
     End Sub
 
     Friend Sub SQL_FTP資料庫管理刪除()
 
-        SQL1 = "DELETE FROM FTP資料庫管理 WHERE (地區 = N'" & 系統編碼規則_1.地區_tb.Text & "')"
+        SQL1 = "DELETE FROM FTP資料庫管理 WHERE (地區 = @地區)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@地區", 系統編碼規則_1.地區_tb.Text)
 
     End Sub
 
@@ -279,33 +302,49 @@ Module SQL_資料庫系統管理
     Friend Sub SQL_會計科目新增一()
 
         SQL1 = "INSERT INTO 會計科目 (會計科目, 編號, 層級, 英文名稱, 統制科目, 抵銷科目, 停用, 附註, 第一階, 第二階, 顯示) 
-                VALUES (N'" & 系統編碼規則_1.會計科目_tb.Text & "', N'" & 系統編碼規則_1.會科第三層編號_tb.Text & "', N'" & 系統編碼規則_1.會科第三層層級_cb.Text & "', N'" & 系統編碼規則_1.英文名稱_tb.Text & "', N'" & 系統編碼規則_1.統治科目_cb.Checked & "', N'" & 系統編碼規則_1.抵銷科目_cb.Checked & "', N'" & 系統編碼規則_1.停用_cb.Checked & "', N'" & 系統編碼規則_1.備註_tb.Text & "', N'" & 系統編碼規則_1.會計科目_tb.Text & "', N'" & 系統編碼規則_1.會計科目_tb.Text & "', N'" & 系統編碼規則_1.顯示_cb.Checked & "')"
+                VALUES (@會計科目, @編號, @層級, @英文名稱, N'" & 系統編碼規則_1.統治科目_cb.Checked & "', N'" & 系統編碼規則_1.抵銷科目_cb.Checked & "', N'" & 系統編碼規則_1.停用_cb.Checked & "', @附註, @會計科目, @會計科目, N'" & 系統編碼規則_1.顯示_cb.Checked & "')"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@會計科目", 系統編碼規則_1.會計科目_tb.Text)
+        cmd.Parameters.AddWithValue("@編號", 系統編碼規則_1.會科第三層編號_tb.Text)
+        cmd.Parameters.AddWithValue("@層級", 系統編碼規則_1.會科第三層層級_cb.Text)
+        cmd.Parameters.AddWithValue("@英文名稱", 系統編碼規則_1.英文名稱_tb.Text)
+        cmd.Parameters.AddWithValue("@附註", 系統編碼規則_1.備註_tb.Text)
 
     End Sub
 
     Friend Sub SQL_會計科目新增二()
 
         SQL1 = "INSERT INTO 會計科目 (會計科目, 編號, 層級, 英文名稱, 統制科目, 抵銷科目, 停用, 附註, 第一階, 第二階, 顯示) 
-                VALUES (N'" & 系統編碼規則_1.會計科目_tb.Text & "', N'" & 系統編碼規則_1.會科第三層編號_tb.Text & "', N'" &
-                系統編碼規則_1.會科第三層層級_cb.Text & "', N'" & 系統編碼規則_1.英文名稱_tb.Text & "', N'" &
+                VALUES (@會計科目, @編號, @層級, @英文名稱, N'" &
                 系統編碼規則_1.統治科目_cb.Checked & "', N'" &
-                系統編碼規則_1.抵銷科目_cb.Checked & "', N'" & 系統編碼規則_1.停用_cb.Checked & "', N'" &
-                系統編碼規則_1.備註_tb.Text & "', N'" & 系統編碼規則_1.會科第一層_cb.Text & "', N'" &
-                系統編碼規則_1.會計科目_tb.Text & "', N'" &
+                系統編碼規則_1.抵銷科目_cb.Checked & "', N'" & 系統編碼規則_1.停用_cb.Checked & "', @附註, @第一階, @第二階, N'" &
                 系統編碼規則_1.顯示_cb.Checked & "')"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@會計科目", 系統編碼規則_1.會計科目_tb.Text)
+        cmd.Parameters.AddWithValue("@編號", 系統編碼規則_1.會科第三層編號_tb.Text)
+        cmd.Parameters.AddWithValue("@層級", 系統編碼規則_1.會科第三層層級_cb.Text)
+        cmd.Parameters.AddWithValue("@英文名稱", 系統編碼規則_1.英文名稱_tb.Text)
+        cmd.Parameters.AddWithValue("@附註", 系統編碼規則_1.備註_tb.Text)
+        cmd.Parameters.AddWithValue("@第一階", 系統編碼規則_1.會科第一層_cb.Text)
+        cmd.Parameters.AddWithValue("@第二階", 系統編碼規則_1.會計科目_tb.Text)
 
     End Sub
 
     Friend Sub SQL_會計科目新增三()
 
         SQL1 = "INSERT INTO 會計科目 (會計科目, 編號, 層級, 英文名稱, 統制科目, 抵銷科目, 停用, 附註, 第一階, 第二階, 顯示) 
-                VALUES (N'" & 系統編碼規則_1.會計科目_tb.Text & "', N'" & 系統編碼規則_1.會科第三層編號_tb.Text & "', N'" &
-                系統編碼規則_1.會科第三層層級_cb.Text & "', N'" & 系統編碼規則_1.英文名稱_tb.Text & "', N'" &
+                VALUES (@會計科目, @編號, @層級, @英文名稱, N'" &
                 系統編碼規則_1.統治科目_cb.Checked & "', N'" &
-                系統編碼規則_1.抵銷科目_cb.Checked & "', N'" & 系統編碼規則_1.停用_cb.Checked & "', N'" &
-                系統編碼規則_1.備註_tb.Text & "', N'" & 系統編碼規則_1.會科第一層_cb.Text & "', N'" &
-                系統編碼規則_1.會科第二層_cb.Text & "', N'" &
+                系統編碼規則_1.抵銷科目_cb.Checked & "', N'" & 系統編碼規則_1.停用_cb.Checked & "', @附註, @第一階, @第二階, N'" &
                 系統編碼規則_1.顯示_cb.Checked & "')"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@會計科目", 系統編碼規則_1.會計科目_tb.Text)
+        cmd.Parameters.AddWithValue("@編號", 系統編碼規則_1.會科第三層編號_tb.Text)
+        cmd.Parameters.AddWithValue("@層級", 系統編碼規則_1.會科第三層層級_cb.Text)
+        cmd.Parameters.AddWithValue("@英文名稱", 系統編碼規則_1.英文名稱_tb.Text)
+        cmd.Parameters.AddWithValue("@附註", 系統編碼規則_1.備註_tb.Text)
+        cmd.Parameters.AddWithValue("@第一階", 系統編碼規則_1.會科第一層_cb.Text)
+        cmd.Parameters.AddWithValue("@第二階", 系統編碼規則_1.會科第二層_cb.Text)
 
     End Sub
 
@@ -338,21 +377,28 @@ Module SQL_資料庫系統管理
 
     Friend Sub SQL_年份清單新增()
 
-        SQL1 = "INSERT INTO 年份清單 (年份) VALUES (N'" & 系統編碼規則_1.年份_tb.Text & "')"
+        SQL1 = "INSERT INTO 年份清單 (年份) VALUES (@年份)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@年份", 系統編碼規則_1.年份_tb.Text)
 
     End Sub
 
     Friend Sub SQL_年份清單修改()
 
         SQL1 = "UPDATE 年份清單 " &
-               "SET 年份 = N'" & PA & "' " &
-               "WHERE 年份 LIKE N'" & 系統編碼規則_1.年份_tb.Text & "'"
+               "SET 年份 = @新年份 " &
+               "WHERE 年份 = @年份"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@新年份", PA)
+        cmd.Parameters.AddWithValue("@年份", 系統編碼規則_1.年份_tb.Text)
 
     End Sub
 
     Friend Sub SQL_年份清單刪除()
 
-        SQL1 = "DELETE FROM 年份清單 WHERE (年份 = N'" & 系統編碼規則_1.年份_tb.Text & "')"
+        SQL1 = "DELETE FROM 年份清單 WHERE (年份 = @年份)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@年份", 系統編碼規則_1.年份_tb.Text)
 
     End Sub
 
@@ -379,19 +425,31 @@ Module SQL_資料庫系統管理
 
     Friend Sub SQL_公司基本資料新增()
         SQL1 = "INSERT INTO MJ公司基本資料 (公司編號, 公司名, 統編, 電話, 地址) 
-                VALUES (N'" & 系統編碼規則_1.公司編號_tb.Text & "', N'" & 系統編碼規則_1.公司名稱_tb.Text & "', N'" &
-                系統編碼規則_1.統編_tb.Text & "', N'" & 系統編碼規則_1.電話_tb.Text & "', N'" &
-                系統編碼規則_1.公司地址_tb.Text & "')"
+                VALUES (@公司編號, @公司名, @統編, @電話, @地址)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@公司編號", 系統編碼規則_1.公司編號_tb.Text)
+        cmd.Parameters.AddWithValue("@公司名", 系統編碼規則_1.公司名稱_tb.Text)
+        cmd.Parameters.AddWithValue("@統編", 系統編碼規則_1.統編_tb.Text)
+        cmd.Parameters.AddWithValue("@電話", 系統編碼規則_1.電話_tb.Text)
+        cmd.Parameters.AddWithValue("@地址", 系統編碼規則_1.公司地址_tb.Text)
     End Sub
 
     Friend Sub SQL_公司基本資料修改()
-        SQL1 = "UPDATE MJ公司基本資料 SET 公司名 = N'" & 系統編碼規則_1.公司名稱_tb.Text & "', 統編 = N'" & 系統編碼規則_1.統編_tb.Text & "', " &
-                "電話 = N'" & 系統編碼規則_1.電話_tb.Text & "', 地址 = N'" & 系統編碼規則_1.公司地址_tb.Text & "' 
-                WHERE 公司編號 LIKE N'" & 系統編碼規則_1.公司編號_tb.Text & "'"
+        SQL1 = "UPDATE MJ公司基本資料 SET 公司名 = @公司名, 統編 = @統編, " &
+                "電話 = @電話, 地址 = @地址 
+                WHERE 公司編號 = @公司編號"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@公司編號", 系統編碼規則_1.公司編號_tb.Text)
+        cmd.Parameters.AddWithValue("@公司名", 系統編碼規則_1.公司名稱_tb.Text)
+        cmd.Parameters.AddWithValue("@統編", 系統編碼規則_1.統編_tb.Text)
+        cmd.Parameters.AddWithValue("@電話", 系統編碼規則_1.電話_tb.Text)
+        cmd.Parameters.AddWithValue("@地址", 系統編碼規則_1.公司地址_tb.Text)
     End Sub
 
     Friend Sub SQL_公司基本資料刪除()
-        SQL1 = "DELETE FROM MJ公司基本資料 WHERE (公司編號 = N'" & 系統編碼規則_1.公司編號_tb.Text & "')"
+        SQL1 = "DELETE FROM MJ公司基本資料 WHERE (公司編號 = @公司編號)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@公司編號", 系統編碼規則_1.公司編號_tb.Text)
     End Sub
 
 #End Region
@@ -434,9 +492,13 @@ Module SQL_資料庫系統管理
     Friend Sub SQL_版本號管理修改()
         ConnOpen()
 
-        SQL1 = "UPDATE 版本號管理 SET 系統認證版本號 = N'" & 系統執行檔版本管理.版本號_tb.Text & "' WHERE (系統認證版本號 = N'" & Right(系統執行檔版本管理.資料庫版本號_lb.Text, 10) & "')"
+        SQL1 = "UPDATE 版本號管理 SET 系統認證版本號 = @新版本號 WHERE (系統認證版本號 = @版本號)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@新版本號", 系統執行檔版本管理.版本號_tb.Text)
+        cmd.Parameters.AddWithValue("@版本號", Right(系統執行檔版本管理.資料庫版本號_lb.Text, 10))
 
         CmdSet_For_dr()
+        cmd.Parameters.Clear()
 
     End Sub
 
@@ -452,28 +514,42 @@ Module SQL_資料庫系統管理
     Friend Sub SQL_系統使用者新增()
         ConnOpen()
 
-        SQL1 = "INSERT INTO 使用者權限管理表 (" & 登入權限 & ") VALUES (N'" & 系統使用者管理.姓名_tb.Text & "',N'" & 系統使用者管理.帳號_tb.Text & "',N'" & 系統使用者管理.密碼_tb.Text & "', '" & 系統使用者管理.CheckBox1.Checked & "', '" & 系統使用者管理.CheckBox2.Checked & "', '" & 系統使用者管理.CheckBox3.Checked & "', '" & 系統使用者管理.CheckBox4.Checked & "', '" & 系統使用者管理.CheckBox5.Checked & "', '" & 系統使用者管理.CheckBox6.Checked & "', '" & 系統使用者管理.CheckBox7.Checked & "', '" & 系統使用者管理.CheckBox8.Checked & "', '" & 系統使用者管理.CheckBox9.Checked & "', '" & 系統使用者管理.CheckBox10.Checked & "', '" & 系統使用者管理.CheckBox11.Checked & "', '" & 系統使用者管理.CheckBox12.Checked & "', '" & 系統使用者管理.CheckBox13.Checked & "', '" & 系統使用者管理.CheckBox14.Checked & "', '" & 系統使用者管理.CheckBox15.Checked & "', '" & 系統使用者管理.CheckBox16.Checked & "', '" & 系統使用者管理.CheckBox17.Checked & "', '" & 系統使用者管理.CheckBox18.Checked & "', '" & 系統使用者管理.CheckBox19.Checked & "', '" & 系統使用者管理.CheckBox20.Checked & "', '" & 系統使用者管理.CheckBox21.Checked & "', '" & 系統使用者管理.CheckBox22.Checked & "', '" & 系統使用者管理.CheckBox23.Checked & "', '" & 系統使用者管理.CheckBox24.Checked & "', '" & 系統使用者管理.CheckBox25.Checked & "', '" & 系統使用者管理.CheckBox26.Checked & "', '" & 系統使用者管理.CheckBox27.Checked & "', '" & 系統使用者管理.CheckBox28.Checked & "', '" & 系統使用者管理.CheckBox29.Checked & "', '" & 系統使用者管理.CheckBox30.Checked & "', '" & 系統使用者管理.CheckBox31.Checked & "', '" & 系統使用者管理.CheckBox32.Checked & "', '" & 系統使用者管理.CheckBox33.Checked & "', '" & 系統使用者管理.CheckBox34.Checked & "', '" & 系統使用者管理.CheckBox35.Checked & "', '" & 系統使用者管理.CheckBox36.Checked & "', '" & 系統使用者管理.CheckBox37.Checked & "', '" & 系統使用者管理.CheckBox38.Checked & "', '" & 系統使用者管理.CheckBox39.Checked & "', '" & 系統使用者管理.CheckBox40.Checked & "', '" & 系統使用者管理.CheckBox41.Checked & "', '" & 系統使用者管理.CheckBox42.Checked & "', '" & 系統使用者管理.CheckBox43.Checked & "', '" & 系統使用者管理.CheckBox44.Checked & "', '" & 系統使用者管理.CheckBox45.Checked & "', '" & 系統使用者管理.CheckBox46.Checked & "', '" & 系統使用者管理.CheckBox47.Checked & "', '" & 系統使用者管理.CheckBox48.Checked & "', '" & 系統使用者管理.CheckBox49.Checked & "', '" & 系統使用者管理.CheckBox50.Checked & "', '" & 系統使用者管理.CheckBox51.Checked & "', '" & 系統使用者管理.CheckBox52.Checked & "', '" & 系統使用者管理.CheckBox53.Checked & "', '" & 系統使用者管理.CheckBox54.Checked & "', '" & 系統使用者管理.CheckBox55.Checked & "', '" & 系統使用者管理.CheckBox56.Checked & "', '" & 系統使用者管理.CheckBox57.Checked & "', '" & 系統使用者管理.CheckBox58.Checked & "', '" & 系統使用者管理.CheckBox59.Checked & "', '" & 系統使用者管理.CheckBox60.Checked & "')"
+        SQL1 = "INSERT INTO 使用者權限管理表 (" & 登入權限 & ") VALUES (@姓名, @帳號, @密碼, '" & 系統使用者管理.CheckBox1.Checked & "', '" & 系統使用者管理.CheckBox2.Checked & "', '" & 系統使用者管理.CheckBox3.Checked & "', '" & 系統使用者管理.CheckBox4.Checked & "', '" & 系統使用者管理.CheckBox5.Checked & "', '" & 系統使用者管理.CheckBox6.Checked & "', '" & 系統使用者管理.CheckBox7.Checked & "', '" & 系統使用者管理.CheckBox8.Checked & "', '" & 系統使用者管理.CheckBox9.Checked & "', '" & 系統使用者管理.CheckBox10.Checked & "', '" & 系統使用者管理.CheckBox11.Checked & "', '" & 系統使用者管理.CheckBox12.Checked & "', '" & 系統使用者管理.CheckBox13.Checked & "', '" & 系統使用者管理.CheckBox14.Checked & "', '" & 系統使用者管理.CheckBox15.Checked & "', '" & 系統使用者管理.CheckBox16.Checked & "', '" & 系統使用者管理.CheckBox17.Checked & "', '" & 系統使用者管理.CheckBox18.Checked & "', '" & 系統使用者管理.CheckBox19.Checked & "', '" & 系統使用者管理.CheckBox20.Checked & "', '" & 系統使用者管理.CheckBox21.Checked & "', '" & 系統使用者管理.CheckBox22.Checked & "', '" & 系統使用者管理.CheckBox23.Checked & "', '" & 系統使用者管理.CheckBox24.Checked & "', '" & 系統使用者管理.CheckBox25.Checked & "', '" & 系統使用者管理.CheckBox26.Checked & "', '" & 系統使用者管理.CheckBox27.Checked & "', '" & 系統使用者管理.CheckBox28.Checked & "', '" & 系統使用者管理.CheckBox29.Checked & "', '" & 系統使用者管理.CheckBox30.Checked & "', '" & 系統使用者管理.CheckBox31.Checked & "', '" & 系統使用者管理.CheckBox32.Checked & "', '" & 系統使用者管理.CheckBox33.Checked & "', '" & 系統使用者管理.CheckBox34.Checked & "', '" & 系統使用者管理.CheckBox35.Checked & "', '" & 系統使用者管理.CheckBox36.Checked & "', '" & 系統使用者管理.CheckBox37.Checked & "', '" & 系統使用者管理.CheckBox38.Checked & "', '" & 系統使用者管理.CheckBox39.Checked & "', '" & 系統使用者管理.CheckBox40.Checked & "', '" & 系統使用者管理.CheckBox41.Checked & "', '" & 系統使用者管理.CheckBox42.Checked & "', '" & 系統使用者管理.CheckBox43.Checked & "', '" & 系統使用者管理.CheckBox44.Checked & "', '" & 系統使用者管理.CheckBox45.Checked & "', '" & 系統使用者管理.CheckBox46.Checked & "', '" & 系統使用者管理.CheckBox47.Checked & "', '" & 系統使用者管理.CheckBox48.Checked & "', '" & 系統使用者管理.CheckBox49.Checked & "', '" & 系統使用者管理.CheckBox50.Checked & "', '" & 系統使用者管理.CheckBox51.Checked & "', '" & 系統使用者管理.CheckBox52.Checked & "', '" & 系統使用者管理.CheckBox53.Checked & "', '" & 系統使用者管理.CheckBox54.Checked & "', '" & 系統使用者管理.CheckBox55.Checked & "', '" & 系統使用者管理.CheckBox56.Checked & "', '" & 系統使用者管理.CheckBox57.Checked & "', '" & 系統使用者管理.CheckBox58.Checked & "', '" & 系統使用者管理.CheckBox59.Checked & "', '" & 系統使用者管理.CheckBox60.Checked & "')"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@姓名", 系統使用者管理.姓名_tb.Text)
+        cmd.Parameters.AddWithValue("@帳號", 系統使用者管理.帳號_tb.Text)
+        cmd.Parameters.AddWithValue("@密碼", 系統使用者管理.密碼_tb.Text)
 
         CmdSet_For_dr()
+        cmd.Parameters.Clear()
     End Sub
 
 
     Friend Sub SQL_系統使用者密碼顯示()
         ConnOpen()
 
-        SQL1 = "SELECT 密碼 FROM 使用者權限管理表 WHERE 姓名 LIKE N'" & 系統使用者管理.姓名_tb.Text & "' AND 帳號 LIKE N'" & 系統使用者管理.帳號_tb.Text & "'"
+        SQL1 = "SELECT 密碼 FROM 使用者權限管理表 WHERE 姓名 = @姓名 AND 帳號 = @帳號"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@姓名", 系統使用者管理.姓名_tb.Text)
+        cmd.Parameters.AddWithValue("@帳號", 系統使用者管理.帳號_tb.Text)
 
         CmdSet_For_dr()
+        cmd.Parameters.Clear()
     End Sub
 
 
     Friend Sub SQL_系統使用者修改()
         ConnOpen()
 
-        SQL1 = "UPDATE 使用者權限管理表 SET 姓名 = '" & 系統使用者管理.姓名_tb.Text & "', 密碼 = '" & 系統使用者管理.密碼_tb.Text & "', CC00 = '" & 系統使用者管理.CheckBox1.Checked & "', CC01 = '" & 系統使用者管理.CheckBox2.Checked & "', CC02 = '" & 系統使用者管理.CheckBox3.Checked & "', CC03 = '" & 系統使用者管理.CheckBox4.Checked & "', CC04 = '" & 系統使用者管理.CheckBox5.Checked & "', CC05 = '" & 系統使用者管理.CheckBox6.Checked & "', CC06 = '" & 系統使用者管理.CheckBox7.Checked & "', CC07 = '" & 系統使用者管理.CheckBox8.Checked & "', CC08 = '" & 系統使用者管理.CheckBox9.Checked & "', CC09 = '" & 系統使用者管理.CheckBox10.Checked & "', CC10 = '" & 系統使用者管理.CheckBox11.Checked & "', CC11 = '" & 系統使用者管理.CheckBox12.Checked & "', CC12 = '" & 系統使用者管理.CheckBox13.Checked & "', CC13 = '" & 系統使用者管理.CheckBox14.Checked & "', CC14 = '" & 系統使用者管理.CheckBox15.Checked & "', CC15 = '" & 系統使用者管理.CheckBox16.Checked & "', CC16 = '" & 系統使用者管理.CheckBox17.Checked & "', CC17 = '" & 系統使用者管理.CheckBox18.Checked & "', CC18 = '" & 系統使用者管理.CheckBox19.Checked & "', CC19 = '" & 系統使用者管理.CheckBox20.Checked & "', CC20 = '" & 系統使用者管理.CheckBox21.Checked & "', CC21 = '" & 系統使用者管理.CheckBox22.Checked & "', CC22 = '" & 系統使用者管理.CheckBox23.Checked & "', CC23 = '" & 系統使用者管理.CheckBox24.Checked & "', CC24 = '" & 系統使用者管理.CheckBox25.Checked & "', CC25 = '" & 系統使用者管理.CheckBox26.Checked & "', CC26 = '" & 系統使用者管理.CheckBox27.Checked & "', CC27 = '" & 系統使用者管理.CheckBox28.Checked & "', CC28 = '" & 系統使用者管理.CheckBox29.Checked & "', CC29 = '" & 系統使用者管理.CheckBox30.Checked & "', CC30 = '" & 系統使用者管理.CheckBox31.Checked & "', CC31 = '" & 系統使用者管理.CheckBox32.Checked & "', CC32 = '" & 系統使用者管理.CheckBox33.Checked & "', CC33 = '" & 系統使用者管理.CheckBox34.Checked & "', CC34 = '" & 系統使用者管理.CheckBox35.Checked & "', CC35 = '" & 系統使用者管理.CheckBox36.Checked & "', CC36 = '" & 系統使用者管理.CheckBox37.Checked & "', CC37 = '" & 系統使用者管理.CheckBox38.Checked & "', CC38 = '" & 系統使用者管理.CheckBox39.Checked & "', CC39 = '" & 系統使用者管理.CheckBox40.Checked & "', CC40 = '" & 系統使用者管理.CheckBox41.Checked & "', CC41 = '" & 系統使用者管理.CheckBox42.Checked & "', CC42 = '" & 系統使用者管理.CheckBox43.Checked & "', CC43 = '" & 系統使用者管理.CheckBox44.Checked & "', CC44 = '" & 系統使用者管理.CheckBox45.Checked & "', CC45 = '" & 系統使用者管理.CheckBox46.Checked & "', CC46 = '" & 系統使用者管理.CheckBox47.Checked & "', CC47 = '" & 系統使用者管理.CheckBox48.Checked & "', CC48 = '" & 系統使用者管理.CheckBox49.Checked & "', CC49 = '" & 系統使用者管理.CheckBox50.Checked & "', CC50 = '" & 系統使用者管理.CheckBox51.Checked & "', CC51 = '" & 系統使用者管理.CheckBox52.Checked & "', CC52 = '" & 系統使用者管理.CheckBox53.Checked & "', CC53 = '" & 系統使用者管理.CheckBox54.Checked & "', CC54 = '" & 系統使用者管理.CheckBox55.Checked & "', CC55 = '" & 系統使用者管理.CheckBox56.Checked & "', CC56 = '" & 系統使用者管理.CheckBox57.Checked & "', CC57 = '" & 系統使用者管理.CheckBox58.Checked & "', CC58 = '" & 系統使用者管理.CheckBox59.Checked & "', CC59 = '" & 系統使用者管理.CheckBox60.Checked & "'
-                WHERE (帳號 = '" & 系統使用者管理.帳號_tb.Text & "')"
+        SQL1 = "UPDATE 使用者權限管理表 SET 姓名 = @姓名, 密碼 = @密碼, CC00 = '" & 系統使用者管理.CheckBox1.Checked & "', CC01 = '" & 系統使用者管理.CheckBox2.Checked & "', CC02 = '" & 系統使用者管理.CheckBox3.Checked & "', CC03 = '" & 系統使用者管理.CheckBox4.Checked & "', CC04 = '" & 系統使用者管理.CheckBox5.Checked & "', CC05 = '" & 系統使用者管理.CheckBox6.Checked & "', CC06 = '" & 系統使用者管理.CheckBox7.Checked & "', CC07 = '" & 系統使用者管理.CheckBox8.Checked & "', CC08 = '" & 系統使用者管理.CheckBox9.Checked & "', CC09 = '" & 系統使用者管理.CheckBox10.Checked & "', CC10 = '" & 系統使用者管理.CheckBox11.Checked & "', CC11 = '" & 系統使用者管理.CheckBox12.Checked & "', CC12 = '" & 系統使用者管理.CheckBox13.Checked & "', CC13 = '" & 系統使用者管理.CheckBox14.Checked & "', CC14 = '" & 系統使用者管理.CheckBox15.Checked & "', CC15 = '" & 系統使用者管理.CheckBox16.Checked & "', CC16 = '" & 系統使用者管理.CheckBox17.Checked & "', CC17 = '" & 系統使用者管理.CheckBox18.Checked & "', CC18 = '" & 系統使用者管理.CheckBox19.Checked & "', CC19 = '" & 系統使用者管理.CheckBox20.Checked & "', CC20 = '" & 系統使用者管理.CheckBox21.Checked & "', CC21 = '" & 系統使用者管理.CheckBox22.Checked & "', CC22 = '" & 系統使用者管理.CheckBox23.Checked & "', CC23 = '" & 系統使用者管理.CheckBox24.Checked & "', CC24 = '" & 系統使用者管理.CheckBox25.Checked & "', CC25 = '" & 系統使用者管理.CheckBox26.Checked & "', CC26 = '" & 系統使用者管理.CheckBox27.Checked & "', CC27 = '" & 系統使用者管理.CheckBox28.Checked & "', CC28 = '" & 系統使用者管理.CheckBox29.Checked & "', CC29 = '" & 系統使用者管理.CheckBox30.Checked & "', CC30 = '" & 系統使用者管理.CheckBox31.Checked & "', CC31 = '" & 系統使用者管理.CheckBox32.Checked & "', CC32 = '" & 系統使用者管理.CheckBox33.Checked & "', CC33 = '" & 系統使用者管理.CheckBox34.Checked & "', CC34 = '" & 系統使用者管理.CheckBox35.Checked & "', CC35 = '" & 系統使用者管理.CheckBox36.Checked & "', CC36 = '" & 系統使用者管理.CheckBox37.Checked & "', CC37 = '" & 系統使用者管理.CheckBox38.Checked & "', CC38 = '" & 系統使用者管理.CheckBox39.Checked & "', CC39 = '" & 系統使用者管理.CheckBox40.Checked & "', CC40 = '" & 系統使用者管理.CheckBox41.Checked & "', CC41 = '" & 系統使用者管理.CheckBox42.Checked & "', CC42 = '" & 系統使用者管理.CheckBox43.Checked & "', CC43 = '" & 系統使用者管理.CheckBox44.Checked & "', CC44 = '" & 系統使用者管理.CheckBox45.Checked & "', CC45 = '" & 系統使用者管理.CheckBox46.Checked & "', CC46 = '" & 系統使用者管理.CheckBox47.Checked & "', CC47 = '" & 系統使用者管理.CheckBox48.Checked & "', CC48 = '" & 系統使用者管理.CheckBox49.Checked & "', CC49 = '" & 系統使用者管理.CheckBox50.Checked & "', CC50 = '" & 系統使用者管理.CheckBox51.Checked & "', CC51 = '" & 系統使用者管理.CheckBox52.Checked & "', CC52 = '" & 系統使用者管理.CheckBox53.Checked & "', CC53 = '" & 系統使用者管理.CheckBox54.Checked & "', CC54 = '" & 系統使用者管理.CheckBox55.Checked & "', CC55 = '" & 系統使用者管理.CheckBox56.Checked & "', CC56 = '" & 系統使用者管理.CheckBox57.Checked & "', CC57 = '" & 系統使用者管理.CheckBox58.Checked & "', CC58 = '" & 系統使用者管理.CheckBox59.Checked & "', CC59 = '" & 系統使用者管理.CheckBox60.Checked & "'
+                WHERE (帳號 = @帳號)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@姓名", 系統使用者管理.姓名_tb.Text)
+        cmd.Parameters.AddWithValue("@帳號", 系統使用者管理.帳號_tb.Text)
+        cmd.Parameters.AddWithValue("@密碼", 系統使用者管理.密碼_tb.Text)
 
         CmdSet_For_dr()
+        cmd.Parameters.Clear()
 
     End Sub
 
@@ -481,9 +557,12 @@ Module SQL_資料庫系統管理
 
         ConnOpen()
 
-        SQL1 = "DELETE FROM 使用者權限管理表 WHERE (帳號 = '" & 系統使用者管理.帳號_tb.Text & "')"
+        SQL1 = "DELETE FROM 使用者權限管理表 WHERE (帳號 = @帳號)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@帳號", 系統使用者管理.帳號_tb.Text)
 
         CmdSet_For_dr()
+        cmd.Parameters.Clear()
 
 
     End Sub
@@ -492,9 +571,15 @@ Module SQL_資料庫系統管理
         ConnOpen()
 
         SQL1 = "INSERT INTO FTP資料夾管理 (資料夾名稱, 指定頁面, 備註, 指定) 
-                VALUES (N'" & FTP資料夾管理.資料夾名稱_tb.Text & "',N'" & FTP資料夾管理.指定頁面_tb.Text & "',N'" & FTP資料夾管理.備註_tb.Text & "',N'" & FTP資料夾管理.指定_tb.Text & "')"
+                VALUES (@資料夾名稱, @指定頁面, @備註, @指定)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@資料夾名稱", FTP資料夾管理.資料夾名稱_tb.Text)
+        cmd.Parameters.AddWithValue("@指定頁面", FTP資料夾管理.指定頁面_tb.Text)
+        cmd.Parameters.AddWithValue("@備註", FTP資料夾管理.備註_tb.Text)
+        cmd.Parameters.AddWithValue("@指定", FTP資料夾管理.指定_tb.Text)
 
         CmdSet_For_dr()
+        cmd.Parameters.Clear()
 
     End Sub
 
@@ -503,18 +588,27 @@ Module SQL_資料庫系統管理
 
         ConnOpen()
 
-        SQL1 = "UPDATE FTP資料夾管理 SET 指定頁面 = N'" & FTP資料夾管理.指定頁面_tb.Text & "', 備註 = N'" & FTP資料夾管理.備註_tb.Text & "', 指定 = N'" & FTP資料夾管理.指定_tb.Text & "' 
-                WHERE (資料夾名稱 = N'" & FTP資料夾管理.資料夾名稱_tb.Text & "')"
+        SQL1 = "UPDATE FTP資料夾管理 SET 指定頁面 = @指定頁面, 備註 = @備註, 指定 = @指定 
+                WHERE (資料夾名稱 = @資料夾名稱)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@資料夾名稱", FTP資料夾管理.資料夾名稱_tb.Text)
+        cmd.Parameters.AddWithValue("@指定頁面", FTP資料夾管理.指定頁面_tb.Text)
+        cmd.Parameters.AddWithValue("@備註", FTP資料夾管理.備註_tb.Text)
+        cmd.Parameters.AddWithValue("@指定", FTP資料夾管理.指定_tb.Text)
 
         CmdSet_For_dr()
+        cmd.Parameters.Clear()
 
     End Sub
     Friend Sub SQL_FTP資料夾管理刪除()
         ConnOpen()
 
-        SQL1 = "DELETE FROM FTP資料夾管理 WHERE (資料夾名稱 = N'" & FTP資料夾管理.資料夾名稱_tb.Text & "')"
+        SQL1 = "DELETE FROM FTP資料夾管理 WHERE (資料夾名稱 = @資料夾名稱)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@資料夾名稱", FTP資料夾管理.資料夾名稱_tb.Text)
 
         CmdSet_For_dr()
+        cmd.Parameters.Clear()
 
     End Sub
 
@@ -579,23 +673,35 @@ Module SQL_資料庫系統管理
 
     Friend Sub SQL_系統通用變數管理新增()
 
-        SQL1 = "INSERT INTO 通用預設值管理表一 (流水號, 使用介面, 說明, 預設值) VALUES (N'" & PA1 & "', N'" & PA2 & "', N'" & PA3 & "', N'" & PA4 & "')"
+        SQL1 = "INSERT INTO 通用預設值管理表一 (流水號, 使用介面, 說明, 預設值) VALUES (@流水號, @使用介面, @說明, @預設值)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@流水號", PA1)
+        cmd.Parameters.AddWithValue("@使用介面", PA2)
+        cmd.Parameters.AddWithValue("@說明", PA3)
+        cmd.Parameters.AddWithValue("@預設值", PA4)
 
     End Sub
 
     Friend Sub SQL_系統通用變數管理修改()
 
         SQL1 = "UPDATE 通用預設值管理表一 " &
-                "SET 使用介面 = N'" & PA2 & "', " &
-                "說明 = N'" & PA3 & "', " &
-                "預設值 = N'" & PA4 & "' " &
-                "WHERE 流水號 LIKE N'" & PA1 & "'"
+                "SET 使用介面 = @使用介面, " &
+                "說明 = @說明, " &
+                "預設值 = @預設值 " &
+                "WHERE 流水號 LIKE @流水號"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@流水號", PA1)
+        cmd.Parameters.AddWithValue("@使用介面", PA2)
+        cmd.Parameters.AddWithValue("@說明", PA3)
+        cmd.Parameters.AddWithValue("@預設值", PA4)
 
     End Sub
 
     Friend Sub SQL_系統通用變數管理刪除()
 
-        SQL1 = "DELETE FROM 通用預設值管理表一 WHERE (流水號 = N'" & PA1 & "')"
+        SQL1 = "DELETE FROM 通用預設值管理表一 WHERE (流水號 = @流水號)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@流水號", PA1)
 
     End Sub
 
