@@ -1,15 +1,12 @@
 Namespace DaltaVia
 Module SQL_倉儲系統管理
-    Private Function SQL字串(文字 As String) As String
-        Return If(文字, "").Replace("'", "''")
-    End Function
     '------------------------------ 物料資料庫清單 ------------------------------
     Friend Sub SQL__物料資料庫清單()
         SQL1 = "SELECT 料號, 頁碼, 品名, 成本, 售價, 件數, 尺寸, 材質, 圖片編碼, 備註, 最低庫存量, 停用 FROM 物料資料庫"
         PA1 = " ORDER BY 料號 DESC"
-        PA2 = " WHERE  料號 LIKE N'%" & SQL字串(PA) & "%' OR 頁碼 LIKE N'%" & SQL字串(PA) & "%' OR 品名 LIKE N'%" & SQL字串(PA) & "%' OR 
-                           成本 LIKE N'%" & SQL字串(PA) & "%' OR 售價 LIKE N'%" & SQL字串(PA) & "%' OR 件數 LIKE N'%" & SQL字串(PA) & "%' OR 
-                           尺寸 LIKE N'%" & SQL字串(PA) & "%' OR 材質 LIKE N'%" & SQL字串(PA) & "%' OR 備註 LIKE N'%" & SQL字串(PA) & "%'"
+        PA2 = " WHERE  料號 LIKE N'%" & SqlStr(PA) & "%' OR 頁碼 LIKE N'%" & SqlStr(PA) & "%' OR 品名 LIKE N'%" & SqlStr(PA) & "%' OR 
+                           成本 LIKE N'%" & SqlStr(PA) & "%' OR 售價 LIKE N'%" & SqlStr(PA) & "%' OR 件數 LIKE N'%" & SqlStr(PA) & "%' OR 
+                           尺寸 LIKE N'%" & SqlStr(PA) & "%' OR 材質 LIKE N'%" & SqlStr(PA) & "%' OR 備註 LIKE N'%" & SqlStr(PA) & "%'"
         PA3 = " WHERE  頁碼 LIKE N'%" & PA & "%'"
 
         ConnOpen()
@@ -34,7 +31,7 @@ Module SQL_倉儲系統管理
     End Sub
     Friend Sub SQL_物料圖庫_圖片下載()
         ConnOpen()
-        SQL1 = "SELECT 圖片 FROM 物料圖庫 WHERE 圖片編碼 LIKE N'" & SQL字串(物料資料庫.圖片編碼_tb.Text) & "'"
+        SQL1 = "SELECT 圖片 FROM 物料圖庫 WHERE 圖片編碼 LIKE N'" & SqlStr(物料資料庫.圖片編碼_tb.Text) & "'"
         CmdSet_For_DGV()
     End Sub
     Friend Sub SQL_物料圖庫_圖片刪除()
@@ -44,25 +41,25 @@ Module SQL_倉儲系統管理
     End Sub
     Friend Sub SQL_物料圖庫_圖片刪除後圖片編號取消()
         ConnOpen()
-        SQL1 = "UPDATE 物料資料庫 SET  圖片編碼 = N'' WHERE (料號 = '" & SQL字串(物料資料庫.圖片編碼_tb.Text) & "')"
+        SQL1 = "UPDATE 物料資料庫 SET  圖片編碼 = N'' WHERE (料號 = '" & SqlStr(物料資料庫.圖片編碼_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料圖庫_圖片新增時圖片編號註冊()
         ConnOpen()
-        SQL1 = "UPDATE 物料資料庫 SET  圖片編碼 = N'" & SQL字串(物料資料庫.圖片用料號_tb.Text) & "' WHERE (料號 = '" & SQL字串(物料資料庫.圖片用料號_tb.Text) & "')"
+        SQL1 = "UPDATE 物料資料庫 SET  圖片編碼 = N'" & SqlStr(物料資料庫.圖片用料號_tb.Text) & "' WHERE (料號 = '" & SqlStr(物料資料庫.圖片用料號_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料圖庫_圖片新增()
         ConnOpen()
-        SQL1 = "INSERT INTO 物料圖庫 (圖片編碼, 圖片) SELECT '" & SQL字串(物料資料庫.圖片用料號_tb.Text) & "', BULKCOLUMN FROM OPENROWSET ( BULK '" _
-                & FTP物理位置 & AA(1) & "\" & SQL字串(IO.Path.GetFileName(物料資料庫.檔案名稱_tb.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+        SQL1 = "INSERT INTO 物料圖庫 (圖片編碼, 圖片) SELECT '" & SqlStr(物料資料庫.圖片用料號_tb.Text) & "', BULKCOLUMN FROM OPENROWSET ( BULK '" _
+                & FTP物理位置 & AA(1) & "\" & SqlStr(IO.Path.GetFileName(物料資料庫.檔案名稱_tb.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料圖庫_圖片修改()
         ConnOpen()
-        SQL1 = "UPDATE 物料圖庫 SET 圖片 = BULKCOLUMN FROM OPENROWSET (BULK '" & FTP物理位置 & AA(1) & "\" & SQL字串(IO.Path.GetFileName(物料資料庫.檔案名稱_tb.Text)) &
+        SQL1 = "UPDATE 物料圖庫 SET 圖片 = BULKCOLUMN FROM OPENROWSET (BULK '" & FTP物理位置 & AA(1) & "\" & SqlStr(IO.Path.GetFileName(物料資料庫.檔案名稱_tb.Text)) &
                 "', SINGLE_BLOB) AS EMPLOYEEPICTURE 
-                WHERE (圖片編碼 = '" & SQL字串(物料資料庫.圖片編碼_tb.Text) & "')"
+                WHERE (圖片編碼 = '" & SqlStr(物料資料庫.圖片編碼_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料圖庫流水號最後一筆()
@@ -75,21 +72,21 @@ Module SQL_倉儲系統管理
     Friend Sub SQL_物料資料庫新增()
         ConnOpen()
         SQL1 = "INSERT INTO 物料資料庫 (料號, 頁碼, 品名, 成本, 售價, 件數, 尺寸, 材質, 圖片編碼, 備註, 停用) 
-                VALUES (N'" & SQL字串(物料資料庫.料號_tb.Text) & "',N'" & SQL字串(物料資料庫.頁碼_tb.Text) & "',N'" & SQL字串(物料資料庫.品名_tb.Text) &
+                VALUES (N'" & SqlStr(物料資料庫.料號_tb.Text) & "',N'" & SqlStr(物料資料庫.頁碼_tb.Text) & "',N'" & SqlStr(物料資料庫.品名_tb.Text) &
                 "',N'" & 物料資料庫.成本_nud.Value & "',N'" & 物料資料庫.售價_nud.Value & "',N'" & 物料資料庫.件數_nud.Value &
-                "',N'" & SQL字串(物料資料庫.尺寸_tb.Text) & "',N'" & SQL字串(物料資料庫.材質_tb.Text) & "',N'" & SQL字串(物料資料庫.圖片編碼_tb.Text) &
-                "',N'" & SQL字串(物料資料庫.備註_tb.Text) & "',N'" & 物料資料庫.停用料號_ch.Checked & "')"
+                "',N'" & SqlStr(物料資料庫.尺寸_tb.Text) & "',N'" & SqlStr(物料資料庫.材質_tb.Text) & "',N'" & SqlStr(物料資料庫.圖片編碼_tb.Text) &
+                "',N'" & SqlStr(物料資料庫.備註_tb.Text) & "',N'" & 物料資料庫.停用料號_ch.Checked & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料資料庫修改()
         ConnOpen()
-        SQL1 = "UPDATE 物料資料庫 SET  頁碼 = N'" & SQL字串(PA1) & "',品名 = N'" & SQL字串(PA2) &
+        SQL1 = "UPDATE 物料資料庫 SET  頁碼 = N'" & SqlStr(PA1) & "',品名 = N'" & SqlStr(PA2) &
                 "',成本 = N'" & NU1 & "',售價 = N'" & NU2 &
-                "',件數 = N'" & NU3 & "',尺寸 = N'" & SQL字串(PA3) &
-                "',材質 = N'" & SQL字串(PA4) & "',圖片編碼 = N'" & SQL字串(PA5) &
-                "',備註 = N'" & SQL字串(PA6) & "',停用 = N'" & 布林1 &
+                "',件數 = N'" & NU3 & "',尺寸 = N'" & SqlStr(PA3) &
+                "',材質 = N'" & SqlStr(PA4) & "',圖片編碼 = N'" & SqlStr(PA5) &
+                "',備註 = N'" & SqlStr(PA6) & "',停用 = N'" & 布林1 &
                 "' , 最低庫存量 = N'" & NU4 & "'
-                WHERE (料號 = '" & SQL字串(PA7) & "')"
+                WHERE (料號 = '" & SqlStr(PA7) & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_物料資料庫刪除()
@@ -123,13 +120,13 @@ Module SQL_倉儲系統管理
     Friend Sub SQL_倉儲分區控制表_倉名編號_資料重複驗證()
         ConnOpen()
         SQL1 = "SELECT 倉名編號 FROM 倉儲分區控制表 
-                WHERE 倉級 = N'" & SQL字串(倉儲分區控制表.倉級_cb.Text) & "' AND 倉名編號 = N'" & SQL字串(倉儲分區控制表.倉明編號_tb.Text) & "' AND 倉名 = N'" & SQL字串(倉儲分區控制表.倉名_tb.Text) & "'"
+                WHERE 倉級 = N'" & SqlStr(倉儲分區控制表.倉級_cb.Text) & "' AND 倉名編號 = N'" & SqlStr(倉儲分區控制表.倉明編號_tb.Text) & "' AND 倉名 = N'" & SqlStr(倉儲分區控制表.倉名_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_倉儲分區控制表新增()
         ConnOpen()
         SQL1 = "INSERT INTO 倉儲分區控制表 (倉級, 倉名編號, 倉名) 
-                VALUES (N'" & SQL字串(倉儲分區控制表.倉級_cb.Text) & "',N'" & SQL字串(倉儲分區控制表.倉明編號_tb.Text) & "',N'" & SQL字串(倉儲分區控制表.倉名_tb.Text) & "')"
+                VALUES (N'" & SqlStr(倉儲分區控制表.倉級_cb.Text) & "',N'" & SqlStr(倉儲分區控制表.倉明編號_tb.Text) & "',N'" & SqlStr(倉儲分區控制表.倉名_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_倉儲分區控制表修改()
@@ -141,7 +138,7 @@ Module SQL_倉儲系統管理
     Friend Sub SQL_倉儲分區控制表刪除()
         ConnOpen()
         SQL1 = "DELETE FROM 倉儲分區控制表 
-                WHERE 倉級 = N'" & SQL字串(倉儲分區控制表.倉級_cb.Text) & "' AND 倉名編號 = N'" & SQL字串(倉儲分區控制表.倉明編號_tb.Text) & "' AND 倉名 = N'" & SQL字串(倉儲分區控制表.倉名_tb.Text) & "'"
+                WHERE 倉級 = N'" & SqlStr(倉儲分區控制表.倉級_cb.Text) & "' AND 倉名編號 = N'" & SqlStr(倉儲分區控制表.倉明編號_tb.Text) & "' AND 倉名 = N'" & SqlStr(倉儲分區控制表.倉名_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
@@ -164,7 +161,7 @@ Module SQL_倉儲系統管理
                                   WHERE    (倉儲作業 LIKE '') AND (狀態 LIKE '%入庫') AND (公司編號 LIKE '%" & 公司編號 & "%')
                                   GROUP BY  供應商編號, 料號) AS WW ON 倉儲明細表.供應商編號 = WW.供應商編號 AND 
                             倉儲明細表.料號 = WW.料號
-                 WHERE     (倉儲明細表.倉儲作業 NOT LIKE '') AND (倉儲明細表.公司編號 LIKE '%" & 公司編號 & "%') AND (倉儲明細表.倉名編號 LIKE '%" & SQL字串(倉儲庫存清單.倉庫編號_tb.Text) & "%')
+                 WHERE     (倉儲明細表.倉儲作業 NOT LIKE '') AND (倉儲明細表.公司編號 LIKE '%" & 公司編號 & "%') AND (倉儲明細表.倉名編號 LIKE '%" & SqlStr(倉儲庫存清單.倉庫編號_tb.Text) & "%')
                  GROUP BY   供應商資料表.簡稱, 倉儲明細表.供應商編號, 倉儲明細表.料號, 物料資料庫.品名, 物料資料庫.尺寸, 物料資料庫.材質, WW.未入庫, QQ.未出庫 
                  HAVING    (SUM(倉儲明細表.入庫) - SUM(倉儲明細表.出庫) > 0)
                  ORDER BY   供應商資料表.簡稱, 倉儲明細表.料號"
@@ -175,7 +172,7 @@ Module SQL_倉儲系統管理
         SQL1 = "SELECT      倉儲明細表.資料流水號, 倉儲明細表.單據編號, 倉儲明細表.入庫, 倉儲明細表.出庫, 倉儲明細表.狀態, 倉儲明細表.採購下單, 倉儲明細表.入庫日期, 倉儲明細表.出庫日期, 
                             倉儲明細表.備註, 倉儲明細表.倉儲作業, MJ選擇按鈕.選擇
                 FROM        倉儲明細表 LEFT OUTER JOIN MJ選擇按鈕 ON 倉儲明細表.資料流水號 = MJ選擇按鈕.按鈕
-                WHERE      (供應商編號 LIKE N'" & SQL字串(倉儲庫存清單.供應商編號_tb.Text) & "') AND (料號 LIKE N'" & SQL字串(倉儲庫存清單.料號_tb.Text) & "') AND (公司編號 LIKE '%" & 公司編號 & "%')  AND 
+                WHERE      (供應商編號 LIKE N'" & SqlStr(倉儲庫存清單.供應商編號_tb.Text) & "') AND (料號 LIKE N'" & SqlStr(倉儲庫存清單.料號_tb.Text) & "') AND (公司編號 LIKE '%" & 公司編號 & "%')  AND 
                            (倉儲明細表.狀態 NOT LIKE '組裝%') AND (倉儲明細表.入庫日期 NOT LIKE '' OR 倉儲明細表.出庫日期 NOT LIKE '')
                 ORDER BY    倉儲明細表.出庫日期, 倉儲明細表.入庫日期"
         CmdSet_For_DGV()
@@ -240,7 +237,7 @@ Module SQL_倉儲系統管理
         ConnOpen()
         SQL1 = "SELECT    資料流水號, 單據編號, 入庫, 出庫, 狀態, 採購下單, 入庫日期, 出庫日期, 備註, 倉儲作業
                 FROM      倉儲明細表
-                WHERE    (供應商編號 LIKE N'" & SQL字串(倉儲控制表.TextBox10.Text) & "') AND (料號 LIKE N'" & SQL字串(倉儲控制表.TextBox11.Text) & "') AND (公司編號 LIKE '%" & 公司編號 & "%')
+                WHERE    (供應商編號 LIKE N'" & SqlStr(倉儲控制表.TextBox10.Text) & "') AND (料號 LIKE N'" & SqlStr(倉儲控制表.TextBox11.Text) & "') AND (公司編號 LIKE '%" & 公司編號 & "%')
                 ORDER BY  資料流水號 DESC"
         CmdSet_For_DGV()
     End Sub

@@ -5,7 +5,7 @@ Module SQL_採購系統管理
     ''' Doubles each single quote so that text stays inside its N'...' literal; for example a'b
     ''' becomes a''b. Nothing becomes an empty string.
     ''' </summary>
-    Private Function SqlStr(ByVal value As String) As String
+    Friend Function SqlStr(ByVal value As String) As String
         If value Is Nothing Then Return ""
         Return value.Replace("'", "''")
     End Function

@@ -1,11 +1,7 @@
 Namespace DaltaVia
 Module SQL_業務系統管理
-    Private Function SQL字串(ByVal s As String) As String
-        Return s.Replace("'", "''")
-    End Function
-
     Private Function SQL字串_LIKE(ByVal s As String) As String
-        Return SQL字串(s).Replace("[", "[[]").Replace("%", "[%]").Replace("_", "[_]")
+        Return SqlStr(s).Replace("[", "[[]").Replace("%", "[%]").Replace("_", "[_]")
     End Function
 
     Friend Sub SQL_出貨單申請清單()
@@ -20,11 +16,11 @@ Module SQL_業務系統管理
         If (出貨單申請.物料關鍵字_tb.Text = "" And 出貨單申請.頁碼_cb.Text = "") Then
             KKKJJ2 = ""
         ElseIf (出貨單申請.物料關鍵字_tb.Text <> "" And 出貨單申請.頁碼_cb.Text = "") Then
-            KKKJJ2 = " AND (物料資料庫.品名 LIKE '%" + SQL字串(出貨單申請.物料關鍵字_tb.Text) + "%') "
+            KKKJJ2 = " AND (物料資料庫.品名 LIKE '%" + SqlStr(出貨單申請.物料關鍵字_tb.Text) + "%') "
         ElseIf (出貨單申請.物料關鍵字_tb.Text = "" And 出貨單申請.頁碼_cb.Text <> "") Then
-            KKKJJ2 = " AND (物料資料庫.頁碼 LIKE '" + SQL字串(出貨單申請.頁碼_cb.Text) + "%') "
+            KKKJJ2 = " AND (物料資料庫.頁碼 LIKE '" + SqlStr(出貨單申請.頁碼_cb.Text) + "%') "
         ElseIf (出貨單申請.物料關鍵字_tb.Text <> "" And 出貨單申請.頁碼_cb.Text <> "") Then
-            KKKJJ2 = " AND (物料資料庫.品名 LIKE '%" + SQL字串(出貨單申請.物料關鍵字_tb.Text) + "%' AND 物料資料庫.頁碼 LIKE '" + SQL字串(出貨單申請.頁碼_cb.Text) + "%') "
+            KKKJJ2 = " AND (物料資料庫.品名 LIKE '%" + SqlStr(出貨單申請.物料關鍵字_tb.Text) + "%' AND 物料資料庫.頁碼 LIKE '" + SqlStr(出貨單申請.頁碼_cb.Text) + "%') "
         End If
 
         SQL1 = "SELECT      供應商資料表.簡稱 AS 供應商, 倉儲明細表.供應商編號, 倉儲明細表.料號, 物料資料庫.品名, 物料資料庫.尺寸, 物料資料庫.材質, 
@@ -79,7 +75,7 @@ Module SQL_業務系統管理
                             倉儲明細表.匯率, 倉儲明細表.金額 * 倉儲明細表.匯率 AS 台幣單價, 倉儲明細表.金額 * 倉儲明細表.匯率 * 倉儲明細表.出庫 AS 出貨成本_台幣, 倉儲明細表.備註, 倉儲明細表.出庫日期, 
                             倉儲分區控制表.倉名, 倉儲明細表.金額 AS 單價
                 FROM        倉儲明細表 INNER JOIN 倉儲分區控制表 ON 倉儲明細表.倉名編號 = 倉儲分區控制表.倉名編號 LEFT OUTER JOIN 物料資料庫 ON 倉儲明細表.料號 = 物料資料庫.料號
-                WHERE      (倉儲明細表.公司編號 LIKE '%" + 公司編號 + "%') AND (倉儲明細表.單據編號 LIKE N'" + SQL字串(出貨單申請.單據編號_tb.Text) + "') AND 
+                WHERE      (倉儲明細表.公司編號 LIKE '%" + 公司編號 + "%') AND (倉儲明細表.單據編號 LIKE N'" + SqlStr(出貨單申請.單據編號_tb.Text) + "') AND 
                            (倉儲明細表.狀態 LIKE N'銷售出庫') AND (倉儲明細表.出庫 >= 0)
                 ORDER BY    倉儲明細表.料號 "
 
@@ -91,9 +87,9 @@ Module SQL_業務系統管理
         ConnOpen()
 
         SQL1 = "INSERT INTO 零售客戶記錄表 (零售流水號, 客戶名稱, 統一編號, 郵遞區號, 店面地址, 送貨地址, 手機, 電話, 傳真, 出貨單號, 公司編號) 
-                VALUES (N'" + PA1 + "',N'" + SQL字串(出貨單申請.客戶公司_tb.Text) + "',N'" + SQL字串(出貨單申請.統編_tb.Text) + "',N'" + SQL字串(出貨單申請.郵號_tb.Text) + "',N'" +
-                   SQL字串(出貨單申請.店面地址_tb.Text) + "',N'" + SQL字串(出貨單申請.送貨地址_tb.Text) + "',N'" + SQL字串(出貨單申請.手機_tb.Text) + "',N'" +
-                   SQL字串(出貨單申請.電話_tb.Text) + "',N'" + SQL字串(出貨單申請.傳真_tb.Text) + "',N'" + SQL字串(出貨單申請.單據編號_tb.Text) + "',N'" + 公司編號 + "')"
+                VALUES (N'" + PA1 + "',N'" + SqlStr(出貨單申請.客戶公司_tb.Text) + "',N'" + SqlStr(出貨單申請.統編_tb.Text) + "',N'" + SqlStr(出貨單申請.郵號_tb.Text) + "',N'" +
+                   SqlStr(出貨單申請.店面地址_tb.Text) + "',N'" + SqlStr(出貨單申請.送貨地址_tb.Text) + "',N'" + SqlStr(出貨單申請.手機_tb.Text) + "',N'" +
+                   SqlStr(出貨單申請.電話_tb.Text) + "',N'" + SqlStr(出貨單申請.傳真_tb.Text) + "',N'" + SqlStr(出貨單申請.單據編號_tb.Text) + "',N'" + 公司編號 + "')"
 
         CmdSet_For_dr()
 
@@ -237,7 +233,7 @@ Module SQL_業務系統管理
     Friend Sub SQL_客戶資料管理刪除()
         ConnOpen()
 
-        SQL1 = "DELETE FROM 客戶資料表 WHERE (編號 = '" + SQL字串(客戶資料管理.編號_tb.Text) + "')"
+        SQL1 = "DELETE FROM 客戶資料表 WHERE (編號 = '" + SqlStr(客戶資料管理.編號_tb.Text) + "')"
 
         CmdSet_For_dr()
     End Sub
@@ -435,7 +431,7 @@ Module SQL_業務系統管理
         ConnOpen()
 
         SQL1 = "INSERT INTO 訂單控制表 (訂單流水號, 客戶編號, 下單日, 接單人員, 交期, 出貨備齊, 出貨情況, 公司編號) 
-                VALUES (N'" + SQL字串(訂單管理控制表.單據號碼_tb.Text) + "', N'" + SQL字串(訂單管理控制表.客戶編號_cb.Text) + "', N'" + DTP + "', N'" + gUserName + "', N'" + DTP2 + "', N'0', N'', N'" + 公司編號 + "')"
+                VALUES (N'" + SqlStr(訂單管理控制表.單據號碼_tb.Text) + "', N'" + SqlStr(訂單管理控制表.客戶編號_cb.Text) + "', N'" + DTP + "', N'" + gUserName + "', N'" + DTP2 + "', N'0', N'', N'" + 公司編號 + "')"
         CmdSet_For_dr()
 
     End Sub
@@ -452,7 +448,7 @@ Module SQL_業務系統管理
 
         ConnOpen()
 
-        SQL1 = "UPDATE 零售客戶記錄表 SET  客戶名稱 = N'" + SQL字串(零售客戶記錄表.客戶_tb.Text) + "', 統一編號 = N'" + SQL字串(零售客戶記錄表.統編_tb.Text) + "', 郵遞區號 = N'" + SQL字串(零售客戶記錄表.郵號_tb.Text) + "', 店面地址 = N'" + SQL字串(零售客戶記錄表.店面地址_tb.Text) + "', 送貨地址 = N'" + SQL字串(零售客戶記錄表.送貨地址_tb.Text) + "', 手機 = N'" + SQL字串(零售客戶記錄表.手機_tb.Text) + "', 電話 = N'" + SQL字串(零售客戶記錄表.電話_tb.Text) + "', 傳真 = N'" + SQL字串(零售客戶記錄表.傳真_tb.Text) + "'
+        SQL1 = "UPDATE 零售客戶記錄表 SET  客戶名稱 = N'" + SqlStr(零售客戶記錄表.客戶_tb.Text) + "', 統一編號 = N'" + SqlStr(零售客戶記錄表.統編_tb.Text) + "', 郵遞區號 = N'" + SqlStr(零售客戶記錄表.郵號_tb.Text) + "', 店面地址 = N'" + SqlStr(零售客戶記錄表.店面地址_tb.Text) + "', 送貨地址 = N'" + SqlStr(零售客戶記錄表.送貨地址_tb.Text) + "', 手機 = N'" + SqlStr(零售客戶記錄表.手機_tb.Text) + "', 電話 = N'" + SqlStr(零售客戶記錄表.電話_tb.Text) + "', 傳真 = N'" + SqlStr(零售客戶記錄表.傳真_tb.Text) + "'
                 WHERE (零售流水號 LIKE '" + SQL字串_LIKE(零售客戶記錄表.資料流水號_tb.Text) + "')"
         CmdSet_For_dr()
 
@@ -660,7 +656,7 @@ Module SQL_業務系統管理
         ConnOpen()
 
         SQL1 = "INSERT INTO 零售客戶記錄表 (零售流水號, 客戶名稱, 統一編號, 郵遞區號, 店面地址, 送貨地址, 手機, 電話, 傳真, 出貨單號, 公司編號) 
-                VALUES (N'" + PA1 + "',N'" + SQL字串(維修單申請.客戶公司_tb.Text) + "',N'" + SQL字串(維修單申請.統編_tb.Text) + "',N'',N'',N'" + SQL字串(維修單申請.維修地址_tb.Text) + "',N'',N'" + SQL字串(維修單申請.電話_tb.Text) + "',N'',N'" + SQL字串(維修單申請.單據編號_tb.Text) + "',N'" + 公司編號 + "')"
+                VALUES (N'" + PA1 + "',N'" + SqlStr(維修單申請.客戶公司_tb.Text) + "',N'" + SqlStr(維修單申請.統編_tb.Text) + "',N'',N'',N'" + SqlStr(維修單申請.維修地址_tb.Text) + "',N'',N'" + SqlStr(維修單申請.電話_tb.Text) + "',N'',N'" + SqlStr(維修單申請.單據編號_tb.Text) + "',N'" + 公司編號 + "')"
 
         CmdSet_For_dr()
 
@@ -741,7 +737,7 @@ Module SQL_業務系統管理
                                         倉名編號, 交期, 業務, 業務比例, 司機, 司機比例) 
                 VALUES (N'" + PA1 + "'  ,N'" + PA2 + "',N'" + PA3 + "',  N'" + PA4 + "',N'" + CStr(NU1) + "', N'" + CStr(NU2) + "',N'" + CStr(NU3) + "',N'" + CStr(NU4) + "',N'" + PA5 + "'," +
                         "N'" + PA6 + "',N'',N'',N'',N'',N'" + PA7 + "',N'" + CStr(NU5) + "',N'" + 公司編號 + "',N'" + PA8 + "',N'" + PA9 + "'," +
-                       " N'" + SQL字串(銷售退貨申請.業務_cb.Text) + "', N'" + SQL字串(銷售退貨申請.業務比例_cb.Text) + "', N'" + SQL字串(銷售退貨申請.司機_cb.Text) + "', N'" + SQL字串(銷售退貨申請.司機比例_cb.Text) + "')"
+                       " N'" + SqlStr(銷售退貨申請.業務_cb.Text) + "', N'" + SqlStr(銷售退貨申請.業務比例_cb.Text) + "', N'" + SqlStr(銷售退貨申請.司機_cb.Text) + "', N'" + SqlStr(銷售退貨申請.司機比例_cb.Text) + "')"
 
         CmdSet_For_dr()
 

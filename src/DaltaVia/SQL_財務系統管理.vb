@@ -1,8 +1,5 @@
 Namespace DaltaVia
 Module SQL_財務系統管理
-    Private Function SQL字串(ByVal s As String) As String
-        Return s.Replace("'", "''")
-    End Function
     Private Function SQL字串_LIKE(ByVal s As String) As String
         Return s.Replace("[", "[[]").Replace("%", "[%]").Replace("_", "[_]").Replace("'", "''")
     End Function
@@ -17,21 +14,21 @@ Module SQL_財務系統管理
                                (SELECT 營運成本明細表_3.會計科目 AS 細項, SUM(營運成本明細表_3.支票數) + SUM(營運成本明細表_3.收款) - 
                                        SUM(營運成本明細表_3.金額) - SUM(營運成本明細表_3.零用金) AS 細項金額
                                 FROM   營運成本明細表 AS 營運成本明細表_3 INNER JOIN 營運成本控制表 AS 營運成本控制表_3 ON 營運成本明細表_3.流水號 = 營運成本控制表_3.支付單號
-                                WHERE (營運成本控制表_3.申請日期 LIKE '" & SQL字串(營運成本收支_決算表.ComboBox1.Text) & "%') AND 
+                                WHERE (營運成本控制表_3.申請日期 LIKE '" & SqlStr(營運成本收支_決算表.ComboBox1.Text) & "%') AND 
                                       (營運成本控制表_3.公司編號 LIKE '%" & 公司編號 & "%')
                                 GROUP BY    營運成本明細表_3.會計科目) AS EERR ON 會計科目.編號 = EERR.細項 
                             FULL OUTER JOIN
                                (SELECT LEFT(營運成本明細表_2.會計科目, 4) AS 主碼, SUM(營運成本明細表_2.支票數) + SUM(營運成本明細表_2.收款) - 
                                        SUM(營運成本明細表_2.金額) - SUM(營運成本明細表_2.零用金) AS 主項金額
                                 FROM   營運成本明細表 AS 營運成本明細表_2 INNER JOIN 營運成本控制表 AS 營運成本控制表_2 ON 營運成本明細表_2.流水號 = 營運成本控制表_2.支付單號
-                                WHERE (營運成本控制表_2.申請日期 LIKE '" & SQL字串(營運成本收支_決算表.ComboBox1.Text) & "%') AND 
+                                WHERE (營運成本控制表_2.申請日期 LIKE '" & SqlStr(營運成本收支_決算表.ComboBox1.Text) & "%') AND 
                                       (營運成本控制表_2.公司編號 LIKE '%" & 公司編號 & "%')
                                 GROUP BY    LEFT(營運成本明細表_2.會計科目, 4)) AS QQWW ON LEFT(會計科目.編號, 4) = QQWW.主碼 
                             FULL OUTER JOIN
                                (SELECT LEFT(營運成本明細表_1.會計科目, 7) AS 子碼, SUM(營運成本明細表_1.支票數) + SUM(營運成本明細表_1.收款) - 
                                        SUM(營運成本明細表_1.金額) - SUM(營運成本明細表_1.零用金) AS 子項金額
                                 FROM   營運成本明細表 AS 營運成本明細表_1 INNER JOIN 營運成本控制表 AS 營運成本控制表_1 ON 營運成本明細表_1.流水號 = 營運成本控制表_1.支付單號
-                                WHERE (營運成本控制表_1.申請日期 LIKE '" & SQL字串(營運成本收支_決算表.ComboBox1.Text) & "%') AND 
+                                WHERE (營運成本控制表_1.申請日期 LIKE '" & SqlStr(營運成本收支_決算表.ComboBox1.Text) & "%') AND 
                                       (營運成本控制表_1.公司編號 LIKE '%" & 公司編號 & "%')
                                 GROUP BY    LEFT(營運成本明細表_1.會計科目, 7)) AS WWEE ON LEFT(會計科目.編號, 7) = WWEE.子碼
                 WHERE     (會計科目.顯示 = 1)
@@ -46,21 +43,21 @@ Module SQL_財務系統管理
                                (SELECT 營運成本明細表_3.會計科目 AS 細項, SUM(營運成本明細表_3.支票數) + SUM(營運成本明細表_3.收款) - 
                                        SUM(營運成本明細表_3.金額) - SUM(營運成本明細表_3.零用金) AS 細項金額
                                 FROM   營運成本明細表 AS 營運成本明細表_3 INNER JOIN 營運成本控制表 AS 營運成本控制表_3 ON 營運成本明細表_3.流水號 = 營運成本控制表_3.支付單號
-                                WHERE (營運成本控制表_3.申請日期 LIKE '" & SQL字串(營運成本收支_決算表.ComboBox1.Text) & "/" & PA & "/%') AND 
+                                WHERE (營運成本控制表_3.申請日期 LIKE '" & SqlStr(營運成本收支_決算表.ComboBox1.Text) & "/" & PA & "/%') AND 
                                       (營運成本控制表_3.公司編號 LIKE '%" & 公司編號 & "%')
                                 GROUP BY    營運成本明細表_3.會計科目) AS EERR ON 會計科目.編號 = EERR.細項 
                             FULL OUTER JOIN
                                (SELECT LEFT(營運成本明細表_2.會計科目, 4) AS 主碼, SUM(營運成本明細表_2.支票數) + SUM(營運成本明細表_2.收款) - 
                                        SUM(營運成本明細表_2.金額) - SUM(營運成本明細表_2.零用金) AS 主項金額
                                 FROM   營運成本明細表 AS 營運成本明細表_2 INNER JOIN 營運成本控制表 AS 營運成本控制表_2 ON 營運成本明細表_2.流水號 = 營運成本控制表_2.支付單號
-                                WHERE (營運成本控制表_2.申請日期 LIKE '" & SQL字串(營運成本收支_決算表.ComboBox1.Text) & "/" & PA & "/%') AND 
+                                WHERE (營運成本控制表_2.申請日期 LIKE '" & SqlStr(營運成本收支_決算表.ComboBox1.Text) & "/" & PA & "/%') AND 
                                       (營運成本控制表_2.公司編號 LIKE '%" & 公司編號 & "%')
                                 GROUP BY    LEFT(營運成本明細表_2.會計科目, 4)) AS QQWW ON LEFT(會計科目.編號, 4) = QQWW.主碼 
                             FULL OUTER JOIN
                                (SELECT LEFT(營運成本明細表_1.會計科目, 7) AS 子碼, SUM(營運成本明細表_1.支票數) + SUM(營運成本明細表_1.收款) - 
                                        SUM(營運成本明細表_1.金額) - SUM(營運成本明細表_1.零用金) AS 子項金額
                                 FROM   營運成本明細表 AS 營運成本明細表_1 INNER JOIN 營運成本控制表 AS 營運成本控制表_1 ON 營運成本明細表_1.流水號 = 營運成本控制表_1.支付單號
-                                WHERE (營運成本控制表_1.申請日期 LIKE '" & SQL字串(營運成本收支_決算表.ComboBox1.Text) & "/" & PA & "/%') AND 
+                                WHERE (營運成本控制表_1.申請日期 LIKE '" & SqlStr(營運成本收支_決算表.ComboBox1.Text) & "/" & PA & "/%') AND 
                                       (營運成本控制表_1.公司編號 LIKE '%" & 公司編號 & "%')
                                 GROUP BY    LEFT(營運成本明細表_1.會計科目, 7)) AS WWEE ON LEFT(會計科目.編號, 7) = WWEE.子碼
                 WHERE     (會計科目.顯示 = 1)
@@ -185,7 +182,7 @@ Module SQL_財務系統管理
                             營運成本明細表.金額 AS 支出, 營運成本明細表.備註 AS 票期
                 FROM        營運成本明細表 INNER JOIN
                             會計科目 ON 營運成本明細表.會計科目 = 會計科目.編號
-                WHERE      (營運成本明細表.狀態 LIKE '%現%' OR 營運成本明細表.狀態 IS NULL OR 營運成本明細表.狀態 LIKE '') AND (營運成本明細表.流水號 LIKE '" & SQL字串(財務收支單一覽表.收支單號_tb.Text) & "')
+                WHERE      (營運成本明細表.狀態 LIKE '%現%' OR 營運成本明細表.狀態 IS NULL OR 營運成本明細表.狀態 LIKE '') AND (營運成本明細表.流水號 LIKE '" & SqlStr(財務收支單一覽表.收支單號_tb.Text) & "')
                 ORDER BY    營運成本明細表.項次"
         SQL_Module.CmdSet_For_DGV()
     End Sub
@@ -268,8 +265,8 @@ Module SQL_財務系統管理
 
     Friend Sub SQL_營運成本收支單審核_控制表修改() 'SQL語法
         SQL_Module.ConnOpen()
-        SQL1 = "UPDATE 營運成本控制表 SET 審核人 = N'" & gUserName & "', 審核日期 = N'" & DTP & "', 核准圖檔 = N'" & SQL字串(財務收支單審核.圖片編碼_tb.Text) & "', 簽名編碼 = N'" & SQL字串(財務收支單審核.驗證碼_tb.Text) & "', 出納 = '" & gUserName & "', 出納日期 = N'" & DTP & "' 
-                WHERE (支付單號 = N'" & SQL字串(財務收支單審核.收支單號_tb.Text) & "')"
+        SQL1 = "UPDATE 營運成本控制表 SET 審核人 = N'" & gUserName & "', 審核日期 = N'" & DTP & "', 核准圖檔 = N'" & SqlStr(財務收支單審核.圖片編碼_tb.Text) & "', 簽名編碼 = N'" & SqlStr(財務收支單審核.驗證碼_tb.Text) & "', 出納 = '" & gUserName & "', 出納日期 = N'" & DTP & "' 
+                WHERE (支付單號 = N'" & SqlStr(財務收支單審核.收支單號_tb.Text) & "')"
         SQL_Module.CmdSet_For_dr()
     End Sub
     Friend Sub SQL_營運成本收支單審核_明細表修改() 'SQL語法
@@ -289,7 +286,7 @@ Module SQL_財務系統管理
     End Sub
     Friend Sub SQL_營運成本收支單審核_控制表作廢() 'SQL語法
         SQL_Module.ConnOpen()
-        SQL1 = "UPDATE 營運成本控制表 SET 審核人 = N'作廢-" & gUserName & "', 審核日期 = N'" & DTP & "', 備註 = N'" & PA & "' WHERE (支付單號 = N'" & SQL字串(財務收支單審核.收支單號_tb.Text) & "')"
+        SQL1 = "UPDATE 營運成本控制表 SET 審核人 = N'作廢-" & gUserName & "', 審核日期 = N'" & DTP & "', 備註 = N'" & PA & "' WHERE (支付單號 = N'" & SqlStr(財務收支單審核.收支單號_tb.Text) & "')"
         SQL_Module.CmdSet_For_dr()
     End Sub
 
@@ -298,7 +295,7 @@ Module SQL_財務系統管理
         SQL1 = "SELECT    倉儲明細表.單據編號, 供應商資料表.簡稱 AS 廠商, SUM(倉儲明細表.金額 * 倉儲明細表.匯率 * 倉儲明細表.入庫) AS 採購成本, LEFT(倉儲明細表.入庫日期, 7) AS 入庫
                 FROM      倉儲明細表 LEFT OUTER JOIN 供應商資料表 ON 倉儲明細表.供應商編號 = 供應商資料表.編號
                 WHERE    (倉儲明細表.狀態 LIKE '採購入庫') AND (倉儲明細表.公司編號 LIKE '%" & 公司編號 & "%') AND 
-                         (倉儲明細表.採購下單 LIKE '" & SQL字串(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SQL字串(營運狀態彙總_檢視表.月份_cb.Text) & "%')
+                         (倉儲明細表.採購下單 LIKE '" & SqlStr(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SqlStr(營運狀態彙總_檢視表.月份_cb.Text) & "%')
                 GROUP BY  供應商資料表.簡稱, LEFT(倉儲明細表.入庫日期, 7), 倉儲明細表.單據編號
                 ORDER BY  廠商"
         SQL_Module.CmdSet_For_DGV()
@@ -316,7 +313,7 @@ Module SQL_財務系統管理
                             訂單明細表.出貨單號 = 倉儲明細表_1.單據編號 AND   訂單明細表.料號 = 倉儲明細表_1.料號 LEFT OUTER JOIN 倉儲明細表 AS 倉儲明細表_2 ON 
                             訂單明細表.料號 = 倉儲明細表_2.料號 AND 訂單明細表.採購單號 = 倉儲明細表_2.單據編號 LEFT OUTER JOIN 客戶資料表 INNER JOIN 訂單控制表 ON 
                             客戶資料表.編號 = 訂單控制表.客戶編號 ON 訂單明細表.訂單流水號 = 訂單控制表.訂單流水號
-                WHERE      (訂單控制表.下單日 LIKE '" & SQL字串(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SQL字串(營運狀態彙總_檢視表.月份_cb.Text) & "%') AND (訂單控制表.公司編號 LIKE '%" & 公司編號 & "%')
+                WHERE      (訂單控制表.下單日 LIKE '" & SqlStr(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SqlStr(營運狀態彙總_檢視表.月份_cb.Text) & "%') AND (訂單控制表.公司編號 LIKE '%" & 公司編號 & "%')
                 GROUP BY    客戶資料表.簡稱, 訂單明細表.出貨情況, 訂單控制表.訂單流水號
                 ORDER BY    客戶資料表.簡稱, 訂單明細表.出貨情況"
         SQL_Module.CmdSet_For_DGV()
@@ -327,7 +324,7 @@ Module SQL_財務系統管理
         SQL1 = "SELECT     客戶資料表.簡稱, SUM(倉儲明細表.金額 * 倉儲明細表.匯率 * 倉儲明細表.出庫) AS 損耗成本
                 FROM       倉儲明細表 INNER JOIN 客戶資料表 ON 倉儲明細表.客戶編號 = 客戶資料表.編號 LEFT OUTER JOIN 物料資料庫 ON 倉儲明細表.料號 = 物料資料庫.料號
                 WHERE     (物料資料庫.頁碼 LIKE '000%') AND (倉儲明細表.狀態 LIKE '組裝出庫') AND (倉儲明細表.公司編號 LIKE '%" & 公司編號 & "%') AND 
-                          (倉儲明細表.採購下單 LIKE '" & SQL字串(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SQL字串(營運狀態彙總_檢視表.月份_cb.Text) & "%')
+                          (倉儲明細表.採購下單 LIKE '" & SqlStr(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SqlStr(營運狀態彙總_檢視表.月份_cb.Text) & "%')
                 GROUP BY   客戶資料表.簡稱
                 ORDER BY   客戶資料表.簡稱"
         SQL_Module.CmdSet_For_DGV()
@@ -338,7 +335,7 @@ Module SQL_財務系統管理
         SQL1 = "SELECT    倉儲明細表.單據編號, 客戶資料表.簡稱 AS 客戶, SUM(倉儲明細表.售價 * 倉儲明細表.出庫) AS 銷售金額, SUM(倉儲明細表.金額 * 倉儲明細表.匯率 * 倉儲明細表.出庫) AS 銷售成本
                 FROM      倉儲明細表 INNER JOIN 物料資料庫 ON 倉儲明細表.料號 = 物料資料庫.料號 LEFT OUTER JOIN 客戶資料表 ON 倉儲明細表.客戶編號 = 客戶資料表.編號
                 WHERE    (倉儲明細表.狀態 LIKE '銷售出庫') AND (倉儲明細表.公司編號 LIKE '%" & 公司編號 & "%') AND 
-                         (倉儲明細表.採購下單 LIKE '" & SQL字串(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SQL字串(營運狀態彙總_檢視表.月份_cb.Text) & "%')
+                         (倉儲明細表.採購下單 LIKE '" & SqlStr(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SqlStr(營運狀態彙總_檢視表.月份_cb.Text) & "%')
                 GROUP BY  客戶資料表.簡稱, 倉儲明細表.單據編號
                 ORDER BY  客戶"
         SQL_Module.CmdSet_For_DGV()
@@ -356,17 +353,17 @@ Module SQL_財務系統管理
                                 (SELECT          供應商編號, 料號, SUM(出庫) AS 未出庫
                                   FROM           倉儲明細表 AS 倉儲明細表_2
                                   WHERE         (倉儲作業 LIKE '') AND (狀態 LIKE '%出庫') AND (公司編號 LIKE '%" & 公司編號 & "%') AND 
-                                                (採購下單 BETWEEN '2020/01/01' AND '" & SQL字串(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SQL字串(營運狀態彙總_檢視表.月份_cb.Text) & "/" & PA1 & "')
+                                                (採購下單 BETWEEN '2020/01/01' AND '" & SqlStr(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SqlStr(營運狀態彙總_檢視表.月份_cb.Text) & "/" & PA1 & "')
                                   GROUP BY       供應商編號, 料號) AS QQ ON 倉儲明細表.供應商編號 = QQ.供應商編號 AND 
                             倉儲明細表.料號 = QQ.料號 FULL OUTER JOIN
                                 (SELECT          供應商編號, 料號, SUM(入庫) AS 未入庫
                                   FROM           倉儲明細表 AS 倉儲明細表_1
                                   WHERE         (倉儲作業 LIKE '') AND (狀態 LIKE '%入庫') AND (公司編號 LIKE '%" & 公司編號 & "%') AND 
-                                                (採購下單 BETWEEN '2020/01/01' AND '" & SQL字串(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SQL字串(營運狀態彙總_檢視表.月份_cb.Text) & "/" & PA1 & "')
+                                                (採購下單 BETWEEN '2020/01/01' AND '" & SqlStr(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SqlStr(營運狀態彙總_檢視表.月份_cb.Text) & "/" & PA1 & "')
                                   GROUP BY       供應商編號, 料號) AS WW ON 倉儲明細表.供應商編號 = WW.供應商編號 AND 
                             倉儲明細表.料號 = WW.料號
                  WHERE     (倉儲明細表.公司編號 LIKE '%" & 公司編號 & "%') AND (倉儲明細表.倉儲作業 NOT LIKE '') AND 
-                           (倉儲明細表.倉儲作業 BETWEEN '2020/01/01' AND '" & SQL字串(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SQL字串(營運狀態彙總_檢視表.月份_cb.Text) & "/" & PA1 & "')
+                           (倉儲明細表.倉儲作業 BETWEEN '2020/01/01' AND '" & SqlStr(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SqlStr(營運狀態彙總_檢視表.月份_cb.Text) & "/" & PA1 & "')
                  GROUP BY   供應商資料表.簡稱, 倉儲明細表.供應商編號, 倉儲明細表.料號, 物料資料庫.品名, 物料資料庫.尺寸, 物料資料庫.材質, WW.未入庫, QQ.未出庫, 倉儲分區控制表.倉名, 物料資料庫.備註
                  HAVING    (SUM(倉儲明細表.入庫) - SUM(倉儲明細表.出庫) > 0)
                  ORDER BY   倉儲分區控制表.倉名, 供應商, 倉儲明細表.料號"
@@ -378,7 +375,7 @@ Module SQL_財務系統管理
                           SUM(倉儲明細表.金額 * 倉儲明細表.匯率 * 倉儲明細表.出庫) AS 盤損金額
                 FROM      倉儲明細表 LEFT OUTER JOIN 供應商資料表 ON 倉儲明細表.供應商編號 = 供應商資料表.編號
                 WHERE    (倉儲明細表.狀態 LIKE '盤%') AND (倉儲明細表.公司編號 LIKE '%" & 公司編號 & "%') AND 
-                         (倉儲明細表.採購下單 LIKE '" & SQL字串(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SQL字串(營運狀態彙總_檢視表.月份_cb.Text) & "%')
+                         (倉儲明細表.採購下單 LIKE '" & SqlStr(營運狀態彙總_檢視表.年份_cb.Text) & "/" & SqlStr(營運狀態彙總_檢視表.月份_cb.Text) & "%')
                 GROUP BY  供應商資料表.簡稱, 倉儲明細表.狀態, 倉儲明細表.單據編號
                 ORDER BY  名稱"
         SQL_Module.CmdSet_For_DGV()
@@ -388,7 +385,7 @@ Module SQL_財務系統管理
         SQL1 = "SELECT      倉儲明細表.單據編號, 倉儲明細表.出庫日期 AS 出貨日期, 客戶資料表.簡稱, 物料資料庫.品名, 倉儲明細表.售價, 倉儲明細表.出庫 AS 數量, 倉儲明細表.業務, 倉儲明細表.業務比例 AS 比例, 
                             倉儲明細表.售價 * 倉儲明細表.出庫 / 100 * 倉儲明細表.業務比例 AS 佣金, 倉儲明細表.已轉帳 AS 已立帳, 倉儲明細表.已轉帳 AS 選擇, 倉儲明細表.資料流水號
                 FROM        倉儲明細表 INNER JOIN 客戶資料表 ON 倉儲明細表.客戶編號 = 客戶資料表.編號 INNER JOIN 物料資料庫 ON 倉儲明細表.料號 = 物料資料庫.料號
-                WHERE      (倉儲明細表.業務 IS NOT NULL) AND (倉儲明細表.業務 LIKE N'%" & SQL字串(業務佣金計算.業務_cb.Text) & "%') AND (倉儲明細表.狀態 LIKE '銷售出庫') AND 
+                WHERE      (倉儲明細表.業務 IS NOT NULL) AND (倉儲明細表.業務 LIKE N'%" & SqlStr(業務佣金計算.業務_cb.Text) & "%') AND (倉儲明細表.狀態 LIKE '銷售出庫') AND 
                            (倉儲明細表.倉儲作業 BETWEEN '" & Format(業務佣金計算.開始日期_dtp.Value, "yyyy/MM/dd") & "' AND '" & Format(業務佣金計算.結束日期_dtp.Value, "yyyy/MM/dd") & "') AND 
                            (倉儲明細表.公司編號 LIKE '%" & 公司編號 & "%') AND (倉儲明細表.業務比例 <> 0)
                 ORDER BY   倉儲明細表.單據編號"
@@ -409,7 +406,7 @@ Module SQL_財務系統管理
         SQL1 = "SELECT      倉儲明細表.單據編號, 倉儲明細表.出庫日期 AS 出貨日期, 客戶資料表.簡稱, 物料資料庫.品名, 倉儲明細表.售價, 倉儲明細表.出庫 AS 數量, 倉儲明細表.司機, 倉儲明細表.司機比例 AS 比例, 
                             倉儲明細表.售價 * 倉儲明細表.出庫 / 100 * 倉儲明細表.司機比例 AS 佣金, 倉儲明細表.已立帳, 倉儲明細表.已轉帳 AS 選擇, 倉儲明細表.資料流水號
                 FROM        倉儲明細表 INNER JOIN 客戶資料表 ON 倉儲明細表.客戶編號 = 客戶資料表.編號 INNER JOIN 物料資料庫 ON 倉儲明細表.料號 = 物料資料庫.料號
-                WHERE      (倉儲明細表.司機 IS NOT NULL) AND (倉儲明細表.司機 LIKE N'%" & SQL字串(司機佣金計算.司機_cb.Text) & "%') AND (倉儲明細表.狀態 LIKE '銷售出庫') AND 
+                WHERE      (倉儲明細表.司機 IS NOT NULL) AND (倉儲明細表.司機 LIKE N'%" & SqlStr(司機佣金計算.司機_cb.Text) & "%') AND (倉儲明細表.狀態 LIKE '銷售出庫') AND 
                            (倉儲明細表.倉儲作業 BETWEEN '" & Format(司機佣金計算.開始日期_dtp.Value, "yyyy/MM/dd") & "' AND '" & Format(司機佣金計算.結束日期_dtp.Value, "yyyy/MM/dd") & "') AND 
                            (倉儲明細表.公司編號 LIKE '%" & 公司編號 & "%') AND (倉儲明細表.司機比例 <> 0) AND (倉儲明細表.出庫 > 0)
                 ORDER BY   倉儲明細表.單據編號"
@@ -444,7 +441,7 @@ Module SQL_財務系統管理
                             倉儲明細表.應付立帳, 倉儲明細表.資料流水號, 倉儲明細表.財務單號, 營運成本控制表.申請日期
                 FROM        倉儲明細表 LEFT OUTER JOIN 營運成本控制表 ON 倉儲明細表.財務單號 = 營運成本控制表.支付單號 LEFT OUTER JOIN 供應商資料表 ON 倉儲明細表.供應商編號 = 供應商資料表.編號 
                             LEFT OUTER JOIN 物料資料庫 ON 倉儲明細表.料號 = 物料資料庫.料號
-                WHERE      (倉儲明細表.狀態 LIKE '採購入庫') AND (倉儲明細表.公司編號 LIKE '%" & 公司編號 & "%') AND (倉儲明細表.供應商編號 LIKE '" & SQL字串(應付賬款控制表.供應商編號_tb.Text) & "') AND 
+                WHERE      (倉儲明細表.狀態 LIKE '採購入庫') AND (倉儲明細表.公司編號 LIKE '%" & 公司編號 & "%') AND (倉儲明細表.供應商編號 LIKE '" & SqlStr(應付賬款控制表.供應商編號_tb.Text) & "') AND 
                            (倉儲明細表.採購下單 BETWEEN '" & Format(應付賬款控制表.開始日期_dtp.Value, "yyyy/MM/dd") & "' AND '" & Format(應付賬款控制表.結束日期_dtp.Value, "yyyy/MM/dd") & "') 
                 ORDER BY    倉儲明細表.單據編號, 倉儲明細表.入庫日期"
         SQL_Module.CmdSet_For_DGV()
@@ -456,7 +453,7 @@ Module SQL_財務系統管理
                             倉儲明細表.應付立帳, 倉儲明細表.資料流水號, 倉儲明細表.財務單號, 營運成本控制表.申請日期
                 FROM        倉儲明細表 LEFT OUTER JOIN 營運成本控制表 ON 倉儲明細表.財務單號 = 營運成本控制表.支付單號 LEFT OUTER JOIN 供應商資料表 ON 倉儲明細表.供應商編號 = 供應商資料表.編號 
                             LEFT OUTER JOIN 物料資料庫 ON 倉儲明細表.料號 = 物料資料庫.料號
-                WHERE      (倉儲明細表.狀態 LIKE '採購入庫') AND (倉儲明細表.公司編號 LIKE '%" & 公司編號 & "%') AND (倉儲明細表.財務單號 LIKE '" & SQL字串(應付賬款控制表.財務收支單號_tb.Text) & "')
+                WHERE      (倉儲明細表.狀態 LIKE '採購入庫') AND (倉儲明細表.公司編號 LIKE '%" & 公司編號 & "%') AND (倉儲明細表.財務單號 LIKE '" & SqlStr(應付賬款控制表.財務收支單號_tb.Text) & "')
                 ORDER BY    倉儲明細表.單據編號, 倉儲明細表.入庫日期"
         SQL_Module.CmdSet_For_DGV()
     End Sub
@@ -490,7 +487,7 @@ Module SQL_財務系統管理
                             倉儲明細表.應收立帳, 倉儲明細表.資料流水號, 倉儲明細表.財務單號, 營運成本控制表.申請日期
                 FROM        倉儲明細表 LEFT OUTER JOIN 營運成本控制表 ON 倉儲明細表.財務單號 = 營運成本控制表.支付單號 LEFT OUTER JOIN 客戶資料表 ON 倉儲明細表.客戶編號 = 客戶資料表.編號 
                             LEFT OUTER JOIN 物料資料庫 ON 倉儲明細表.料號 = 物料資料庫.料號
-                WHERE      (倉儲明細表.狀態 LIKE '銷售出庫') AND (倉儲明細表.公司編號 LIKE '%" & 公司編號 & "%') AND (倉儲明細表.客戶編號 LIKE '" & SQL字串(應收帳款控制表.客戶編號_tb.Text) & "') AND 
+                WHERE      (倉儲明細表.狀態 LIKE '銷售出庫') AND (倉儲明細表.公司編號 LIKE '%" & 公司編號 & "%') AND (倉儲明細表.客戶編號 LIKE '" & SqlStr(應收帳款控制表.客戶編號_tb.Text) & "') AND 
                            (倉儲明細表.採購下單 BETWEEN '" & Format(應收帳款控制表.開始日期_dtp.Value, "yyyy/MM/dd") & "' AND '" & Format(應收帳款控制表.結束日期_dtp.Value, "yyyy/MM/dd") & "') 
                 ORDER BY    倉儲明細表.單據編號, 倉儲明細表.入庫日期"
         SQL_Module.CmdSet_For_DGV()
@@ -571,8 +568,8 @@ Module SQL_財務系統管理
                             MJ選擇按鈕 ON 營運成本明細表.流水號 = MJ選擇按鈕.按鈕 LEFT OUTER JOIN
                             會計科目 AS QQ ON 營運成本明細表.會計科目 = QQ.編號 LEFT OUTER JOIN
                             會計科目 AS WW ON 營運成本明細表.兌現科目 = WW.編號
-                WHERE     (營運成本明細表.狀態 LIKE '%" & SQL字串(票務控制表.票況_cb.Text) & "%') AND (營運成本明細表.公司編號 LIKE '%" & 公司編號 & "%') AND 
-                          (QQ.會計科目 LIKE '" & SQL字串(票務控制表.區分_cb.Text) & "') AND (WW.會計科目 LIKE '%" & SQL字串(票務控制表.兌現科目_cb.Text) & "%') AND
+                WHERE     (營運成本明細表.狀態 LIKE '%" & SqlStr(票務控制表.票況_cb.Text) & "%') AND (營運成本明細表.公司編號 LIKE '%" & 公司編號 & "%') AND 
+                          (QQ.會計科目 LIKE '" & SqlStr(票務控制表.區分_cb.Text) & "') AND (WW.會計科目 LIKE '%" & SqlStr(票務控制表.兌現科目_cb.Text) & "%') AND
                           (營運成本明細表." & SQL欄名(票務控制表.日期選項_cb.Text) & " BETWEEN '" & Format(票務控制表.開始日期_dtp.Value, "yyyy/MM/dd") & "' AND '" & Format(票務控制表.結束日期_dtp.Value, "yyyy/MM/dd") & "')
                 ORDER BY   營運成本明細表." & SQL欄名(票務控制表.日期選項_cb.Text) & ""
         SQL_Module.CmdSet_For_DGV()
@@ -738,7 +735,7 @@ Module SQL_財務系統管理
                             營運成本明細表.到期日, 營運成本明細表.預定兌現日, 營運成本明細表.開收票日, 營運成本明細表.託收已付日, 
                             營運成本明細表.兌現科目, 營運成本明細表.付款銀行, 營運成本明細表.開票人, 營運成本明細表.登錄人, 營運成本明細表.發票人帳號
                 FROM        營運成本明細表 INNER JOIN 會計科目 AS QQ ON 營運成本明細表.會計科目 = QQ.編號
-                WHERE      (營運成本明細表.流水號 LIKE '" & SQL字串(財務單具申請.收支單號_tb.Text) & "')
+                WHERE      (營運成本明細表.流水號 LIKE '" & SqlStr(財務單具申請.收支單號_tb.Text) & "')
                 ORDER BY    營運成本明細表.項次"
         SQL_Module.CmdSet_For_DGV()
     End Sub

@@ -28,7 +28,7 @@ Module SQL_資料庫系統管理
         SQL1 = "INSERT INTO MJ主管簽名檔管理 (圖片流水號, 簽名檔人名, 簽名檔圖片) " &
                 "SELECT @圖片流水號, @簽名檔人名, " &
             "BULKCOLUMN FROM OPENROWSET " &
-            "( BULK '" & FTP物理位置 & AA(1) & "\" & Replace(IO.Path.GetFileName(簽名檔管理.檔案名稱_tb.Text), "'", "''") & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+            "( BULK '" & FTP物理位置 & AA(1) & "\" & SQL字串(IO.Path.GetFileName(簽名檔管理.檔案名稱_tb.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         cmd.Parameters.Clear()
         cmd.Parameters.AddWithValue("@圖片流水號", 簽名檔管理.圖檔編號_tb.Text)
         cmd.Parameters.AddWithValue("@簽名檔人名", 簽名檔管理.簽名檔持有人_cb.Text)
